@@ -1,0 +1,51 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ComboBox7 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBox291 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_ccg As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_lgl As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_ccc As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_cgg As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_ccl As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_clc As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_cgc As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_ggg As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_llc As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_cgl As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_gcl As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_lcl As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_cll As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_clg As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_glc As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_llg As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_gcg As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_glg As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_ggl As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_lcg As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_gll As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_lgc As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_ggc As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_lgg As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_lcc As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_lll As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_gcc As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox61 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button285 As System.Windows.Forms.Button
+    Friend WithEvents Label162 As System.Windows.Forms.Label
+    Friend WithEvents Button81 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox292 As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboBox8 As System.Windows.Forms.ComboBox
+    Friend WithEvents Chk_zzg As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_zzf As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_zzz As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_zgg As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_zgf As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_zgz As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_zfz As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_zfg As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_zff As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_gfz As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_gzg As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_gfg As System.Windows.Forms.CheckBox
+End Class

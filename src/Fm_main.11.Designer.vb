@@ -1,0 +1,51 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Chk_gzf As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_ggf As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_gegege As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_gff As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_gzz As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_ggz As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_fgf As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_ffz As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_fzg As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_fgz As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_fzf As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_ffg As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_fzz As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_fff As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_fgg As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox60 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button283 As System.Windows.Forms.Button
+    Friend WithEvents Label153 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox6 As System.Windows.Forms.ComboBox
+    Friend WithEvents Button50 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox287 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cwc As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_hhh As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_hhw As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_wcc As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_hhc As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_hwh As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_wwh As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_hww As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_hwc As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_hch As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_hcc As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_whw As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cch As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_wch As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_hcw As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_chw As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cwh As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_whc As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_whh As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_chh As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_wwc As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cww As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_ccw As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_chc As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_www As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_ccc As System.Windows.Forms.CheckBox
+End Class

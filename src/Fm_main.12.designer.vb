@@ -1,0 +1,51 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TP_wcw As System.Windows.Forms.CheckBox
+    Friend WithEvents Tab_hew As System.Windows.Forms.TabPage
+    Friend WithEvents Button244 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox29 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button240 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox259 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he26 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he0 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he25 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he27 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button22 As System.Windows.Forms.Button
+    Friend WithEvents TP_khe_he23 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he1 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he3 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he22 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he24 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he6 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he20 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he14 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he19 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he17 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he2 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he21 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he16 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he7 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he13 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he4 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he5 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he18 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he10 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he11 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he15 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he9 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he8 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_khe_he12 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button233 As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox131 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox258 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox125 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox129 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox126 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox128 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox124 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox130 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox132 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckBox127 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox123 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Friend WithEvents Btn_he1_sel As System.Windows.Forms.Button
+    Friend WithEvents CheckBox133 As System.Windows.Forms.CheckBox
+    Friend WithEvents C_he1_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents C_he1_0 As System.Windows.Forms.CheckBox
+    Friend WithEvents C_he1_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents C_he1_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents C_he1_6 As System.Windows.Forms.CheckBox
+    Friend WithEvents C_he1_7 As System.Windows.Forms.CheckBox
+    Friend WithEvents C_he1_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents C_he1_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents C_he1_8 As System.Windows.Forms.CheckBox
+    Friend WithEvents C_he1_9 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox19 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button232 As System.Windows.Forms.Button
+    Friend WithEvents Button231 As System.Windows.Forms.Button
+    Friend WithEvents Button230 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox262 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox261 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox260 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox504 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox523 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox510 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button32 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox524 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button31 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox513 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button21 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox522 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox530 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox536 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox541 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox520 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox521 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox546 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox550 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox519 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox511 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox552 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox553 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox501 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox518 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox502 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox508 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,57 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Btn_speche_cln As System.Windows.Forms.Button
+    Friend WithEvents Label157 As System.Windows.Forms.Label
+    Friend WithEvents Btn_speche_release As System.Windows.Forms.Button
+    Friend WithEvents Btn_speche_add As System.Windows.Forms.Button
+    Friend WithEvents Dgw_zhonghe As System.Windows.Forms.DataGridView
+    Friend WithEvents Cmb_3x_rcB As System.Windows.Forms.ComboBox
+    Friend WithEvents Btn_touzu_sel As System.Windows.Forms.Button
+    Friend WithEvents Btn_b0 As System.Windows.Forms.Button
+    Friend WithEvents btn_b4 As System.Windows.Forms.Button
+    Friend WithEvents Btn_b1 As System.Windows.Forms.Button
+    Friend WithEvents btn_b5 As System.Windows.Forms.Button
+    Friend WithEvents Btn_3xtouzu As System.Windows.Forms.Button
+    Friend WithEvents btn_b9 As System.Windows.Forms.Button
+    Friend WithEvents Lb_touzuwei_c As System.Windows.Forms.Label
+    Friend WithEvents Lb_touzuwei_a As System.Windows.Forms.Label
+    Friend WithEvents Btn_b2 As System.Windows.Forms.Button
+    Friend WithEvents btn_g7 As System.Windows.Forms.Button
+    Friend WithEvents btn_b7 As System.Windows.Forms.Button
+    Friend WithEvents btn_s3 As System.Windows.Forms.Button
+    Friend WithEvents btn_b6 As System.Windows.Forms.Button
+    Friend WithEvents btn_g5 As System.Windows.Forms.Button
+    Friend WithEvents btn_b3 As System.Windows.Forms.Button
+    Friend WithEvents btn_b8 As System.Windows.Forms.Button
+    Friend WithEvents btn_g4 As System.Windows.Forms.Button
+    Friend WithEvents Lb_touzuwei_b As System.Windows.Forms.Label
+    Friend WithEvents btn_g3 As System.Windows.Forms.Button
+    Friend WithEvents btn_s1 As System.Windows.Forms.Button
+    Friend WithEvents btn_g9 As System.Windows.Forms.Button
+    Friend WithEvents btn_s8 As System.Windows.Forms.Button
+    Friend WithEvents btn_g2 As System.Windows.Forms.Button
+    Friend WithEvents btn_s7 As System.Windows.Forms.Button
+    Friend WithEvents btn_g6 As System.Windows.Forms.Button
+    Friend WithEvents btn_s0 As System.Windows.Forms.Button
+    Friend WithEvents btn_g8 As System.Windows.Forms.Button
+    Friend WithEvents btn_s2 As System.Windows.Forms.Button
+    Friend WithEvents btn_g0 As System.Windows.Forms.Button
+    Friend WithEvents btn_g1 As System.Windows.Forms.Button
+    Friend WithEvents btn_s4 As System.Windows.Forms.Button
+    Friend WithEvents btn_s5 As System.Windows.Forms.Button
+    Friend WithEvents btn_s9 As System.Windows.Forms.Button
+    Friend WithEvents btn_s6 As System.Windows.Forms.Button
+    Friend WithEvents Cmb_3x_rcA As System.Windows.Forms.ComboBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Btn_tmhe_clnall As System.Windows.Forms.Button
+    Friend WithEvents Btn_filter As System.Windows.Forms.Button
+    Friend WithEvents Tab_ft2x As System.Windows.Forms.TabPage
+    Friend WithEvents Tab_2xfilter As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage26 As System.Windows.Forms.TabPage
+    Friend WithEvents CheckBox679 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox678 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox677 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox676 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox675 As System.Windows.Forms.CheckBox
+End Class

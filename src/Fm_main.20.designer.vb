@@ -1,0 +1,52 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckBox344 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox334 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox284 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox324 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox321 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox289 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox314 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox304 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox294 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox301 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button248 As System.Windows.Forms.Button
+    Friend WithEvents Button247 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox167 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox174 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox175 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox178 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox179 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox182 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button42 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox183 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button43 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox186 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox187 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox188 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox194 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox195 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox196 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox198 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox199 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox202 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox203 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox204 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox248 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox278 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox279 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox280 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox27 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button75 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox283 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox288 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox293 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox299 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox306 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox316 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox319 As System.Windows.Forms.CheckBox
+End Class

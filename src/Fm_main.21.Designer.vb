@@ -1,0 +1,56 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckBox326 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox336 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox346 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox349 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents Button86 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox46 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button194 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox471 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox50 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button254 As System.Windows.Forms.Button
+    Friend WithEvents Button253 As System.Windows.Forms.Button
+    Friend WithEvents Button252 As System.Windows.Forms.Button
+    Friend WithEvents Button251 As System.Windows.Forms.Button
+    Friend WithEvents Button250 As System.Windows.Forms.Button
+    Friend WithEvents Button249 As System.Windows.Forms.Button
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Button55 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox312 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button73 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox311 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox463 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox309 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox464 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox303 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button85 As System.Windows.Forms.Button
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox465 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Button25 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox302 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox460 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox295 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button44 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox290 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox461 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox285 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button54 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox282 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox462 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox313 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox322 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox323 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox352 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox329 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox342 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox331 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox333 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox332 As System.Windows.Forms.CheckBox
+End Class

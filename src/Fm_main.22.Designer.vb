@@ -1,0 +1,55 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents Button94 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox36 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox353 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button76 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox360 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox362 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox365 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox368 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox369 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox370 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox376 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox378 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox379 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox37 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox381 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox382 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox383 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button77 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox385 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox386 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox389 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox390 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox391 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox392 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox394 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox38 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox409 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button78 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox410 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox411 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox412 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox415 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox39 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox418 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button79 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox419 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox422 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox423 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox426 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox40 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox427 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button80 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox428 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox429 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox430 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox435 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents Button95 As System.Windows.Forms.Button
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox42 As System.Windows.Forms.GroupBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button261 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox440 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button82 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox441 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox442 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox443 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox444 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox445 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox44 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button260 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox453 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button84 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox454 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox455 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox456 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox457 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox458 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox459 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents Button288 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox51 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button265 As System.Windows.Forms.Button
+    Friend WithEvents Button93 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox586 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox587 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox588 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox589 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox590 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox591 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox592 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox593 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox594 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox595 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox596 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox54 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button264 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox609 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button96 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox610 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox611 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox612 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox614 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox617 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox613 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox618 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox619 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox616 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox615 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox48 As System.Windows.Forms.GroupBox
+End Class

@@ -1,0 +1,52 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button262 As System.Windows.Forms.Button
+    Friend WithEvents Button88 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox483 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox485 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox489 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox490 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox493 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox495 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox497 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox498 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox509 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox512 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox525 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox526 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox527 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox528 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox529 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox531 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox532 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox533 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox534 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox535 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox49 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button263 As System.Windows.Forms.Button
+    Friend WithEvents Button89 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox537 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox538 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox539 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox540 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox542 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox543 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox544 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox545 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox547 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox548 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox549 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox58 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox720 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox721 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button102 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox722 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox723 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox724 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox725 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox726 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox727 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckBox358 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox359 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox361 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox363 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox364 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox66 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox366 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox367 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox371 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox372 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button138 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox373 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox374 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox375 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox377 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox380 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox384 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox387 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox67 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox388 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button139 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox393 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox395 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox396 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox397 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox398 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox399 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox400 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox401 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox402 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox403 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage12 As System.Windows.Forms.TabPage
+    Friend WithEvents Button276 As System.Windows.Forms.Button
+    Friend WithEvents Button275 As System.Windows.Forms.Button
+    Friend WithEvents Button274 As System.Windows.Forms.Button
+    Friend WithEvents Button273 As System.Windows.Forms.Button
+    Friend WithEvents Button272 As System.Windows.Forms.Button
+    Friend WithEvents Button271 As System.Windows.Forms.Button
+    Friend WithEvents Button160 As System.Windows.Forms.Button
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox238 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox148 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label144 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox121 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Button124 As System.Windows.Forms.Button
+    Friend WithEvents Button127 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox144 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox145 As System.Windows.Forms.CheckBox
+End Class

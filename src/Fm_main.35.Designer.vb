@@ -1,0 +1,56 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label182 As System.Windows.Forms.Label
+    Friend WithEvents Btn_ps_9 As System.Windows.Forms.Button
+    Friend WithEvents Label181 As System.Windows.Forms.Label
+    Friend WithEvents Btn_pg_9 As System.Windows.Forms.Button
+    Friend WithEvents Label180 As System.Windows.Forms.Label
+    Friend WithEvents Btn_pw_6 As System.Windows.Forms.Button
+    Friend WithEvents Label179 As System.Windows.Forms.Label
+    Friend WithEvents Btn_pb_6 As System.Windows.Forms.Button
+    Friend WithEvents Label178 As System.Windows.Forms.Label
+    Friend WithEvents Btn_pw_2 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pg_5 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pb_2 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pg_4 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pq_7 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pg_2 As System.Windows.Forms.Button
+    Friend WithEvents Btn_ps_7 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pg_1 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pw_5 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pg_0 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pb_5 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pg_6 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pw_1 As System.Windows.Forms.Button
+    Friend WithEvents Btn_ps_4 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pb_1 As System.Windows.Forms.Button
+    Friend WithEvents Btn_ps_5 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pg_7 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pq_4 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pq_3 As System.Windows.Forms.Button
+    Friend WithEvents Btn_ps_6 As System.Windows.Forms.Button
+    Friend WithEvents Btn_ps_3 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pq_5 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pw_4 As System.Windows.Forms.Button
+    Friend WithEvents Btn_ps_2 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pb_4 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pq_6 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pw_0 As System.Windows.Forms.Button
+    Friend WithEvents Btn_ps_8 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pq_0 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pq_2 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pb_0 As System.Windows.Forms.Button
+    Friend WithEvents Btn_ps_1 As System.Windows.Forms.Button
+    Friend WithEvents Btn_ps_0 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pq_8 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pg_3 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pg_8 As System.Windows.Forms.Button
+    Friend WithEvents Btn_pq_1 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox53 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox570 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button205 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox571 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox572 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox573 As System.Windows.Forms.CheckBox
+End Class

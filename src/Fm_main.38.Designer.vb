@@ -1,0 +1,54 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cTool_3xzi_svh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cTool_3xzi_cpselc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cTool_3xzi_cpall As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cTool_delzu3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cTool_delzu6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cTool_3xzi_delre As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cTool_3xzi_sort As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cTool_3xzi_delselc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cTool_3xzi_clnall As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMu3xzu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cTool_3xzu_svs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cTool_3xzu_svh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cTool_3xzu_cpselc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cTool_3xzu_cpall As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents CMenu_d As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents R_Tool_svyday As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents R_Tool_svtoday As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMu5x As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cTool_5x_op As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cTool_5x_sv As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cTool_5x_c3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cTool_5x_cpselc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cTool_5x_delselc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cTool_5x_delall As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMu2xzu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cTool_2xzu_svs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cTool_2xzu_svh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cTool_2xzu_cpselc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cTool_2xzu_cpall As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Openf1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents CMu2xzi As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cTool_2xzi_op As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cTool_2xzi_svs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cTool_2xzi_svh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cTool_2xzi_cpselc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cTool_2xzi_cpall As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cTool_2xzi_delre As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cTool_2xzi_sort As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+End Class

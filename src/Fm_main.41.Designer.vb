@@ -1,0 +1,57 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Cmb_q As System.Windows.Forms.ComboBox
+    Friend WithEvents Btn_dataadd As System.Windows.Forms.Button
+    Friend WithEvents Tbx_DataWar As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lb_wning As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Bar As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents StatusS_1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents lb_m_wning As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents bar1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents CheckBox599 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox600 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox601 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox602 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox603 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox604 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox605 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox606 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox607 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox608 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox620 As System.Windows.Forms.CheckBox
+    Friend WithEvents RadioButton5 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton4 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox621 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox622 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox632 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox633 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button278 As System.Windows.Forms.Button
+    Friend WithEvents Button197 As System.Windows.Forms.Button
+    Friend WithEvents Button146 As System.Windows.Forms.Button
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents ComboBox14 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents Button362 As System.Windows.Forms.Button
+    Friend WithEvents Button364 As System.Windows.Forms.Button
+    Friend WithEvents Button363 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox634 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox635 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox636 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button365 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox637 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox638 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox639 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox640 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox641 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox703 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox704 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button366 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,52 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Chk_dan1_8 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_dan1_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_dan1_7 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_dan1_6 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_dan1_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_dan1_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+    Friend WithEvents Button218 As System.Windows.Forms.Button
+    Friend WithEvents Button217 As System.Windows.Forms.Button
+    Friend WithEvents Button216 As System.Windows.Forms.Button
+    Friend WithEvents Button215 As System.Windows.Forms.Button
+    Friend WithEvents Button214 As System.Windows.Forms.Button
+    Friend WithEvents Button213 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox557 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button186 As System.Windows.Forms.Button
+    Friend WithEvents Chk_nums_sel_sun1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_nums_sel_chang0 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox556 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox555 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_nums_sel_sun0 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_nums_sel_sun2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox554 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_nums_sel_chang1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_nums_sel_sun3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button184 As System.Windows.Forms.Button
+    Friend WithEvents Chk_nums_sel_da0 As System.Windows.Forms.CheckBox
+    Friend WithEvents Btn_nums_cln_sun As System.Windows.Forms.Button
+    Friend WithEvents CheckBox551 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_nums_sel_chang2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox207 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_nums_sel_da1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_nums_sel_chang3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_nums_sel_zi0 As System.Windows.Forms.CheckBox
+    Friend WithEvents Btn_nums_cln_chang As System.Windows.Forms.Button
+    Friend WithEvents Chk_nums_sel_da2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox206 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_nums_sel_zi1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_nums_sel_da3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents Label167 As System.Windows.Forms.Label
+    Friend WithEvents Label166 As System.Windows.Forms.Label
+    Friend WithEvents Label165 As System.Windows.Forms.Label
+    Friend WithEvents Btn_nums_cln_da As System.Windows.Forms.Button
+    Friend WithEvents Label164 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox205 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_nums_sel_zi2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label296 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,50 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TP_k012_2_200 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_k012_2_201 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_k012_2_222 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_k012_1_121 As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_k012_1_122 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox24 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button221 As System.Windows.Forms.Button
+    Friend WithEvents Chk_rc_zh As System.Windows.Forms.CheckBox
+    Friend WithEvents Button20 As System.Windows.Forms.Button
+    Friend WithEvents TP_cg_zh_qz As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_zh_zhh As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_zh_zzh As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_zh_hzh As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_zh_hhz As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_zh_zhz As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_zh_qh As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_zh_hzz As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox23 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button220 As System.Windows.Forms.Button
+    Friend WithEvents Chk_rc_dx As System.Windows.Forms.CheckBox
+    Friend WithEvents Button19 As System.Windows.Forms.Button
+    Friend WithEvents TP_cg_dx_ddx As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_dx_xdx As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_dx_xxd As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_dx_qd As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_dx_dxx As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_dx_qx As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_dx_xdd As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_dx_dxd As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox22 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button219 As System.Windows.Forms.Button
+    Friend WithEvents Chk_rc_jr As System.Windows.Forms.CheckBox
+    Friend WithEvents Button18 As System.Windows.Forms.Button
+    Friend WithEvents TP_cg_jr_qj As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_jr_jrj As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_jr_jrr As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_jr_rjr As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_jr_qr As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_jr_rjj As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_jr_rrj As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_cg_jr_jjr As System.Windows.Forms.CheckBox
+    Friend WithEvents Tab_kind As System.Windows.Forms.TabPage
+    Friend WithEvents Button243 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox59 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox281 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,55 @@
+Partial Class Fm_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Chk_3ge As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_2ge As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_noge As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox57 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox286 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button48 As System.Windows.Forms.Button
+    Friend WithEvents Chk_aaa As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_aab As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_aba As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_abc As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_abb As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox26 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox254 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button17 As System.Windows.Forms.Button
+    Friend WithEvents Chk_bz As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_zx6 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_zx3 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox32 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox255 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button38 As System.Windows.Forms.Button
+    Friend WithEvents Chk_aq As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_bq As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_eq As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_cq As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_dq As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox31 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox253 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button37 As System.Windows.Forms.Button
+    Friend WithEvents Chk_up As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_down As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_ao As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_tu As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_pin As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_pian As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox30 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox252 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button36 As System.Windows.Forms.Button
+    Friend WithEvents chk_lk_no As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_lk_bs2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_lk_bg2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_lk_z32 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_lk_sg2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_lk_sx3 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage9 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox111 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox62 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button284 As System.Windows.Forms.Button
+    Friend WithEvents Label159 As System.Windows.Forms.Label
+    Friend WithEvents Button52 As System.Windows.Forms.Button
+End Class

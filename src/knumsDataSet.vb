@@ -1,0 +1,2 @@
+Partial Class knumsDataSet
+End Class
