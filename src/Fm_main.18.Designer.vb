@@ -54,4 +54,13 @@ Partial Class Fm_main
     Friend WithEvents CheckBox677 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox676 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox675 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox499 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox500 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox505 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox506 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox507 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox514 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox515 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox516 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox517 As System.Windows.Forms.CheckBox
 End Class

@@ -3,14 +3,14 @@ Partial Public Class Fm_main
     Inherits System.Windows.Forms.Form
 
     Dim KFun As New KFUN
-    Dim D3xzi As New DataTable("T3xzi")
-    Dim D2xzi As New DataTable("T2xzi")
-    Dim D5x As New DataTable("T5x")
-    Dim D3xzu As New DataTable("Dzu")
-    Dim D2xzu As New DataTable("Dzu")
+    Friend D3xzi As New DataTable("T3xzi")
+    Friend D2xzi As New DataTable("T2xzi")
+    Friend D5x As New DataTable("T5x")
+    Friend D3xzu As New DataTable("Dzu")
+    Friend D2xzu As New DataTable("Dzu")
     Dim DBTB As DataTable = Nothing
-    Dim KLOT As Integer = 0, dataCode As Integer = 0, Custm As Integer = 0, Dkrgs As Integer = 0
-    Dim strset As String = ""
+    Dim KLOT As Integer = 0, dataCode As Integer = 0
+    Friend strset As String = ""
     Dim upT As Integer = 0
     Dim autoT As Integer = 0
     Dim Lb_relink As Integer = 1

@@ -4,7 +4,7 @@ Imports System.Math
 ''0123456789 
 Public Class KFUN
     ''''软件序列号
-    Function F_SN()
+    Shared Function F_SN()
         F_SN = 5
     End Function
 
@@ -13,7 +13,7 @@ Public Class KFUN
     ''' Every table in this region returns eleven strings in slots 0 to 10, the same length as
     ''' F_softFullName, F_softIco and F_softVesionUpName.
     ''' </summary>
-    Function F_H_strd()
+    Shared Function F_H_strd()
         Dim s(10) As String
         s(0) = "KTZZ"
         s(1) = "TYUI"
@@ -29,7 +29,7 @@ Public Class KFUN
         F_H_strd = s
     End Function
 
-    Function F_H_strH()
+    Shared Function F_H_strH()
         Dim s(10) As String
         s(0) = "ZHB"
         s(1) = "KTD"
@@ -45,7 +45,7 @@ Public Class KFUN
         F_H_strH = s
     End Function
 
-    Function F_H_stroneky()
+    Shared Function F_H_stroneky()
         Dim s(10) As String
         s(0) = "ktzznxp"
         s(1) = "Threed"
@@ -61,7 +61,7 @@ Public Class KFUN
         F_H_stroneky = s
     End Function
 
-    Function F_H_strONE()
+    Shared Function F_H_strONE()
         Dim s(10) As String
         s(0) = "swiwqioh"
         s(1) = "ktdt"
@@ -77,7 +77,7 @@ Public Class KFUN
         F_H_strONE = s
     End Function
 
-    Function F_H_strTWO()
+    Shared Function F_H_strTWO()
         Dim s(10) As String
         s(0) = "swiwqioj"
         s(1) = "ktdy"
@@ -93,7 +93,7 @@ Public Class KFUN
         F_H_strTWO = s
     End Function
 
-    Function F_H_strTHR()
+    Shared Function F_H_strTHR()
         Dim s(10) As String
         s(0) = "swiwqiok"
         s(1) = "ktdu"
@@ -109,7 +109,7 @@ Public Class KFUN
         F_H_strTHR = s
     End Function
 
-    Function F_H_strFOR()
+    Shared Function F_H_strFOR()
         Dim s(10) As String
         s(0) = "swiwqiol"
         s(1) = "ktdi"
@@ -125,7 +125,7 @@ Public Class KFUN
         F_H_strFOR = s
     End Function
 
-    Function F_H_sONE()
+    Shared Function F_H_sONE()
         Dim s(10) As String
         s(0) = "ktznx"
         s(1) = "kthreedt"
@@ -141,7 +141,7 @@ Public Class KFUN
         F_H_sONE = s
     End Function
 
-    Function F_H_sTWO()
+    Shared Function F_H_sTWO()
         Dim s(10) As String
         s(0) = "ktznc"
         s(1) = "kthreedy"
@@ -157,7 +157,7 @@ Public Class KFUN
         F_H_sTWO = s
     End Function
 
-    Function F_H_sTHR()
+    Shared Function F_H_sTHR()
         Dim s(10) As String
         s(0) = "ktznv"
         s(1) = "kthreedu"
@@ -173,7 +173,7 @@ Public Class KFUN
         F_H_sTHR = s
     End Function
 
-    Function F_H_sFOR()
+    Shared Function F_H_sFOR()
         Dim s(10) As String
         s(0) = "ktznb"
         s(1) = "kthreedi"
@@ -188,7 +188,7 @@ Public Class KFUN
         s(10) = "xjsagd"
         F_H_sFOR = s
     End Function
-    Function F_H_sKone()
+    Shared Function F_H_sKone()
         Dim s(10) As String
         s(0) = "kttznsetting"
         s(1) = "kthreed"
@@ -204,7 +204,7 @@ Public Class KFUN
         F_H_sKone = s
     End Function
 
-    Function F_H_sKEYNUM()
+    Shared Function F_H_sKEYNUM()
         Dim s(10) As String
         s(0) = "tzinoums"
         s(1) = "ktdrsed"
@@ -220,7 +220,7 @@ Public Class KFUN
         F_H_sKEYNUM = s
     End Function
 
-    Function F_H_sKEYV()
+    Shared Function F_H_sKEYV()
         Dim s(10) As String
         s(0) = "ktzznsuig"
         s(1) = "ktding"
@@ -240,7 +240,7 @@ Public Class KFUN
 #Region "基础函数"
 
     '素数求余
-    Function F_zh_str(ByVal s As String) As Object
+    Shared Function F_zh_str(ByVal s As String) As Object
         ' Returns 1 for 1, 2 and primes, and 0 for 0 and composites. For example, 9 has divisor 3
         ' and gives 0, while 7 gives 1. Val of non-numeric text gives 0.
         Dim i, c, m As Integer
@@ -273,7 +273,7 @@ Public Class KFUN
     End Function
 
     '素数求余
-    Function F_zh_int(ByVal s As Integer) As Object
+    Shared Function F_zh_int(ByVal s As Integer) As Object
         ' Same rule as F_zh_str, but for an integer already parsed.
         Dim i, c As Integer
         c = 0
@@ -304,7 +304,7 @@ Public Class KFUN
     ''' lot 1 reads two-digit numbers every third character, with values 0 to 35. lot 2 reads single
     ''' digits 0 to 9. Duplicates collapse and the output is ascending.
     ''' </summary>
-    Function F_sortstr(ByVal str As String, ByVal lot As Integer) As Object
+    Shared Function F_sortstr(ByVal str As String, ByVal lot As Integer) As Object
         Dim i As Integer
         Dim numstart As Integer = 0
         Dim num As Integer = 1
@@ -361,7 +361,7 @@ Public Class KFUN
     ''' <summary>
     ''' Returns the distinct digits in ascending order.
     ''' </summary>
-    Function F_sortstr_num(ByVal str As String) As Object '分析9位数中存在哪些号
+    Shared Function F_sortstr_num(ByVal str As String) As Object '分析9位数中存在哪些号
         Dim lenghtpd As Integer
         Dim arr(9) As Integer
         Dim median As String = ""
@@ -393,7 +393,7 @@ Public Class KFUN
     ''' Sorts characters in ascending order and keeps duplicates, so "5135" gives "1355". Strings
     ''' shorter than 2 return unchanged.
     ''' </summary>
-    Function F_SortStr_Ndel(ByVal s As String) As Object
+    Shared Function F_SortStr_Ndel(ByVal s As String) As Object
 
         If s.Length < 2 Then
             F_SortStr_Ndel = s
@@ -437,7 +437,7 @@ Public Class KFUN
     ''' <summary>
     ''' Sorts the caller's array in place, in ascending order.
     ''' </summary>
-    Sub S_Sort_dataDX(ByVal R() As Integer)
+    Shared Sub S_Sort_dataDX(ByVal R() As Integer)
         If R.Length = 1 Then Exit Sub
         Dim i, j, t As Integer
         Dim tk As Boolean
@@ -460,7 +460,7 @@ Public Class KFUN
     ''' For example, "358" gives 奇偶 "110", 大小 "011", 质合 "110", 012 "022" and 大中小 "112". An unknown
     ''' skd gives "".
     ''' </summary>
-    Function F_StrXT(ByVal str As String, ByVal skd As String) As Object
+    Shared Function F_StrXT(ByVal str As String, ByVal skd As String) As Object
         Dim h, i As Integer
         Dim ss As String = ""
         h = str.Length
@@ -503,7 +503,7 @@ Public Class KFUN
     ''' Keeps the digits of str, minus those in ks, then pads up to s digits and returns them in
     ''' ascending order. For example, str "123", ks "3", s 4 and y 0 give "1289".
     ''' </summary>
-    Function F_Sort_Delkr(ByVal str As String, ByVal ks As String, ByVal s As Integer, ByVal y As Integer) As Object
+    Shared Function F_Sort_Delkr(ByVal str As String, ByVal ks As String, ByVal s As Integer, ByVal y As Integer) As Object
         Dim arr(9) As Integer
         Dim h, i, j, x, z As Integer
         Dim ss As String = ""
@@ -563,7 +563,7 @@ Public Class KFUN
     End Function
 
 
-    Function F_modnum(ByVal str As String) As Object
+    Shared Function F_modnum(ByVal str As String) As Object
         Dim ytt As Integer
         Dim y As Integer = 0
         Dim j As Integer = 0
@@ -617,7 +617,7 @@ Public Class KFUN
     ''' <summary>
     ''' Counts distinct digits. For example, "112" gives 2.
     ''' </summary>
-    Function F_zx36(ByVal str As String) As Object
+    Shared Function F_zx36(ByVal str As String) As Object
         Dim h, i, z, x As Integer
         Dim arr(9) As Integer
         z = 0
@@ -646,7 +646,7 @@ Public Class KFUN
     ''' Distance of the extremes to the 0-9 edges. For example, "358" gives 9 - 8 + 3 = 4, and an
     ''' empty string gives 110.
     ''' </summary>
-    Function F_bianju(ByVal str As String) As Object
+    Shared Function F_bianju(ByVal str As String) As Object
         Dim i, z, x, j As Integer
         j = 0
         z = -1
@@ -672,7 +672,7 @@ Public Class KFUN
     ''' Span, max minus min. For example, "358" with kd 2 gives 5, and an empty string gives -101.
     ''' Any kd other than 1 behaves like 2.
     ''' </summary>
-    Function F_Kuadu(ByVal str As String, ByVal kd As Integer) As Object
+    Shared Function F_Kuadu(ByVal str As String, ByVal kd As Integer) As Object
         Dim i, z, x, num, j, flg, pk As Integer
         num = 1
         j = 0
@@ -707,7 +707,7 @@ Public Class KFUN
         F_Kuadu = j
     End Function
 
-    Function F_AC(ByVal str As String, ByVal kd As Integer, Optional num As Integer = 5) As Object
+    Shared Function F_AC(ByVal str As String, ByVal kd As Integer, Optional num As Integer = 5) As Object
         Dim pk, ytt, i, j, mts As Integer
         pk = 1
 
@@ -751,7 +751,7 @@ Public Class KFUN
         F_AC = ytt
     End Function
 
-    Function F_AC_5x(ByVal str As String) As Object
+    Shared Function F_AC_5x(ByVal str As String) As Object
         Dim ytt As Integer
         Dim x As Integer = 0
         Dim i, j As Integer
@@ -783,7 +783,7 @@ Public Class KFUN
     ''' For each number, finds the distance to its nearest other number, then returns the largest of
     ''' these. For example, "358" gives 3 -&gt; 2, 5 -&gt; 2 and 8 -&gt; 3, so the result is 3.
     ''' </summary>
-    Function F_scatter(ByVal str As String, ByVal kd As Integer) As Object
+    Shared Function F_scatter(ByVal str As String, ByVal kd As Integer) As Object
         Dim i, j, pk, ytt, x, flg, n1, num As Integer
         num = 1
         flg = 0
@@ -835,7 +835,7 @@ Public Class KFUN
     ''' largest of these. For example, tstr "358" against ystr "347" gives 0, 1 and 1, so the result
     ''' is 1. An empty ystr returns 100.
     ''' </summary>
-    Function F_slant(ByVal tstr As String, ByVal ystr As String, ByVal kd As Integer) As Object
+    Shared Function F_slant(ByVal tstr As String, ByVal ystr As String, ByVal kd As Integer) As Object
         Dim i, j, ta, tb, ytt, x, flg, n1, num As Integer
         num = 1
         flg = 0
@@ -876,7 +876,7 @@ Public Class KFUN
         F_slant = ytt
     End Function
 
-    Function F_jianqu(ByVal str As String, ByVal s As Integer, ByVal kd As Integer) As Object
+    Shared Function F_jianqu(ByVal str As String, ByVal s As Integer, ByVal kd As Integer) As Object
         Dim pk, ytt, i, j, a, flg As Integer
         pk = 1
         flg = 0
@@ -929,7 +929,7 @@ Public Class KFUN
     ''' Weighted sum with weights 1, 2, 3 by position. For example, "358" gives 3*1 + 5*2 + 8*3 =
     ''' 37, and s = 1 turns this into 7.
     ''' </summary>
-    Function F_WeiWeijihe(ByVal str As String, ByVal s As Integer, ByVal kd As Integer) As Object
+    Shared Function F_WeiWeijihe(ByVal str As String, ByVal s As Integer, ByVal kd As Integer) As Object
         Dim ytt, i, j, a, b, flg As Integer
         j = 1
 
@@ -968,7 +968,7 @@ Public Class KFUN
     ''' start and length at 1000 mean the whole array. length is the last index included, not a
     ''' count.
     ''' </summary>
-    Sub S_ComSet_Chk(ByVal r() As CheckBox, Optional ByVal i As Integer = 10, Optional ByVal start As Integer = 1000, Optional ByVal length As Integer = 1000) '设置复选框
+    Shared Sub S_ComSet_Chk(ByVal r() As CheckBox, Optional ByVal i As Integer = 10, Optional ByVal start As Integer = 1000, Optional ByVal length As Integer = 1000) '设置复选框
 
         Dim a, z, z1 As Integer
         If start <> 1000 Then
@@ -1010,7 +1010,7 @@ Public Class KFUN
 
     End Sub
 
-    Sub S_ComSet_Rad(ByVal r() As RadioButton, Optional ByVal i As Integer = 10, Optional ByVal start As Integer = 1000, Optional ByVal length As Integer = 1000)  '设置 单选按钮 0 全部选择  1 全部取消 2 全部反选
+    Shared Sub S_ComSet_Rad(ByVal r() As RadioButton, Optional ByVal i As Integer = 10, Optional ByVal start As Integer = 1000, Optional ByVal length As Integer = 1000)  '设置 单选按钮 0 全部选择  1 全部取消 2 全部反选
         Dim a, z, z1 As Integer
         If start <> 1000 Then
             z = start
@@ -1050,7 +1050,7 @@ Public Class KFUN
         Next
     End Sub
 
-    Sub S_ComSet_Btn(ByVal r() As Button, Optional ByVal i As Integer = 10, Optional ByVal start As Integer = 1000, Optional ByVal length As Integer = 1000)
+    Shared Sub S_ComSet_Btn(ByVal r() As Button, Optional ByVal i As Integer = 10, Optional ByVal start As Integer = 1000, Optional ByVal length As Integer = 1000)
         Dim a, z, z1 As Integer
         If start <> 1000 Then
             z = start
@@ -1094,7 +1094,7 @@ Public Class KFUN
     ''' <summary>
     ''' Late-bound, so every element must expose Checked and ForeColor.
     ''' </summary>
-    Sub S_ComSet_ChkRC(ByVal r() As Object, ByVal rc As CheckBox)
+    Shared Sub S_ComSet_ChkRC(ByVal r() As Object, ByVal rc As CheckBox)
         Dim i As Integer
         Dim c As Integer = 0
         For i = 0 To r.Length - 1
@@ -1117,7 +1117,7 @@ Public Class KFUN
 
     End Sub
 
-    Sub S_Delrepeat(ByVal Dtb As DataTable)
+    Shared Sub S_Delrepeat(ByVal Dtb As DataTable)
         If Dtb.Rows.Count < 2 Then Exit Sub
 
 
@@ -1148,7 +1148,7 @@ Public Class KFUN
 
     End Sub
 
-    Sub S_Delrepeat_dgw(ByVal s As DataGridView)
+    Shared Sub S_Delrepeat_dgw(ByVal s As DataGridView)
         If s.Rows.Count < 2 Then Exit Sub
         For i As Integer = s.Rows.Count - 1 To 0 Step -1
 
@@ -1215,17 +1215,17 @@ Public Class KFUN
 
     End Sub
 
-    Sub S_MsgA(ByVal s As String)
+    Shared Sub S_MsgA(ByVal s As String)
         MsgBox("提醒:" & vbCrLf & vbCrLf & s, MsgBoxStyle.Critical, "谨慎操作...")
 
 
     End Sub
-    Sub S_Msg_regdeviant()
+    Shared Sub S_Msg_regdeviant()
         MsgBox("发现您使用的是未正式授权的版本！" & vbCrLf & vbCrLf & "如果您已经得到授权,请仔细检查以下项目:" & vbCrLf & vbCrLf & "    1.是否插入了加密锁?" & vbCrLf & "    2.程序是否与加密锁配套?" & vbCrLf & vbCrLf & "○ 未授权版功能将受到限制!" & vbCrLf & vbCrLf & "● 如有必要,请联系作者获取技术支持!" _
             , MsgBoxStyle.Exclamation, "警告:未正式授权,功能受限...")
     End Sub
 
-    Function F_softFullName()
+    Shared Function F_softFullName()
         Dim arr(10) As String
         arr(0) = "大亨数字彩综合算号器"
         arr(1) = "大亨福彩3D高级算号器"
@@ -1242,7 +1242,7 @@ Public Class KFUN
     End Function
 
 
-    Function F_reLotCode(ByVal str As String) As Object '由名称返回代码
+    Shared Function F_reLotCode(ByVal str As String) As Object '由名称返回代码
         Dim i, j As Integer
         j = 0
 
@@ -1273,7 +1273,7 @@ Public Class KFUN
         F_reLotCode = j
     End Function
 
-    Function F_reDataCode(ByVal str As String) As Object
+    Shared Function F_reDataCode(ByVal str As String) As Object
         '由名称返回代码
         Dim i, j, h As Integer
         j = 0
@@ -1319,7 +1319,7 @@ Public Class KFUN
         F_reDataCode = h
     End Function
 
-    Function F_lotAbbrevia()
+    Shared Function F_lotAbbrevia()
         Dim key(11) As String
         key(0) = "福彩3D"
         key(1) = "排列三"
@@ -1339,7 +1339,7 @@ Public Class KFUN
 
     End Function
 
-    Function F_softIco()
+    Shared Function F_softIco()
         Dim icoarr(10) As Icon
         icoarr(0) = My.Resources.ikillnum
         icoarr(1) = My.Resources.i3d
@@ -1356,7 +1356,7 @@ Public Class KFUN
         F_softIco = icoarr
     End Function
 
-    Function F_softVesionUpName()
+    Shared Function F_softVesionUpName()
         Dim key(10) As String
         key(0) = "klot"
         key(1) = "k3d"
@@ -1374,7 +1374,7 @@ Public Class KFUN
         F_softVesionUpName = key
     End Function
 
-    Function F_windText()
+    Shared Function F_windText()
         Dim key(10) As String
         key(0) = "killnumssl5205"
         key(1) = "killnumss2009k3ds"
@@ -1393,7 +1393,7 @@ Public Class KFUN
         F_windText = key
     End Function
 
-    Function F_dbQnum()
+    Shared Function F_dbQnum()
         Dim key(6) As Integer
         key(0) = 359
         key(1) = 359
@@ -1405,7 +1405,7 @@ Public Class KFUN
         F_dbQnum = key
     End Function
 
-    Function F_upDataUrl(ByVal s As Integer) As Object
+    Shared Function F_upDataUrl(ByVal s As Integer) As Object
         Dim url As New List(Of String)
         ' "yy" gives two-digit years. The first address prefixes "20" to them and the second does
         ' not, so each keeps its own period format.
@@ -1423,7 +1423,7 @@ Public Class KFUN
         F_upDataUrl = url(s)
     End Function
 
-    Function F_timeUpUrl(ByVal s As Integer) As Object
+    Shared Function F_timeUpUrl(ByVal s As Integer) As Object
         Dim url As New List(Of String)
         Dim e_url As String = Format(Now, "yy")
         url.Add("http://trend.caipiao.163.com/x3d/?beginPeriod=20" & e_url & "001&endPeriod=20" & e_url & "358")
@@ -1441,7 +1441,7 @@ Public Class KFUN
         F_timeUpUrl = url(s)
     End Function
 
-    Function F_matchReguler(ByVal s As Integer) As Object '匹配规则
+    Shared Function F_matchReguler(ByVal s As Integer) As Object '匹配规则
         Dim url As New List(Of String)
         ' Each pattern skips fixed character counts around the digit runs, so any change in a
         ' source page's layout stops the match.
@@ -1462,7 +1462,7 @@ Public Class KFUN
     ''' Sum of |digit - 5|, where under 8 -&gt; 0, 8-17 -&gt; 1 and 18 or more -&gt; 2. For example,
     ''' "35890" gives 14 -&gt; 1.
     ''' </summary>
-    Function F_ToHeart(ByVal str As String) As Object
+    Shared Function F_ToHeart(ByVal str As String) As Object
         Dim i As Integer
 
         Dim y As Integer = 0
@@ -1485,7 +1485,7 @@ Public Class KFUN
     ''' |d1-d5| + |d2-d4| + |d3-5|, where under 4 -&gt; 0, 4-14 -&gt; 1 and 15 or more -&gt; 2. For
     ''' example, "35890" gives 8 -&gt; 1.
     ''' </summary>
-    Function F_symmetry(ByVal str As String) As Object
+    Shared Function F_symmetry(ByVal str As String) As Object
         Dim y As Integer = 0
         Dim a As Integer = 0
         y = Math.Abs(Val(Mid(str, 1, 1)) - Val(Mid(str, 5, 1))) + Math.Abs(Val(Mid(str, 2, 1)) - Val(Mid(str, 4, 1))) + Math.Abs(Val(Mid(str, 3, 1)) - 5)
@@ -1504,7 +1504,7 @@ Public Class KFUN
     ''' Sum of the two measures above, where under 14 -&gt; 0, 14-31 -&gt; 1 and 32 or more -&gt; 2.
     ''' For example, "35890" gives 22 -&gt; 1.
     ''' </summary>
-    Function F_Polymerize(ByVal str As String) As Object
+    Shared Function F_Polymerize(ByVal str As String) As Object
         Dim z, y, s As Integer
         Dim z1 As Integer = 0
         Dim y1 As Integer = 0
@@ -1531,7 +1531,7 @@ Public Class KFUN
     ''' AC, slant and scatter added together, where under 12 -&gt; 0, 12-20 -&gt; 1 and 21 or more
     ''' -&gt; 2.
     ''' </summary>
-    Function F_Acss(ByVal strw As String, ByVal strlst As String) As Object
+    Shared Function F_Acss(ByVal strw As String, ByVal strlst As String) As Object
         Dim ytt As Integer = 0
         Dim z1 As Integer = 0
         ytt = F_AC_5x(strw) + F_slant(strw, strlst, 2) + F_scatter(strw, 2)
@@ -1549,7 +1549,7 @@ Public Class KFUN
     ''' Sum of positionwise differences against the previous draw, where under 17 -&gt; 0, 17-28
     ''' -&gt; 1 and 29 or more -&gt; 2. Missing positions in strlst read as 0.
     ''' </summary>
-    Function F_boli(ByVal strw As String, ByVal strlst As String) As Object
+    Shared Function F_boli(ByVal strw As String, ByVal strlst As String) As Object
 
         Dim i As Integer
         Dim v As Integer = 0
@@ -1577,7 +1577,7 @@ Public Class KFUN
         F_boli = c
     End Function
 
-    Function F_pbol_5x(ByVal strw As String, ByVal strlst As String) As Object
+    Shared Function F_pbol_5x(ByVal strw As String, ByVal strlst As String) As Object
         Dim i, j, z, y, d, e As Integer
 
 
@@ -1652,7 +1652,7 @@ Public Class KFUN
     ''' <summary>
     ''' Under 6 -&gt; 0, 6-9 -&gt; 1 and 10 or more -&gt; 2.
     ''' </summary>
-    Function F_ToHeart_3d(ByVal str As String) As Object
+    Shared Function F_ToHeart_3d(ByVal str As String) As Object
         Dim i As Integer
 
         Dim y As Integer = 0
@@ -1674,7 +1674,7 @@ Public Class KFUN
     ''' <summary>
     ''' |d1-d3| + |d2-5|, where under 3 -&gt; 0, 3-7 -&gt; 1 and 8 or more -&gt; 2.
     ''' </summary>
-    Function F_symmetry_3d(ByVal str As String) As Object
+    Shared Function F_symmetry_3d(ByVal str As String) As Object
         Dim y As Integer = 0
         Dim a As Integer = 0
         y = Math.Abs(Val(Mid(str, 1, 1)) - Val(Mid(str, 3, 1))) + Math.Abs(Val(Mid(str, 2, 1)) - 5)
@@ -1692,7 +1692,7 @@ Public Class KFUN
     ''' <summary>
     ''' Under 10 -&gt; 0, 10-19 -&gt; 1 and 20 or more -&gt; 2.
     ''' </summary>
-    Function F_Polymerize_3D(ByVal str As String) As Object
+    Shared Function F_Polymerize_3D(ByVal str As String) As Object
         Dim z, y, s As Integer
         Dim z1 As Integer = 0
         Dim y1 As Integer = 0
@@ -1718,7 +1718,7 @@ Public Class KFUN
     ''' <summary>
     ''' Under 9 -&gt; 0, 9-18 -&gt; 1 and 19 or more -&gt; 2.
     ''' </summary>
-    Function F_boli_3d(ByVal strw As String, ByVal strlst As String) As Object
+    Shared Function F_boli_3d(ByVal strw As String, ByVal strlst As String) As Object
 
         Dim i As Integer
         Dim v As Integer = 0
@@ -1749,7 +1749,7 @@ Public Class KFUN
     ''' <summary>
     ''' Digit sum plus slant, where under 18 -&gt; 0, 18-26 -&gt; 1 and 27 or more -&gt; 2.
     ''' </summary>
-    Function F_Acss_3d(ByVal strw As String, ByVal strlst As String) As Object
+    Shared Function F_Acss_3d(ByVal strw As String, ByVal strlst As String) As Object
         Dim ytt As Integer = 0
         Dim z1 As Integer = 0
         Dim x As Integer
@@ -1770,7 +1770,7 @@ Public Class KFUN
         F_Acss_3d = z1
     End Function
 
-    Function F_Pbol_3D(ByVal strw As String, ByVal strlst As String) As Object
+    Shared Function F_Pbol_3D(ByVal strw As String, ByVal strlst As String) As Object
         Dim i, j, z, y, d, e, f As Integer
 
 

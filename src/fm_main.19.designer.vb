@@ -69,4 +69,52 @@ Partial Class Fm_main
     Friend WithEvents GroupBox47 As System.Windows.Forms.GroupBox
     Friend WithEvents Button74 As System.Windows.Forms.Button
     Friend WithEvents CheckBox351 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button28 As System.Windows.Forms.Button
+    Friend WithEvents Button29 As System.Windows.Forms.Button
+    Friend WithEvents Button30 As System.Windows.Forms.Button
+    Friend WithEvents Button33 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox134 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox161 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox172 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox176 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox177 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox181 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox185 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox189 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox193 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox197 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox201 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox208 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox209 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox210 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox211 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox212 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox213 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox214 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox215 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox216 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox217 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox218 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox219 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox220 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox221 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox222 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox223 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox224 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox225 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox226 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox227 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox228 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox229 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox230 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox231 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox232 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox233 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox234 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox235 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox236 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox237 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox263 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox264 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox265 As System.Windows.Forms.CheckBox
 End Class
