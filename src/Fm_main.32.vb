@@ -98,14 +98,19 @@ Partial Public Class Fm_main
             ' With no hit-count box ticked, a combination survives only if no condition row was
             ' counted. Otherwise the count must equal one of the ticked box texts, compared one
             ' character at a time. A count of 10 or more has two digits, never equals a single
-            ' character, and so always removes the row.
+            ' character, and so always fails. A failing row is removed, or with CheckBox605
+            ' ticked it stays and column 1 is raised, as in the other filters.
             If sd = Nothing Then
-                If all > 0 Then D2xzi.Rows.Remove(D2xzi.Rows(i))
+                If all > 0 Then
+                    If CheckBox605.Checked = False Then D2xzi.Rows.Remove(D2xzi.Rows(i)) Else D2xzi.Rows(i)(1) = D2xzi.Rows(i)(1) + 1
+                End If
             Else
                 For chk = 1 To sd.Length
                     If all.ToString = Mid(sd, chk, 1) Then dw = 1
                 Next
-                If dw = 0 Then D2xzi.Rows.Remove(D2xzi.Rows(i))
+                If dw = 0 Then
+                    If CheckBox605.Checked = False Then D2xzi.Rows.Remove(D2xzi.Rows(i)) Else D2xzi.Rows(i)(1) = D2xzi.Rows(i)(1) + 1
+                End If
             End If
         Next
     End Sub

@@ -254,9 +254,9 @@ Partial Public Class Fm_main
                 ' Only the "012" pattern compares the raw item with the box text, without
                 ' translation.
                 If ddw = "012" Then
-                    For i2 = 0 To Me.F_xt_012.length - 1
-                        If Cyu_tmp.Item(i) = Me.F_xt_012()(i2).text Then
-                            Me.F_xt_012()(i2).checked = True
+                    For i2 = 0 To Me.F_2x_xt_012.length - 1
+                        If Cyu_tmp.Item(i) = Me.F_2x_xt_012()(i2).text Then
+                            Me.F_2x_xt_012()(i2).checked = True
                         End If
                     Next
                 End If

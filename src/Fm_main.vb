@@ -38,7 +38,11 @@ Partial Public Class Fm_main
 
     Private Sub Fm1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         ' The close is cancelled and the app exits by itself after pruning and saving, so the
-        ' table that is saved is the pruned one.
+        ' table that is saved is the pruned one. Application.Exit raises Closing again: that
+        ' second time the form just closes.
+        Static ending As Boolean
+        If ending Then Exit Sub
+        ending = True
         e.Cancel = True
         Fm_data.Hide()
         Fm_award.Hide()
@@ -315,7 +319,7 @@ Partial Public Class Fm_main
         '保留4000条最近的记录
         If DBTB.Rows.Count > 4000 Then
             For i = DBTB.Rows.Count - 1 To 0 Step -1
-                If DBTB.Rows(i).Item(1).ToString <> Nothing Then
+                If DBTB.Rows(i).RowState <> DataRowState.Deleted AndAlso DBTB.Rows(i).Item(1).ToString <> Nothing Then
                     n = n + 1
                     If n > 3996 Then            '倒数,只留3996条
                         DBTB.Rows(i).Delete()

@@ -21,9 +21,6 @@ Public Class Fm_start
 
     Dim p2 As String = Application.StartupPath & "\knums.mdb"
     Private Sub Fmstart_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Invoke needs the window handle, which already exists when Load runs, so the thread is
-        ' started here rather than in a constructor.
-        MyThread.Start()
         Text = KFUN.F_windText()(Softn)
         S_upSoft()
         If My.Computer.FileSystem.FileExists(p2) = False Then
@@ -32,6 +29,9 @@ Public Class Fm_start
             Application.Exit()
             Exit Sub
         End If
+        ' Invoke needs the window handle, which already exists when Load runs, so the thread is
+        ' started here, after knums.mdb is known to exist, rather than in a constructor.
+        MyThread.Start()
     End Sub
 
     Private Sub DataFill()

@@ -14,7 +14,7 @@ Namespace knumsDataSetTableAdapters
         Protected Sub New(ByVal tableName As String)
             MyBase.New()
             Me.ClearBeforeFill = True
-            Me._adapter = New SqliteDataAdapter("SELECT s0, s1 FROM " & tableName, New SqliteConnection(Global.renvetia.My.MySettings.Default.knumsConnectionString))
+            Me._adapter = New SqliteDataAdapter("SELECT s0, s1 FROM " & tableName & " ORDER BY s0", New SqliteConnection(Global.renvetia.My.MySettings.Default.knumsConnectionString))
             Me._adapter.TableMappings.Add("Table", tableName)
             Dim builder As New SqliteCommandBuilder(Me._adapter)
             Me._adapter.InsertCommand = builder.GetInsertCommand()
