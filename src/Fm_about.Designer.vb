@@ -229,7 +229,7 @@ Partial Class Fm_about
         '
         'Pbox_about
         '
-        Me.Pbox_about.BackgroundImage = My.Resources.Resources.logo_ixlalin
+        Me.Pbox_about.BackgroundImage = My.Resources.Resources.logo_killnum
         Me.Pbox_about.Location = New System.Drawing.Point(38, 132)
         Me.Pbox_about.Name = "Pbox_about"
         Me.Pbox_about.Size = New System.Drawing.Size(48, 48)

@@ -38,7 +38,7 @@ Public Class Fm_award
         Dim intz As Integer = 0
         Dim intlen As Integer = 0
         Dim Tlen As Integer = Fm_main.Tab_filter.SelectedIndex
-        Dim lotname() As String = {"福彩3D", "排列三", "排列五后3位", "时时乐", "重庆时时彩后3位", "重庆时时彩前3位", "江西时时彩后3位", "江西时时彩前3位"}
+        Dim lotname() As String = F_lotAbbrevia()
 
         ' The index of the current game in this list selects the digit offset below; a name not in
         ' the list leaves intlot at 0.
@@ -49,11 +49,11 @@ Public Class Fm_award
             End If
         Next
 
-        ' Mid is 1-based. Indexes 2, 4 and 6 take the last three of five digits: for "12345", tab
-        ' 0 gives Mid(,3,3) = "345" and tab 1 gives Mid(,4,2) = "45". Other games give "123" and
-        ' "23".
+        ' Mid is 1-based. Indexes 2, 4, 6, 8 and 10 take the last three of five digits: for
+        ' "12345", tab 0 gives Mid(,3,3) = "345" and tab 1 gives Mid(,4,2) = "45". Other games give
+        ' "123" and "23".
         If Tlen = 0 Then
-            If intlot = 2 Or intlot = 4 Or intlot = 6 Then
+            If intlot = 2 Or intlot = 4 Or intlot = 6 Or intlot = 8 Or intlot = 10 Then
                 intz = 3
             Else
                 intz = 1
@@ -61,7 +61,7 @@ Public Class Fm_award
 
             intlen = 3
         ElseIf Tlen = 1 Then
-            If intlot = 2 Or intlot = 4 Or intlot = 6 Then
+            If intlot = 2 Or intlot = 4 Or intlot = 6 Or intlot = 8 Or intlot = 10 Then
                 intz = 4
             Else
                 intz = 2
@@ -138,9 +138,9 @@ Public Class Fm_award
         Dim intz As Integer = 0
         Dim str As String = ""
 
-        ' An F_zx36 result below 2 is treated as a group-three draw and pays zux3; otherwise it
-        ' pays 160 as group-six.
-        If int36 < 2 Then
+        ' F_zx36 counts distinct digits: a draw with fewer than 3 (a pair, or 豹子) is treated as a
+        ' group-three draw and pays zux3; 3 distinct digits pay 160 as group-six.
+        If int36 < 3 Then
             intz = zux3
             str = "三星组三"
         Else

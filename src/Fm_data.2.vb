@@ -58,8 +58,7 @@ Partial Public Class Fm_data
             rez(i) = ""
         Next i
         ' index stays 0 both when no row matches and when the match is the first row. In both
-        ' cases the empty rez array is returned instead of an Integer, so callers receive either
-        ' type.
+        ' cases 0 is returned, as for "000".
         If index > 0 Then
             Dim chis(9) As Integer
             Dim str_z As String = "000"
@@ -114,7 +113,7 @@ Partial Public Class Fm_data
                 End If
             Next i
         Else
-            Return rez
+            Return peredacha
         End If
         Return peredacha
     End Function
@@ -169,7 +168,7 @@ Partial Public Class Fm_data
         For i = 0 To 2 Step 1
             rez(i) = ""
         Next i
-        ' Two earlier rows are needed, so a match in the first or second row returns rez.
+        ' Two earlier rows are needed, so a match in the first or second row returns 0.
         If index > 1 Then
             Dim chis(9) As Integer
             Dim str_zg As String = "000"
@@ -220,7 +219,7 @@ Partial Public Class Fm_data
                 End If
             Next i
         Else
-            Return rez
+            Return peredacha
         End If
         Return peredacha
     End Function

@@ -6,10 +6,9 @@ Partial Public Class Fm_data
 
      ''' <summary>
      ''' Dispatch goes only by the node's display text, so renaming a tree node without changing the
-     ''' matching string here leaves that entry without a view. There is no Handles clause, so this
-     ''' runs only once it is attached to the tree's AfterSelect event.
+     ''' matching string here leaves that entry without a view.
      ''' </summary>
-     Private Sub TVW_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+     Private Sub TVW_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TVW.AfterSelect
         Dim nodestr() As String = {"走势", "统计", "预测", _
                       "二星走势", "三星走势", "五星走势", "二星统计", "三星统计", "五星统计", "二星预测", "三星预测", "五星预测", "方案容错", "一键中奖", "----------"}
         Dim i As Integer

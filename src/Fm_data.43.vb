@@ -1,7 +1,7 @@
 Partial Public Class Fm_data
     Inherits System.Windows.Forms.Form
 
-    Private KFunc As KFUN
+    Private KFunc As New KFUN
 #Region "----- BEGIN: internal function -----"
     '--- 2D Frequencies
     Private Sub S_2X_RC()

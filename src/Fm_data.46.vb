@@ -29,7 +29,7 @@ Partial Public Class Fm_data
     End Sub
 
     '----键盘2码 排列三----
-    Private Sub S_3xOneKey()
+    Private Sub S_JH_3xOnekey()
         Dim i As Integer = 0
         Dim rowcc As Integer = 0 '-----有效期数-----
         Dim i_tz As Integer = 0
@@ -234,11 +234,11 @@ Partial Public Class Fm_data
                 drt(12) = F_JH_Kweihe(y, bi(11), t_wz(4)) '-----跨尾和----
                 drt(13) = F_JH_Kweica(y, bi(12), t_wz(5)) '----跨尾差----
                 Dim cz As Microsoft.VisualBasic.Collection = New Microsoft.VisualBasic.Collection() '-----限制码组-------
-                ' i_tz < 50 keeps at most 49 earlier draws, walking back from the previous row.
-                ' Candidates equal to any of them are removed below.
+                ' i_tz < 31 keeps at most 30 earlier draws, walking back from the previous row, as
+                ' Fm_main's 一键中奖 does. Candidates equal to any of them are removed below.
                 For i = rowc To 0 Step -1
                     i_tz += 1
-                    If i_tz < 50 Then
+                    If i_tz < 31 Then
                         cz.Add(Mid(Dgw_d.Rows(i).Cells(1).Value.ToString, ixl, 3)) '----限制组-----
                     End If
                 Next
@@ -254,6 +254,7 @@ Partial Public Class Fm_data
                         End If
                     Next
                 Next
+                Dim djg As String = F_JH_DWKill(y, 1, "百位")
                 For i = ZiTzu.Rows.Count - 1 To 0 Step -1
                     t1 = 0
                     i_err = 0
@@ -261,10 +262,10 @@ Partial Public Class Fm_data
                     t1 = 0
                     i_err = 0
 
-                    ' Only candidates whose F_Pbol_3D value against the previous draw is 3 or 4
-                    ' survive.
-                    t1 = KFun.F_Pbol_3D(iz, x)
-                    If t1 < 3 Or t1 > 4 Then
+                    ' The rule of Fm_main's 一键中奖: a candidate whose hundreds digit is the 定位杀
+                    ' digit goes, and only F_Polymerize_3D value 1 survives.
+                    t1 = KFun.F_Polymerize_3D(iz)
+                    If t1 <> 1 Or Mid(iz, 1, 1) = djg Then
                         i_err = 1
                     Else
                     End If
@@ -371,7 +372,7 @@ Partial Public Class Fm_data
         Dim j As Integer = 0
         Dim c_zx As Integer = 0 '---统计期数----
         ' These are Integers without initializers, so they start at 0, unlike the -1 starting
-        ' values in S_3xOneKey.
+        ' values in S_JH_3xOnekey.
         Dim c_ok, c_err, c_cid, b_s, c_s, c_d As Integer
 
         '-----设置列颜色----

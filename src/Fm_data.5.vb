@@ -1,7 +1,7 @@
 Partial Public Class Fm_data
     Inherits System.Windows.Forms.Form
 
-    Dim KW As Integer
+    Dim KW As Integer = -1 '命中标记: 不同于任何遗漏值
 
     Friend WithEvents Bar As System.Windows.Forms.ToolStripProgressBar
 

@@ -7,7 +7,7 @@ Partial Public Class Fm_data
     ''' KW marks a hit. The step loops reset any counter holding KW to 0 and add one to every other
     ''' counter, so KW must not equal any count a counter can reach.
     ''' </summary>
-    Dim KFun As KFUN
+    Dim KFun As New KFUN
 #Region "ku2xzxhjm()==================="
     '2星组选形态计算曲线
 #Region "Sub S_2x_zshi_he()==================="

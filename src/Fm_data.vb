@@ -11,13 +11,13 @@ Partial Public Class Fm_data
 
     ''---调用类
     Private klot As Integer 'lot
-    Private ZiTzu As DataTable
+    Private ZiTzu As New DataTable
 
     ''' <summary>
     ''' Toggles a magenta "●" marker on selected cells of the fourth-last row of Dgw_v. This happens
     ''' only when the status label names one of the views in strlog.
     ''' </summary>
-    Private Sub Dgw_v_CellCliCLK(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub Dgw_v_CellCliCLK(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Dgw_v.CellClick
         Dim i, sta51, sta52 As Integer
         sta51 = 0
         sta52 = 0
@@ -115,6 +115,37 @@ Partial Public Class Fm_data
         End If
 
 
+    End Sub
+    Private Sub Fm_data_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        S_datalotiteam(Fm_start.Softn)
+        Cmb_data_lot.SelectedIndex = Cmb_data_lot.Items.IndexOf(Fm_main.Cmb_lot.Text) '随主窗口彩种
+    End Sub
+    '切换彩种
+    Private Sub Cmb_data_lot_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_data_lot.SelectedIndexChanged
+        klot = KFun.F_reLotCode(Cmb_data_lot.Text)
+        Dgw_v.RowCount = 0
+        Dgw_v.ColumnCount = 0
+        S_DataSource()
+        S_addvtreeiteam(KFun.F_reDataCode(Cmb_data_lot.Text))
+    End Sub
+    '切换期数
+    Private Sub Cmb_d_q_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_d_q.TextChanged
+        If TVW.SelectedNode IsNot Nothing Then S_changcLOT(TVW.SelectedNode.Text)
+    End Sub
+    ''' <summary>
+    ''' Lists the chosen lottery's table of Fm_start's data set in Dgw_d, sorted by period, the way
+    ''' Fm_main.S_view does. Before a lottery is chosen here, Fm_main's lottery is read.
+    ''' </summary>
+    Public Sub S_DataSource()
+        Dim lot As String = Cmb_data_lot.Text
+        If lot = "" Then lot = Fm_main.Cmb_lot.Text
+        Dim DBTB As DataTable = Fm_start.F_dbTb()(KFun.F_reDataCode(lot))
+        Dim i As Integer
+        Dgw_d.RowCount = 0
+        For i = 0 To DBTB.Rows.Count - 1
+            Dgw_d.Rows.Add(DBTB.Rows(i).Item(0), DBTB.Rows(i).Item(1))
+        Next
+        Dgw_d.Sort(Dgw_d.Columns(0), ComponentModel.ListSortDirection.Ascending)
     End Sub
     Private Sub S_addvtreeiteam(ByVal s As Integer)
         Dim i As Integer
@@ -613,10 +644,10 @@ Partial Public Class Fm_data
                 Exit For
             End If
         Next
-        ' An unmatched strq leaves an1 at 0 and also lands here. In both cases the caller gets the
-        ' String array of three empty strings instead of an Integer index.
+        ' An unmatched strq leaves an1 at 0 and also lands here. In both cases the caller gets
+        ' index 0, as for "000".
         If an1 < 7 Then
-            Return c0
+            Return an2
         Else
             ' The window is the seven rows directly above an1. Rows with an empty draw are
             ' skipped, not replaced, so fewer than seven draws can be counted.

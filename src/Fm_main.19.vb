@@ -271,11 +271,11 @@ Partial Public Class Fm_main
         S_ComSet_ChkRC(F_ck_anyca, CheckBox134)
     End Sub
 
-    Private Sub CheckBox189_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox189_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox189.CheckedChanged
         S_ComSet_ChkRC(F_ck_anyca, CheckBox134)
     End Sub
 
-    Private Sub CheckBox193_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox193_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox193.CheckedChanged
         S_ComSet_ChkRC(F_ck_anyca, CheckBox134)
     End Sub
 
@@ -291,11 +291,11 @@ Partial Public Class Fm_main
         S_ComSet_ChkRC(F_ck_anyca, CheckBox134)
     End Sub
 
-    Private Sub CheckBox197_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox197_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox197.CheckedChanged
         S_ComSet_ChkRC(F_ck_anyca, CheckBox134)
     End Sub
 
-    Private Sub CheckBox201_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox201_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox201.CheckedChanged
         S_ComSet_ChkRC(F_ck_anyca, CheckBox134)
     End Sub
 #End Region
@@ -320,7 +320,7 @@ Partial Public Class Fm_main
         Return F_ckk
     End Function
 
-    Private Sub Button33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button33.Click
         ' The caption is the toggle state: the group is set with 1 or cleared with 0, then the
         ' caption swaps.
         If Button33.Text = "全" Then
@@ -368,44 +368,44 @@ Partial Public Class Fm_main
         Next i
     End Sub
 
-    Private Sub CheckBox210_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox210_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox210.CheckedChanged
         ' Each box passes this group together with its mode box CheckBox263.
         S_ComSet_ChkRC(F_ck_bsca, CheckBox263)
     End Sub
 
-    Private Sub CheckBox211_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox211_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox211.CheckedChanged
         S_ComSet_ChkRC(F_ck_bsca, CheckBox263)
     End Sub
 
-    Private Sub CheckBox208_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox208_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox208.CheckedChanged
         S_ComSet_ChkRC(F_ck_bsca, CheckBox263)
     End Sub
 
-    Private Sub CheckBo219_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBo219_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox219.CheckedChanged
         S_ComSet_ChkRC(F_ck_bsca, CheckBox263)
     End Sub
 
-    Private Sub CheckBox220_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox220_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox220.CheckedChanged
         S_ComSet_ChkRC(F_ck_bsca, CheckBox263)
     End Sub
 
-    Private Sub CheckBox214_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox214_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox214.CheckedChanged
         S_ComSet_ChkRC(F_ck_bsca, CheckBox263)
     End Sub
 
-    Private Sub CheckBox215_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox215_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox215.CheckedChanged
         S_ComSet_ChkRC(F_ck_bsca, CheckBox263)
     End Sub
 
-    Private Sub CheckBox216_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox216_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox216.CheckedChanged
         S_ComSet_ChkRC(F_ck_bsca, CheckBox263)
     End Sub
 
-    Private Sub CheckBox223_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox223_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox223.CheckedChanged
         S_ComSet_ChkRC(F_ck_bsca, CheckBox263)
     End Sub
 
-    Private Sub CheckBox224_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox224_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox224.CheckedChanged
         S_ComSet_ChkRC(F_ck_bsca, CheckBox263)
     End Sub
 #End Region
@@ -430,7 +430,7 @@ Partial Public Class Fm_main
         Return F_ckk
     End Function
 
-    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
         ' The caption is the toggle state: the group is set with 1 or cleared with 0, then the
         ' caption swaps.
         If Button30.Text = "全" Then
@@ -477,44 +477,44 @@ Partial Public Class Fm_main
         Next i
     End Sub
 
-    Private Sub CheckBox222_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox222_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox222.CheckedChanged
         ' Each box passes this group together with its mode box CheckBox264.
         S_ComSet_ChkRC(F_ck_sgca, CheckBox264)
     End Sub
 
-    Private Sub CheckBox228_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox228_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox228.CheckedChanged
         S_ComSet_ChkRC(F_ck_sgca, CheckBox264)
     End Sub
 
-    Private Sub CheckBox212_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox212_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox212.CheckedChanged
         S_ComSet_ChkRC(F_ck_sgca, CheckBox264)
     End Sub
 
-    Private Sub CheckBo227_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBo227_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox227.CheckedChanged
         S_ComSet_ChkRC(F_ck_sgca, CheckBox264)
     End Sub
 
-    Private Sub CheckBox225_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox225_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox225.CheckedChanged
         S_ComSet_ChkRC(F_ck_sgca, CheckBox264)
     End Sub
 
-    Private Sub CheckBox229_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox229_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox229.CheckedChanged
         S_ComSet_ChkRC(F_ck_sgca, CheckBox264)
     End Sub
 
-    Private Sub CheckBox235_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox235_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox235.CheckedChanged
         S_ComSet_ChkRC(F_ck_sgca, CheckBox264)
     End Sub
 
-    Private Sub CheckBox234_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox234_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox234.CheckedChanged
         S_ComSet_ChkRC(F_ck_sgca, CheckBox264)
     End Sub
 
-    Private Sub CheckBox231_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox231_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox231.CheckedChanged
         S_ComSet_ChkRC(F_ck_sgca, CheckBox264)
     End Sub
 
-    Private Sub CheckBox233_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox233_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox233.CheckedChanged
         S_ComSet_ChkRC(F_ck_sgca, CheckBox264)
     End Sub
 #End Region
@@ -539,7 +539,7 @@ Partial Public Class Fm_main
         Return F_ckk
     End Function
 
-    Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button29.Click
         ' The caption is the toggle state: the group is set with 1 or cleared with 0, then the
         ' caption swaps.
         If Button29.Text = "全" Then
@@ -586,44 +586,44 @@ Partial Public Class Fm_main
         Next i
     End Sub
 
-    Private Sub CheckBox213_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox213_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox213.CheckedChanged
         ' Each box passes this group together with its mode box CheckBox265.
         S_ComSet_ChkRC(F_ck_bgca, CheckBox265)
     End Sub
 
-    Private Sub CheckBox218_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox218_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox218.CheckedChanged
         S_ComSet_ChkRC(F_ck_bgca, CheckBox265)
     End Sub
 
-    Private Sub CheckBox209_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox209_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox209.CheckedChanged
         S_ComSet_ChkRC(F_ck_bgca, CheckBox265)
     End Sub
 
-    Private Sub CheckBo237_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBo237_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox237.CheckedChanged
         S_ComSet_ChkRC(F_ck_bgca, CheckBox265)
     End Sub
 
-    Private Sub CheckBox236_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox236_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox236.CheckedChanged
         S_ComSet_ChkRC(F_ck_bgca, CheckBox265)
     End Sub
 
-    Private Sub CheckBox217_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox217_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox217.CheckedChanged
         S_ComSet_ChkRC(F_ck_bgca, CheckBox265)
     End Sub
 
-    Private Sub CheckBox221_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox221_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox221.CheckedChanged
         S_ComSet_ChkRC(F_ck_bgca, CheckBox265)
     End Sub
 
-    Private Sub CheckBox226_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox226_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox226.CheckedChanged
         S_ComSet_ChkRC(F_ck_bgca, CheckBox265)
     End Sub
 
-    Private Sub CheckBox232_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox232_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox232.CheckedChanged
         S_ComSet_ChkRC(F_ck_bgca, CheckBox265)
     End Sub
 
-    Private Sub CheckBox230_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox230_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox230.CheckedChanged
         S_ComSet_ChkRC(F_ck_bgca, CheckBox265)
     End Sub
 #End Region

@@ -248,7 +248,7 @@ Partial Public Class Fm_main
         KFun.S_ComSet_ChkRC(F_ck_jw, CheckBox166)
     End Sub
 
-    Private Sub CheckBox162_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox163.CheckedChanged
+    Private Sub CheckBox162_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox162.CheckedChanged
         KFun.S_ComSet_ChkRC(F_ck_jw, CheckBox166)
     End Sub
 
@@ -697,7 +697,7 @@ Partial Public Class Fm_main
     ''' <summary>
     ''' This is the same text toggle as Button12_Click, applied to the F_2m_sg group.
     ''' </summary>
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         If Button15.Text = "全" Then
             KFun.S_ComSet_Chk(F_2m_sg, 1, 1000, 1000)
             Button15.Text = "清"

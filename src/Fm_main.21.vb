@@ -57,7 +57,7 @@ Partial Public Class Fm_main
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox26_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox26_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox26.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
@@ -69,15 +69,15 @@ Partial Public Class Fm_main
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox10.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox8.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox22_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox22_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox22.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
@@ -85,51 +85,51 @@ Partial Public Class Fm_main
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox30_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox30_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox30.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox24_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox24_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox24.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox12.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox16_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox16_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox16.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox32_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox32_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox32.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox18_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox18_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox18.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox14_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox14_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox14.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox28_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox28_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox28.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox6.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox20_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox20_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox20.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
@@ -153,7 +153,7 @@ Partial Public Class Fm_main
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox29_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox29_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox29.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
@@ -161,7 +161,7 @@ Partial Public Class Fm_main
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox31_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox31_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox31.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
@@ -209,7 +209,7 @@ Partial Public Class Fm_main
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox27_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox27_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox27.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
@@ -225,51 +225,51 @@ Partial Public Class Fm_main
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox5.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox13_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox13_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox13.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox9.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox17_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox17_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox17.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox15_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox15_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox15.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox21_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox21_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox21.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox25_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox25_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox25.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox11.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox19_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox19_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox19.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
-    Private Sub CheckBox23_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox23_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox23.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_sg, CheckBox268)
     End Sub
 
@@ -345,7 +345,7 @@ Partial Public Class Fm_main
     ''' The caption holds the state. "全" passes 1 and switches the caption to "清"; "清" passes 0 and
     ''' switches it back. Any other caption makes a click do nothing.
     ''' </summary>
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         If Button16.Text = "全" Then
             KFun.S_ComSet_Chk(F_2m_bg, 1, 1000, 1000)
             Button16.Text = "清"
@@ -402,223 +402,223 @@ Partial Public Class Fm_main
     ''' <summary>
     ''' Same pattern for the first-and-third-digit group, paired with CheckBox269.
     ''' </summary>
-    Private Sub CheckBox56_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox56_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox56.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox89_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox89_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox89.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox81_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox81_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox81.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox91_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox91_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox91.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox95_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox95_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox95.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox65_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox65_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox65.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox63_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox63_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox63.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox77_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox77_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox77.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox93_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox93_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox93.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox85_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox85_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox85.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox79_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox79_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox79.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox67_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox67_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox67.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox59_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox59_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox59.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox71_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox71_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox71.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox87_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox87_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox87.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox73_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox73_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox73.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox69_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox69_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox69.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox58_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox58_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox58.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox83_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox83_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox83.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox61_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox61_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox61.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox75_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox75_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox75.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox92_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox92_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox92.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox94_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox94_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox94.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox105_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox105_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox105.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox96_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox96_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox96.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox104_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox104_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox104.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox84_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox84_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox84.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox98_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox98_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox98.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox86_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox86_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox86.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox88_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox88_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox88.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox109_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox109_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox109.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox103_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox103_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox103.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox99_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox99_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox99.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox108_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox108_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox108.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox100_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox100_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox100.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox110_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox110_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox110.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox107_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox107_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox107.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox106_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox106_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox106.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox102_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox102_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox102.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox82_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox82_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox82.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox90_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox90_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox90.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox97_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox97_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox97.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox101_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox101_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox101.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox60_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox60_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox60.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox68_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox68_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox68.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox64_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox64_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox64.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox72_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox72_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox72.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox70_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox70_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox70.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox76_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox76_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox76.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox80_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox80_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox80.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox57_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox57_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox57.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox66_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox66_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox66.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox74_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox74_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox74.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox62_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox62_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox62.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
-    Private Sub CheckBox78_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox78_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox78.CheckedChanged
         KFun.S_ComSet_ChkRC(F_2m_bg, CheckBox269)
     End Sub
 
@@ -626,7 +626,7 @@ Partial Public Class Fm_main
     ''' Passes 0 to all three pair groups, the same value the clearing branch of Button16_Click
     ''' passes for one group.
     ''' </summary>
-    Private Sub Button246_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button246_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button246.Click
         KFun.S_ComSet_Chk(F_2m_bs, 0, 1000, 1000)
         KFun.S_ComSet_Chk(F_2m_sg, 0, 1000, 1000)
         KFun.S_ComSet_Chk(F_2m_bg, 0, 1000, 1000)

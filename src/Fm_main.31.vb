@@ -507,10 +507,10 @@ Partial Public Class Fm_main
                     Next
                     If shi = resval Then Nums += 1 : Exit For
                 Next
-                ' The added row holds the undashed value in column 0 only. Later entries compare
+                ' The added row holds the undashed value and a count of 0. Later entries compare
                 ' with dashes stripped, so they still see it, and a value repeated in the list is
                 ' added once.
-                If Nums = 0 Then D2xzi.Rows.Add(resval)
+                If Nums = 0 Then D2xzi.Rows.Add(resval, 0)
             Next
         End If
     End Sub

@@ -449,11 +449,11 @@ Partial Public Class Fm_main
 
     '五星号出现频率
     Private Function F_5x_rc() '五星号出现频率
-        Return (New CheckBox() {CheckBox388, CheckBox372, CheckBox296, CheckBox298, CheckBox276, CheckBox421, CheckBox446, CheckBox238, CheckBox152, CheckBox147, CheckBox122, CheckBox472, CheckBox117, CheckBox606, CheckBox607, CheckBox608, CheckBox620, CheckBox621, CheckBox622, CheckBox632, CheckBox633})
+        Return (New CheckBox() {CheckBox388, CheckBox372, CheckBox296, CheckBox298, CheckBox276, CheckBox421, CheckBox446, CheckBox238, CheckBox152, CheckBox147, CheckBox122, CheckBox472, CheckBox117, CheckBox606, CheckBox607, CheckBox608, CheckBox620, CheckBox621, CheckBox622, CheckBox632, CheckBox633, CheckBox705})
     End Function
 
     ''' <summary>
-    ''' The first eight boxes here are also the last eight in F_5x_rc.
+    ''' These nine boxes are also the last nine in F_5x_rc.
     ''' </summary>
     Private Function F_5x_DgwRc() '五星号出现频率
         Return (New CheckBox() {CheckBox606, CheckBox607, CheckBox608, CheckBox620, CheckBox621, CheckBox622, CheckBox632, CheckBox633, CheckBox705})

@@ -496,6 +496,10 @@ Partial Public Class Fm_main
                     ' A past row is removed only when its column 1 is empty. Rows from today
                     ' onward are always kept.
                     If Dgw_d.Rows(i).Cells(1).Value.ToString = "" Then                     '未知 结果删除
+                        ' The period's row in DBTB is deleted too, so S_mdbup removes it from knums.mdb.
+                        For Each r As DataRow In DBTB.Select("", "", DataViewRowState.CurrentRows)
+                            If r.Item(0).ToString = Dgw_d.Rows(i).Cells(0).Value.ToString Then r.Delete()
+                        Next
                         Dgw_d.Rows.Remove(Dgw_d.Rows(i))
                     End If
                 End If

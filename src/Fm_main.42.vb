@@ -95,11 +95,11 @@ Partial Public Class Fm_main
                 End If
 
             Next
-            ' With no count boxes ticked, a single hit drops the candidate. If CheckBox53 is
+            ' With no count boxes ticked, a single hit drops the candidate. If CheckBox705 is
             ' ticked, the candidate is kept and column 1 goes up by one instead.
             If mshwe = vbNullString Then  '不设过滤（所有情况）
                 If t_lt > 0 Then   '已过滤条件的just_show_no
-                    If CheckBox53.Checked = True Then D5x.Rows(i).Item(1) = D5x.Rows(i).Item(1) + 1 Else D5x.Rows.Remove(D5x.Rows(i))
+                    If CheckBox705.Checked = True Then D5x.Rows(i).Item(1) = D5x.Rows(i).Item(1) + 1 Else D5x.Rows.Remove(D5x.Rows(i))
                 End If
             Else
                 Dim blh As Integer = mshwe.Length
@@ -109,7 +109,7 @@ Partial Public Class Fm_main
                     If t_lt.ToString = Mid(mshwe, j, 1) Then t_dis = 1
                 Next
                 If t_dis = 0 Then
-                    If CheckBox53.Checked = True Then D5x.Rows(i).Item(1) = D5x.Rows(i).Item(1) + 1 Else D5x.Rows.Remove(D5x.Rows(i))
+                    If CheckBox705.Checked = True Then D5x.Rows(i).Item(1) = D5x.Rows(i).Item(1) + 1 Else D5x.Rows.Remove(D5x.Rows(i))
                 End If
             End If
         Next
@@ -447,13 +447,13 @@ Partial Public Class Fm_main
     End Sub
 
     Private Sub Button347_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button347.Click
-        S_files_import(5, Dgw_5x_q3b, Label359)
+        S_files_import(3, Dgw_5x_q3b, Label359)
     End Sub
     Private Sub Button345_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button345.Click
-        S_files_import(5, Dgw_5x_z3b, Label355)
+        S_files_import(3, Dgw_5x_z3b, Label355)
     End Sub
     Private Sub Button343_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button343.Click
-        S_files_import(5, Dgw_5x_h3b, Label352)
+        S_files_import(3, Dgw_5x_h3b, Label352)
     End Sub
 
     Private Sub Button348_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button348.Click

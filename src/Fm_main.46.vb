@@ -300,8 +300,8 @@ Partial Public Class Fm_main
 
         s = Space(9) & "开奖" & strn & vbCrLf & vbCrLf
         s = s & Space(2) & "期号" & Space(5) & "开奖结果" & Space(3) & strn & vbCrLf
-        For i = 1 To F_weiyilou(star).count
-            strk = strk & F_weiyilou(star)(i) & vbCrLf
+        For i = 1 To F_weiyilou_3x("123", 0).count
+            strk = strk & F_weiyilou_3x("123", 0)(i) & vbCrLf
         Next
         s = s & strk
         Help.ShowPopup(Me, s, New Point())

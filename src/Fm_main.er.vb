@@ -234,8 +234,8 @@ Partial Public Class Fm_main
         cbo(1) = CheckBox575
         cbo(2) = CheckBox576
         cbo(3) = CheckBox577
-        cbo(4) = CheckBox578
-        cbo(5) = CheckBox579
+        cbo(4) = CheckBox579
+        cbo(5) = CheckBox578
         cbo(6) = CheckBox598
         cbo(7) = CheckBox581
         cbo(8) = CheckBox582

@@ -295,11 +295,12 @@ Partial Public Class Fm_main
             ' Period codes of these data codes start with yyMMdd, and fixed-width digit strings
             ' compare in date order. A plain string comparison therefore finds the older days.
             If X < Q Then
-                DBTB.Rows.Remove(DBTB.Rows(i))
+                DBTB.Rows(i).Delete()
             End If
         Next
-        S_view()
+        ' Delete only marks the rows, so the save runs before S_view reads the table.
         Fm_start.S_mdbup()
+        S_view()
     End Sub
 #End Region
 

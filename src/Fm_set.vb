@@ -173,9 +173,10 @@ Public Class Fm_set
 
         Dim i As Integer, nums As Integer = 0, t As Collection = New Collection
         For i = 0 To F_set_cmb.length - 1
-            ' A blank box is written as "0", so the file always has 32 lines in index order.
+            ' A blank box is written as an empty line, so the file always has 32 lines in index
+            ' order and the blank item is chosen again on import.
             If F_set_cmb(i).text = Nothing Then
-                t.Add("0") : nums += 1
+                t.Add("") : nums += 1
             Else
                 t.Add(F_set_cmb(i).text)
             End If

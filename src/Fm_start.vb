@@ -186,8 +186,8 @@ Public Class Fm_start
         Dim stream As System.IO.Stream = Nothing
         Dim sr As System.IO.StreamReader = Nothing
         Try
-            ' Any network or read error is ignored. s2 then stays empty and no version check
-            ' happens.
+            ' Any network or read error, or a version that is not a number, is ignored and no
+            ' version check happens.
             httpReq = System.Net.HttpWebRequest.Create(u)
             HttpResp = httpReq.GetResponse()
 
@@ -210,9 +210,6 @@ Public Class Fm_start
             End While
             sr.Close()
             HttpResp.Close()
-        Catch ex As Exception
-
-        End Try
 
         ' Mid is 1-based and IndexOf is 0-based, so +2 starts just after the first "v". For
         ' example, "X v9.10" gives "9.10".
@@ -226,6 +223,9 @@ Public Class Fm_start
                 MsgBox("大亨提醒:" & vbCrLf & vbCrLf & "新版[v" & s2 & "]已发布,请及时更新!" & vbCrLf & vbCrLf & "    注册用户请从注册邮箱收取邮件;" & vbCrLf & "    试用版可从官网直接下载。", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "新版可用...")
             End If
         End If
+        Catch ex As Exception
+
+        End Try
     End Sub
 
     ''' <summary>

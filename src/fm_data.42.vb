@@ -551,4 +551,280 @@ Partial Public Class Fm_data
         End If
     End Sub
 
+    ''' <summary>
+    ''' The five-star twin of S_3X_RC: columns 2 to 13 mark the twelve 5-star rules in S_YC_5X
+    ''' order as × or √, column 14 holds the miss total, and summary rows follow the draws.
+    ''' </summary>
+    Private Sub S_5X_RC()
+        Dim i, j, nn, kk As Integer, ks, js, rs, qhh, rq, gs, hz, mr, hw As Integer, c1, c2, c4 As String
+        Dim sortikind As System.ComponentModel.ListSortDirection, b1(), bj(), b2(), b3(), b4(), b5() As Integer
+        kk = 0 : rs = 0 : js = 0 : ks = 0 : qhh = 0 : gs = 0 : hz = 0 : rq = 0 : mr = 0 : hw = 0
+
+        '设置
+        For i = Dgw_d.RowCount - 1 To 0 Step -1
+            If Dgw_d.Rows(i).Cells(1).Value.ToString <> Nothing Then
+                If i + 1 <= Dgw_d.RowCount - 1 Then
+                    qhh = i + 1
+                    Exit For
+                End If
+            End If
+        Next
+
+        '清空
+        Dgw_v.RowCount = 0
+        Dgw_v.ColumnCount = 0
+        ' Three-digit tables have no five-star draws, as in the other five-star views.
+        If klot = 0 Or klot = 3 Then Exit Sub
+
+        '添加控件
+        Dim column(14) As DataGridViewTextBoxColumn
+        For i = 0 To column.Length - 1
+            column(i) = New DataGridViewTextBoxColumn()
+            Dgw_v.Columns.Add(column(i))
+        Next
+        Dgw_v.Columns(0).Width = 65
+        Dgw_v.Columns(1).Width = 65
+        Dgw_v.Columns(Dgw_v.ColumnCount - 1).Width = 100
+        Dgw_v.Columns(0).DefaultCellStyle.BackColor = Color.PaleTurquoise
+        Dgw_v.Columns(1).DefaultCellStyle.BackColor = Color.Bisque
+        Dgw_v.Columns(1).DefaultCellStyle.ForeColor = Color.Red
+        Dgw_v.Columns(0).DividerWidth = 1
+        Dgw_v.Columns(0).HeaderText = "期号"
+        Dgw_v.Columns(1).HeaderText = "开奖结果"
+        Dgw_v.Columns(Dgw_v.ColumnCount - 1).HeaderText = "总错项"
+
+        ' Index k of zj, szj, bj and b2 to b5 is column k + 2, in the order of S_YC_5X.
+        Dim Str() As String = {"杀首尾奇偶", "杀首尾质合", "杀首尾大小", "杀首尾012", "通位杀", "通位胆", "杀和尾", "杀跨度", "杀中3合", "杀中3跨", "杀首尾组合", "杀垃圾注"}
+        For i = 2 To Dgw_v.ColumnCount - 2
+            Dgw_v.Columns(i).HeaderText = Str(i - 2)
+            Dgw_v.Columns(i).DefaultCellStyle.ForeColor = Color.Red
+        Next
+        Dgw_v.Columns(Dgw_v.ColumnCount - 1).DefaultCellStyle.ForeColor = Color.Blue
+        Dgw_v.Columns(Dgw_v.ColumnCount - 1).DefaultCellStyle.BackColor = Color.LightBlue
+
+        ' c4 keeps this fixed digit string for rows 0 to 2, as in S_5xJH_N1234.
+        c1 = "" : c2 = "" : c4 = "23484697889659743254675268421597528423458791563879113267497465"
+
+        For i = 0 To Dgw_v.ColumnCount - 1
+            Dgw_v.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
+        Next
+        sortikind = System.ComponentModel.ListSortDirection.Ascending
+        Dgw_v.Sort(Dgw_v.Columns(0), sortikind)
+
+        '计算待统计总期数
+        For i = 0 To Dgw_d.RowCount - 1
+            If Dgw_d.Rows(i).Cells(1).Value.ToString <> Nothing Then
+                js = js + 1
+            End If
+        Next
+        If (Cmb_d_q.Text = Nothing Or Cmb_d_q.Text = "-----") Then
+            kk = 50
+        ElseIf Cmb_d_q.Text = "全部" Then
+            kk = js
+        Else
+            kk = Val(Cmb_d_q.Text)
+        End If
+
+        '调节进度条
+        Bar.Value = 0 : Bar.Visible = True
+        Bar.Maximum = Int(Dgw_d.RowCount / 100) + 1
+
+        ReDim b1(12), bj(11), b4(11), b5(11), b2(11), b3(11)
+
+        '循环计算数据
+        For i = 0 To qhh
+            ks = ks + 1
+            If Dgw_d.Rows(i).Cells(1).Value.ToString <> Nothing Then rs = rs + 1
+            c1 = "" : c2 = ""
+            gs = 0
+            If rs > js - kk Then
+                ' The input joins rows i-2, i-3 and i-1, in that order, as the other 5-star views.
+                If i > 2 Then c4 = Dgw_d.Rows(i - 2).Cells(1).Value.ToString & Dgw_d.Rows(i - 3).Cells(1).Value.ToString & Dgw_d.Rows(i - 1).Cells(1).Value.ToString
+                Dim zj(11), szj(11), qh(3) As String
+                Dim hk(3) As Integer
+
+                c1 = Dgw_d.Rows(i).Cells(0).Value.ToString
+                c2 = Dgw_d.Rows(i).Cells(1).Value.ToString
+
+                For nn = 0 To 3
+                    zj(nn) = F_5XT(c4, nn)
+                Next
+                zj(4) = F_5xKill(c4)
+                zj(5) = F_5xDan(c4, zj(4))
+                For nn = 6 To 9
+                    zj(nn) = F_5xhekua(c4, CStr(nn - 6))
+                Next
+                zj(10) = F_5xZuhe(c4, zj(4))
+                zj(11) = F_5xLaji(c4, zj(4))
+
+                '杀首尾: 首位与末位的奇偶、质合、大小、012
+                For nn = 1 To 5 Step 4
+                    hz = Val(Mid(c2, nn, 1))
+                    qh(0) = qh(0) & (hz Mod 2).ToString
+                    qh(1) = qh(1) & F_zh_int(hz).ToString
+                    If hz > 4 Then qh(2) = qh(2) & "1" Else qh(2) = qh(2) & "0"
+                    qh(3) = qh(3) & (hz Mod 3).ToString
+                Next
+                For nn = 0 To 3
+                    If zj(nn) = qh(nn) Then szj(nn) = "×" Else szj(nn) = "√"
+                Next
+
+                '通位杀
+                mr = 0
+                For nn = 1 To c2.Length
+                    For j = 1 To zj(4).Length
+                        If Mid(c2, nn, 1) = Mid(zj(4), j, 1) Then mr = 1 : Exit For
+                    Next
+                Next
+                If mr > 0 Then szj(4) = "×" Else szj(4) = "√"
+
+                '通位胆
+                mr = 0
+                For nn = 1 To c2.Length
+                    For j = 1 To zj(5).Length
+                        If Mid(c2, nn, 1) = Mid(zj(5), j, 1) Then mr = 1 : Exit For
+                    Next
+                Next
+                If mr = 0 Then szj(5) = "×" Else szj(5) = "√"
+
+                '杀和尾、杀跨度、杀中3合、杀中3跨
+                For nn = 1 To c2.Length
+                    hk(0) = hk(0) + Val(Mid(c2, nn, 1))
+                Next
+                hk(0) = hk(0) Mod 10
+                hk(1) = F_Kuadu(c2, 2)
+                For nn = 2 To 4
+                    hk(2) = hk(2) + Val(Mid(c2, nn, 1))
+                Next
+                hk(2) = hk(2) Mod 10
+                hk(3) = F_Kuadu(Mid(c2, 2, 3), 2)
+                For hz = 0 To 3
+                    mr = 0
+                    For nn = 1 To zj(hz + 6).Length
+                        If hk(hz).ToString = Mid(zj(hz + 6), nn, 1) Then mr = 1 : Exit For
+                    Next
+                    If mr > 0 Then szj(hz + 6) = "×" Else szj(hz + 6) = "√"
+                Next
+
+                '杀首尾组合: 首末两码的两种顺序
+                mr = 0
+                Dim sx As String = Mid(c2, 1, 1) & Mid(c2, 5, 1) & " " & Mid(c2, 5, 1) & Mid(c2, 1, 1)
+                For nn = 1 To zj(10).Length Step 3
+                    For j = 1 To sx.Length Step 3
+                        If Mid(zj(10), nn, 2) = Mid(sx, j, 2) Then mr = 1 : Exit For
+                    Next
+                Next
+                If mr > 0 Then szj(10) = "×" Else szj(10) = "√"
+
+                '杀垃圾注: 五位各落在各自的五码组中才算错
+                mr = 0
+                For nn = 0 To 4
+                    For j = 1 To 5
+                        If Mid(c2, nn + 1, 1) = Mid(zj(11), nn * 6 + j, 1) Then mr = mr + 1 : Exit For
+                    Next
+                Next
+                If mr = 5 Then szj(11) = "×" Else szj(11) = "√"
+
+                '添加和显示值
+                Dgw_v.Rows.Add(c1, c2)
+                For nn = 0 To zj.Length - 1
+                    If szj(nn) = "×" Then
+                        gs = gs + 1
+                        If b2(nn) >= b3(nn) Then b3(nn) = b2(nn)
+                        b2(nn) = 0 : b4(nn) = b4(nn) + 1
+                    Else
+                        If b4(nn) >= b5(nn) Then b5(nn) = b4(nn)
+                        b4(nn) = 0 : b2(nn) = b2(nn) + 1
+                    End If
+                Next
+
+                If Dgw_d.Rows(i).Cells(1).Value.ToString <> Nothing Then
+                    rq = rq + 1
+                    For nn = 2 To Dgw_v.ColumnCount - 2
+                        Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(nn).Value = szj(nn - 2)
+                    Next
+                    Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(Dgw_v.ColumnCount - 1).Value = gs
+                    b1(gs) = b1(gs) + 1
+                Else
+                    For nn = 2 To Dgw_v.ColumnCount - 2
+                        Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(nn).Value = "?"
+                    Next
+                End If
+            End If
+
+            If ks Mod 100 = 0 Then
+                hw = hw + 1 : Bar.Value = hw
+            End If
+        Next
+        Bar.Value = 0 : Bar.Visible = False
+
+        '填色
+        For i = 0 To Dgw_v.RowCount - 1
+            If Dgw_v.Rows(i).Cells(Dgw_v.ColumnCount - 1).Value = "0" Then
+                Dgw_v.Rows(i).Cells(Dgw_v.ColumnCount - 1).Style.ForeColor = Color.Red
+            End If
+        Next
+        For nn = 0 To Dgw_v.ColumnCount - 1
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(nn).Style.BackColor = Color.PaleGreen
+        Next
+        For i = 0 To Dgw_v.RowCount - 2
+            For nn = 2 To Dgw_v.ColumnCount - 2
+                If Dgw_v.Rows(i).Cells(nn).Value = "×" Then
+                    Dgw_v.Rows(i).Cells(nn).Style.ForeColor = Color.Black
+                    Dgw_v.Rows(i).Cells(nn).Style.BackColor = Color.LightGray
+                Else
+                    bj(nn - 2) = bj(nn - 2) + 1
+                End If
+            Next
+        Next
+
+        '添加其他信息
+        Dgw_v.Rows.Add()
+        For kk = 2 To Dgw_v.ColumnCount - 2
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(kk).Value = Str(kk - 2)
+        Next
+        Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(Dgw_v.ColumnCount - 1).Value = "错项/次数/比率"
+        For kk = 0 To Dgw_v.ColumnCount - 1
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(kk).Style.ForeColor = Color.Black
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(kk).Style.BackColor = Color.Gainsboro
+        Next
+        Dgw_v.Rows.Add("统计期数")
+        For kk = 2 To Dgw_v.ColumnCount - 2
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(kk).Value = rq
+        Next
+        Dgw_v.Rows.Add("本页统计", "正确期数")
+        For kk = 2 To Dgw_v.ColumnCount - 2
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(kk).Value = bj(kk - 2)
+        Next
+        Dgw_v.Rows.Add("", "当前胜率")
+        For kk = 2 To Dgw_v.ColumnCount - 2
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(kk).Value = Format((bj(kk - 2) / rq * 100), "0").PadLeft(2) & "%"
+        Next
+        Dgw_v.Rows.Add()
+        Dgw_v.Rows.Add("", "最大连错")
+        For kk = 2 To Dgw_v.ColumnCount - 2
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(kk).Value = b5(kk - 2).ToString.PadLeft(3)
+        Next
+        Dgw_v.Rows.Add("", "最大连对")
+        For kk = 2 To Dgw_v.ColumnCount - 2
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(kk).Value = b3(kk - 2).ToString.PadLeft(3)
+        Next
+
+        '加错项: 最后六行显示错0至5项的期数
+        kk = 0
+        For i = Dgw_v.RowCount - 6 To Dgw_v.RowCount - 1
+            kk = kk + 1
+            Dgw_v.Rows(i).Cells(Dgw_v.ColumnCount - 1).Value = "【" & kk - 1 & "】" & b1(kk - 1).ToString.PadLeft(4) & Space(2) & Format((b1(kk - 1) / rq * 100), "0").PadLeft(2) & "%"
+        Next
+        For i = Dgw_v.RowCount - 1 To Dgw_v.RowCount - 6 Step -1
+            For nn = 0 To Dgw_v.ColumnCount - 1
+                Dgw_v.Rows(i).Cells(nn).Style.BackColor = Color.Khaki
+            Next
+        Next
+
+        If Dgw_v.ColumnCount > 0 Then
+            Dgw_v.CurrentCell = Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(0)
+        End If
+    End Sub
+
 End Class

@@ -5,7 +5,7 @@ Imports System.Runtime.ExceptionServices
 ''' Runs test code on one UI thread, where the program's default form instances live, and starts the
 ''' program there once: the splash's fill of knums.mdb, the lottery list, then the main window.
 ''' </summary>
-Public Module Harness
+Friend Module Harness
     Private uiForm As Form
     Private ReadOnly ready As New ManualResetEvent(False)
     Private started As Boolean
@@ -23,6 +23,16 @@ Public Module Harness
                 t.IsBackground = True
                 t.Start()
                 ready.WaitOne()
+                ' Ends the UI thread before the test domain unloads, so the runner can print its summary.
+                AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                                     uiForm.Invoke(New MethodInvoker(Sub()
+                                                                                                         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                                                                                             f.Dispose()
+                                                                                                         Next
+                                                                                                         Application.ExitThread()
+                                                                                                     End Sub))
+                                                                     t.Join(5000)
+                                                                 End Sub
             End If
         End SyncLock
         Dim err As Exception = Nothing

@@ -37,6 +37,7 @@ Public Class StartTests
         Harness.Ui(Sub()
                        Harness.Main()
                        Dim st = Harness.Forms.Fm_start
+                       st.S_mdbup()
                        GetType(Fm_start).GetMethod("SetFill", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(st, Nothing)
                        Dim rows = st.KnumsDataSet.kcq.Select("s0 = '990101001'")
                        Assert.Equal("12345", rows.Single()("s1"))

@@ -1,0 +1,218 @@
+Imports System.Reflection
+
+''' <summary>
+''' The analysis window Fm_data, opened from the main window's toolbar over forty known draws of the
+''' edition's lottery (时时乐, three digits): trend, statistics and prediction nodes of its tree.
+''' </summary>
+Public Class DataWindowTests
+    Private Shared ReadOnly Draws As String() = Enumerable.Range(0, 40).Select(Function(k) ((k * 7919 + 123) Mod 1000).ToString("000")).ToArray()
+
+    Private Shared Function Period(ByVal k As Integer) As String
+        Return "000101" & (k + 1).ToString("00")
+    End Function
+
+    ''' <summary>Draws since the last draw (up to n) that meets hit, or n + 1 if none did; 0 is a hit.</summary>
+    Private Shared Function Gap(ByVal n As Integer, ByVal hit As Func(Of String, Boolean)) As Integer
+        For p As Integer = n To 0 Step -1
+            If hit(Draws(p)) Then Return n - p
+        Next
+        Return n + 1
+    End Function
+
+    Private Shared Function Table() As DataTable
+        Return Harness.Forms.Fm_start.F_dbTb()(KFUN.F_reDataCode(Harness.Main().Cmb_lot.Text))
+    End Function
+
+    ''' <summary>Adds the draws, opens the window from the toolbar and refreshes it as an update does.</summary>
+    Private Shared Function Open() As Fm_data
+        Dim m = Harness.Main()
+        Dim t = Table()
+        For k As Integer = 0 To Draws.Length - 1
+            t.Rows.Add(Period(k), Draws(k))
+        Next
+        m.cTools_datas.PerformClick()
+        Dim d = Harness.Forms.Fm_data
+        d.S_DataSource()
+        Return d
+    End Function
+
+    Private Shared Sub Remove()
+        For Each r As DataRow In Table().Select("s0 LIKE '000101%'")
+            r.Delete()
+        Next
+        Harness.Forms.Fm_start.S_mdbup()
+        Harness.Forms.Fm_data.S_DataSource()
+    End Sub
+
+    Private Shared Function Find(ByVal nodes As TreeNodeCollection, ByVal text As String) As TreeNode
+        For Each n As TreeNode In nodes
+            If n.Text = text Then Return n
+            Dim c = Find(n.Nodes, text)
+            If c IsNot Nothing Then Return c
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Selects the tree node as a click would.</summary>
+    Private Shared Sub Choose(ByVal d As Fm_data, ByVal text As String)
+        Dim n = Find(d.TVW.Nodes, text)
+        If d.TVW.SelectedNode Is n Then d.TVW.SelectedNode = n.Parent
+        d.TVW.SelectedNode = n
+        Assert.Equal("当前显示:" & text, d.lb_wning.Text)
+    End Sub
+
+    Private Shared Function Cell(ByVal d As Fm_data, ByVal r As Integer, ByVal c As Integer) As String
+        Return Convert.ToString(d.Dgw_v.Rows(r).Cells(c).Value)
+    End Function
+
+    Private Shared Function Shown(ByVal g As Integer) As String
+        Return If(g = 0, "●", g.ToString())
+    End Function
+
+    <Fact>
+    Public Sub OpeningTheWindowListsTheLotteryAndItsDrawsByPeriod()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           Assert.True(d.Visible)
+                           Assert.Equal("时时乐", d.Cmb_data_lot.Text)
+                           Assert.Equal({"走势", "统计", "预测"}, d.TVW.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray())
+                           Assert.Null(Find(d.TVW.Nodes, "五星走势")) 'a three-digit table
+                           Dim shown = d.Dgw_d.Rows.Cast(Of DataGridViewRow)().Where(Function(r) r.Cells(1).Value.ToString() <> "").ToArray()
+                           Assert.Equal(Enumerable.Range(0, 40).Select(AddressOf Period).ToArray(), shown.Select(Function(r) r.Cells(0).Value.ToString()).ToArray())
+                           Assert.Equal(Draws, shown.Select(Function(r) r.Cells(1).Value.ToString()).ToArray())
+                       Finally
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DataSourceOfAWindowNeverShownReadsTheSharedTable()
+        Harness.Ui(Sub()
+                       Try
+                           Open().Close()
+                           Dim d = Harness.Forms.Fm_data 'a new instance, as after Fm_main closes it
+                           Assert.False(d.Visible)
+                           d.S_DataSource()
+                           Assert.Equal(Table().Rows.Count, d.Dgw_d.RowCount)
+                           Assert.Equal(Draws(39), d.Dgw_d.Rows.Cast(Of DataGridViewRow)().Single(Function(r) r.Cells(0).Value.ToString() = Period(39)).Cells(1).Value)
+                       Finally
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PositionOmissionViewShowsEachDigitsGapAndFollowsThePeriodCount()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           d.Cmb_d_q.Text = "-----"
+                           Choose(d, "三星位遗")
+                           Assert.Equal(Period(39), Cell(d, 39, 0))
+                           For pos As Integer = 0 To 2
+                               For digit As Integer = 0 To 9
+                                   Dim p = pos, g = digit.ToString()
+                                   Assert.Equal(Shown(Gap(39, Function(s) s.Substring(p, 1) = g)), Cell(d, 39, 2 + pos * 10 + digit))
+                                   Assert.Equal(Shown(Gap(20, Function(s) s.Substring(p, 1) = g)), Cell(d, 20, 2 + pos * 10 + digit))
+                               Next
+                           Next
+                           d.Cmb_d_q.Text = "10" 'the last ten draws only
+                           Assert.Equal(Period(30), Cell(d, 0, 0))
+                           Assert.Equal(Period(39), Cell(d, 9, 0))
+                           Assert.Equal(Shown(Gap(39, Function(s) s.Substring(2, 1) = "7")), Cell(d, 9, 29))
+                       Finally
+                           Harness.Forms.Fm_data.Cmb_d_q.Text = "-----"
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TwoStarSumViewShowsEachSumsGap()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           Choose(d, "二星和")
+                           Dim sum = Function(s As String) Val(s.Substring(1, 1)) + Val(s.Substring(2, 1)) '十/个位
+                           Assert.Equal(Draws(39).Substring(1), Cell(d, 39, 1))
+                           For v As Integer = 0 To 18
+                               Dim w = v
+                               Assert.Equal(Shown(Gap(39, Function(s) sum(s) = w)), Cell(d, 39, 2 + v))
+                           Next
+                       Finally
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClickingTheSimulationRowOfATrendTogglesAMark()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           Choose(d, "二星和")
+                           Dim r = d.Dgw_v.RowCount - 4
+                           Assert.Equal("开奖期", Cell(d, r, 0))
+                           Dim click = Sub()
+                                           d.Dgw_v.Rows(r).Cells(5).Selected = True
+                                           GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d.Dgw_v, {New DataGridViewCellEventArgs(5, r)})
+                                       End Sub
+                           click()
+                           Assert.Equal("●", Cell(d, r, 5))
+                           click()
+                           Assert.Equal("", Cell(d, r, 5))
+                       Finally
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ThreeStarSumStatisticsCountsEachSumAndItsCurrentGap()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           Choose(d, "3星和")
+                           Dim sum = Function(s As String) s.Sum(Function(ch) Val(ch))
+                           For v As Integer = 0 To 27
+                               Dim w = v
+                               Assert.Equal(v.ToString(), Cell(d, v, 0))
+                               Assert.Equal(Draws.Count(Function(s) sum(s) = w).ToString(), Cell(d, v, 1))
+                               Assert.Equal(Gap(39, Function(s) sum(s) = w).ToString(), Cell(d, v, 6))
+                           Next
+                           Assert.Equal("最近:40期", Cell(d, d.Dgw_v.RowCount - 1, 1))
+                       Finally
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ThreeStarOneKeyBackTestCountsTheCandidatesOfMainsOneKeyRule()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           Choose(d, "3星一键中奖")
+                           ' Fm_main's 一键中奖 for draw 39: all 000-999 but the 30 draws before it, the
+                           ' hundreds digit its 定位杀 names, and any whose polymerize value is not 1.
+                           Dim y = Draws(38) & Draws(36) & Draws(37)
+                           Dim kill As String = d.F_JH_DWKill(y, 1, "百位")
+                           Dim recent = Enumerable.Range(9, 30).Select(Function(k) Draws(k)).ToList()
+                           Dim poly = Function(s As String)
+                                          Dim a = Val(s(0)), b = Val(s(1)), c = Val(s(2))
+                                          Dim v = Math.Abs(a - 5) + Math.Abs(b - 5) + Math.Abs(c - 5) + Math.Abs(a - c) + Math.Abs(b - 5)
+                                          Return v >= 10 And v <= 19
+                                      End Function
+                           Dim keep = Enumerable.Range(0, 1000).Select(Function(k) k.ToString("000")).Where(Function(s) Not recent.Contains(s) And s.Substring(0, 1) <> kill And poly(s)).ToList()
+                           Assert.Equal(Period(39), Cell(d, 39, 0))
+                           Assert.Equal(keep.Count.ToString(), Cell(d, 39, 2))
+                           Assert.Equal(If(keep.Contains(Draws(39)), "√", "×"), Cell(d, 39, 3))
+                           Assert.Equal("?", Cell(d, 40, 3)) 'the period still to come
+                       Finally
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+End Class

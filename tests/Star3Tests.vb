@@ -1,0 +1,192 @@
+Imports System.Reflection
+
+''' <summary>
+''' The 3-star tab (Tab_ft3x) of the real main window: bets from balls, a filter run with a digit
+''' group, a pattern group and the 重群 rule grid (remove and count branches, total range), bet
+''' files, the 3-star filter plan and a history popup text.
+''' </summary>
+Public Class Star3Tests
+    Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+
+    Private Shared Function Call0(ByVal m As Fm_main, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return GetType(Fm_main).GetMethod(name, Flags).Invoke(m, If(args.Length = 0, Nothing, args))
+    End Function
+
+    Private Shared Function Bets(ByVal m As Fm_main) As String()
+        Return m.D3xzi.Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString()).OrderBy(Function(s) s).ToArray()
+    End Function
+
+    ''' <summary>Picks, for each position 百 十 个, the balls whose digit is in pos(k), then Btn_3xtouzu.</summary>
+    Private Shared Sub MakeBets(ByVal m As Fm_main, ByVal ParamArray pos() As String)
+        Dim balls = CType(Call0(m, "F_3xball"), Button())
+        For i As Integer = 0 To 29
+            balls(i).BackColor = System.Drawing.Color.WhiteSmoke
+            If pos(i \ 10).Contains(CStr(i Mod 10)) Then Click(balls(i))
+        Next
+        Click(m.Btn_3xtouzu)
+    End Sub
+
+    ''' <summary>Selects every tab page above c, so that c can be clicked.</summary>
+    Private Shared Sub Reach(ByVal c As Control)
+        Dim p As Control = c
+        While p IsNot Nothing
+            If TypeOf p Is TabPage AndAlso TypeOf p.Parent Is TabControl Then CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
+            p = p.Parent
+        End While
+    End Sub
+
+    Private Shared Sub Click(ByVal b As Button)
+        Reach(b)
+        b.PerformClick()
+    End Sub
+
+    ''' <summary>Unticks the conditions these tests set, as the user would.</summary>
+    Private Shared Sub NoConditions(ByVal m As Fm_main)
+        For Each c As CheckBox In CType(Call0(m, "F_alldan"), CheckBox()).Concat(CType(Call0(m, "F_xt_jr"), CheckBox()))
+            c.Checked = False
+        Next
+        Click(m.Button207) '重群 grid and boxes
+    End Sub
+
+    ''' <summary>Answers the next showing of a file dialog with path, from a timer in its modal loop.</summary>
+    Private Shared Sub Answer(ByVal dlg As FileDialog, ByVal path As String)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f = CType(GetType(CommonDialog).GetField("form", Flags).GetValue(dlg), Form)
+                               If f Is Nothing OrElse Not f.Visible Then Exit Sub
+                               t.Stop()
+                               CType(GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(dlg), ComboBox).Text = path
+                               CType(GetType(FileDialog).GetField("openSaveButton", Flags).GetValue(dlg), Button).PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
+    <Fact>
+    Public Sub PickedBallsBecomeEveryHundredsTensUnitsBet()
+        Harness.Ui(Sub()
+                       Dim m = Harness.Main()
+                       MakeBets(m, "12", "3", "45")
+                       Assert.Equal({"134", "135", "234", "235"}, Bets(m))
+                       Assert.Equal("4", m.Lb_num_3xzi.Text)
+                       Assert.Equal(4, m.Dgw_3xzi.RowCount)
+                       Click(m.Btn_b1) '再点一次: 1 is no longer picked
+                       Assert.Equal(System.Drawing.Color.WhiteSmoke, m.Btn_b1.BackColor)
+                       Click(m.Btn_3xtouzu)
+                       Assert.Equal({"234", "235"}, Bets(m))
+                       MakeBets(m, "0123456789", "0123456789", "0123456789")
+                       Assert.Equal(1000, m.D3xzi.Rows.Count)
+                       Assert.Equal(15, m.Dgw_3xzi.RowCount) 'unregistered
+                       Assert.Equal("220", m.Lb_num_3xzu.Text)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FilterKeepsBetsByGroupsRuleGridAndTotalRange()
+        Harness.Ui(Sub()
+                       Dim m = Harness.Main()
+                       NoConditions(m)
+                       Dim all As String = "0123456789"
+                       Dim dan As String = m.Chk_dan1_3.Text
+                       Dim pat As String = m.TP_cg_jr_qj.Text
+                       Dim rd As String = m.chk_cnum0.Text, rn As Integer = Val(m.Chk_go_1.Text) '重群 counts distinct digits
+                       Dim jo = Function(b As String) String.Concat(b.Select(Function(c) If(Val(c) Mod 2 = 1, "奇", "偶")))
+                       Dim misses = Function(b As String) If(b.Contains(dan), 0, 1) + If(jo(b) = pat, 1, 0) + If(If(b.Contains(rd), 1, 0) = rn, 1, 0)
+                       m.Chk_dan1_3.Checked = True
+                       m.TP_cg_jr_qj.Checked = True
+                       m.chk_cnum0.Checked = True
+                       m.Chk_go_1.Checked = True
+                       m.Rad_num_del.Checked = True
+                       Click(m.Btn_num_add)
+                       Assert.Equal(1, m.Dgw_nums.RowCount)
+                       MakeBets(m, all, all, all)
+                       Dim grid = Bets(m)
+                       Click(m.Btn_filter)
+                       Assert.Equal(grid.Where(Function(b) misses(b) = 0).ToArray(), Bets(m))
+                       Assert.False(m.Cmb_3x_rcA.Enabled)
+                       ' Count boxes: the rows stay and count their misses; 1 to 1 keeps one miss.
+                       m.CheckBox173.Checked = True
+                       Assert.True(m.Cmb_3x_rcA.Enabled)
+                       m.Chk_rc_jr.Checked = True
+                       m.CheckBox599.Checked = True
+                       m.Cmb_3x_rcA.Text = "1"
+                       m.Cmb_3x_rcB.Text = "1"
+                       MakeBets(m, all, all, all)
+                       Click(m.Btn_filter)
+                       Assert.Equal(grid.Where(Function(b) misses(b) = 1).ToArray(), Bets(m))
+                       Assert.All(m.D3xzi.Rows.Cast(Of DataRow)(), Sub(r) Assert.Equal(0, CInt(r(1))))
+                       NoConditions(m)
+                       Assert.False(m.Cmb_3x_rcA.Enabled)
+                       Assert.Equal("", m.Cmb_3x_rcA.Text)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BetFileSavesAndReopens()
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "star3bets" & Guid.NewGuid().ToString("N") & ".txt")
+        Try
+            Harness.Ui(Sub()
+                           Dim m = Harness.Main()
+                           MakeBets(m, "12", "3", "45")
+                           Answer(m.SaveF1, path)
+                           m.cTool_3xzi_svs.PerformClick()
+                           Assert.Equal({"134", "135", "234", "235"}, IO.File.ReadAllLines(path).OrderBy(Function(s) s).ToArray())
+                           MakeBets(m, "9", "9", "9")
+                           Answer(m.Openf1, path)
+                           m.cTool_3xzi_op.PerformClick()
+                           Assert.Equal({"134", "135", "234", "235"}, Bets(m))
+                           Assert.Equal("4", m.Lb_num_3xzi.Text)
+                       End Sub)
+        Finally
+            IO.File.Delete(path)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FilterPlanSavesAndReopens()
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "star3plan" & Guid.NewGuid().ToString("N") & ".knumo")
+        Try
+            Harness.Ui(Sub()
+                           Dim m = Harness.Main()
+                           NoConditions(m)
+                           m.Chk_dan1_3.Checked = True
+                           m.TP_cg_jr_qj.Checked = True
+                           m.Chk_rc_jr.Checked = True
+                           m.Cmb_3x_rcA.Text = "0"
+                           m.Cmb_3x_rcB.Text = "1"
+                           Answer(m.SaveF1, path)
+                           m.cToolS_ftplan_sv3x.PerformClick()
+                           Assert.True(IO.File.Exists(path))
+                           NoConditions(m)
+                           Assert.False(m.Chk_rc_jr.Checked)
+                           Answer(m.Openf1, path)
+                           m.cToolS_ftplan_op3x.PerformClick()
+                           Assert.True(m.Chk_dan1_3.Checked)
+                           Assert.True(m.TP_cg_jr_qj.Checked)
+                           Assert.True(m.Chk_rc_jr.Checked)
+                           Assert.Equal("0", m.Cmb_3x_rcA.Text)
+                           Assert.Equal("1", m.Cmb_3x_rcB.Text)
+                           NoConditions(m)
+                       End Sub)
+        Finally
+            IO.File.Delete(path)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PopupMarksEachDigitAgainstTheDrawBefore()
+        Harness.Ui(Sub()
+                       Dim m = Harness.Main()
+                       Dim st As Integer = CType(Call0(m, "F_bgstart"), Integer())(0)
+                       Dim rows = Enumerable.Range(0, m.Dgw_d.RowCount).Where(Function(i) m.Dgw_d.Rows(i).Cells(1).Value.ToString <> "").ToArray()
+                       Dim i1 As Integer = rows.Last()
+                       Dim cur As String = Mid(m.Dgw_d.Rows(i1).Cells(1).Value.ToString, st, 3)
+                       Dim prev As String = Mid(m.Dgw_d.Rows(i1 - 1).Cells(1).Value.ToString, st, 3)
+                       If prev = "" Then prev = "000"
+                       Dim mark = Function(c As Char) If(prev.Contains(c), "c", If(prev.Any(Function(p) Math.Abs(Val(p) - Val(c)) = 1), "l", "g"))
+                       Dim lines = CType(Call0(m, "F_wn_lgc"), Collection)
+                       Assert.InRange(lines.Count, 1, 25)
+                       Assert.Equal(m.Dgw_d.Rows(i1).Cells(0).Value & Space(6) & cur & Space(8) & String.Concat(cur.Select(mark)), lines(lines.Count))
+                       Click(m.Button284) 'shows the popup without blocking
+                   End Sub)
+    End Sub
+End Class
