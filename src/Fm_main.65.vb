@@ -287,16 +287,16 @@ Partial Public Class Fm_main
     End Sub
 
     ''' <summary>
-    ''' Toggles one whole position of the position-match balls by its caption (全 / 清), then
+    ''' Toggles one whole position of the position-match balls by its caption (全选 / 全清), then
     ''' refreshes the hit-count boxes.
     ''' </summary>
     Private Sub S_5x_duangw_selall(ByVal btn As Button, ByVal w As Integer)
-        If btn.Text = "全" Then
+        If btn.Text = "全选" Then
             KFun.S_ComSet_Btn(F_5x_duangwma, 1, w * 10, w * 10 + 9)
-            btn.Text = "清"
-        ElseIf btn.Text = "清" Then
+            btn.Text = "全清"
+        ElseIf btn.Text = "全清" Then
             KFun.S_ComSet_Btn(F_5x_duangwma, 0, w * 10, w * 10 + 9)
-            btn.Text = "全"
+            btn.Text = "全选"
         End If
         S_sel_5x_duangw()
     End Sub

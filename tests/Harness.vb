@@ -61,6 +61,14 @@ Friend Module Harness
             st.S_lotcmb(st.Softn)
             Forms.Fm_main.Visible = True
             Application.DoEvents()
+            ' The program's background update finds no network here and, after three tries, says so in
+            ' a message box that would stop every test behind it: that one box is closed.
+            Dim closer As New Timer With {.Interval = 500, .Enabled = True}
+            AddHandler closer.Tick, Sub()
+                                        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                            If f.Text = "请检查网络..." Then f.Close()
+                                        Next
+                                    End Sub
         End If
         Return Forms.Fm_main
     End Function

@@ -46,7 +46,7 @@ Public Class HistoryTests
         Dim asm = Reflection.Assembly.LoadFrom(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "webstub.exe"))
         Dim stub As Object = Activator.CreateInstance(asm.GetType("webstub.WebStub"), draws, version, New String() {})
         stub.Start(0)
-        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & stub.Port)
+        WebRequest.DefaultWebProxy = New WebProxy(CStr("http://127.0.0.1:" & stub.Port))
         Return stub
     End Function
 
@@ -79,7 +79,7 @@ Public Class HistoryTests
                        Dim p = Format(Now.AddDays(-1), "yyMMdd") & "05"
                        Row(p)(1) = "246"
                        m.S_view()
-                       m.Cmb_q.Text = p
+                       Assert.Empty(Dismissing(Sub() m.Cmb_q.Text = p))
                        Assert.Equal("246", m.Tbx_DataWar.Text)
                    End Sub)
     End Sub

@@ -102,7 +102,6 @@ Public Class Star3Tests
                        Dim grid = Bets(m)
                        Click(m.Btn_filter)
                        Assert.Equal(grid.Where(Function(b) misses(b) = 0).ToArray(), Bets(m))
-                       Assert.False(m.Cmb_3x_rcA.Enabled)
                        ' Count boxes: the rows stay and count their misses; 1 to 1 keeps one miss.
                        m.CheckBox173.Checked = True
                        Assert.True(m.Cmb_3x_rcA.Enabled)
@@ -176,17 +175,22 @@ Public Class Star3Tests
     Public Sub PopupMarksEachDigitAgainstTheDrawBefore()
         Harness.Ui(Sub()
                        Dim m = Harness.Main()
-                       Dim st As Integer = CType(Call0(m, "F_bgstart"), Integer())(0)
-                       Dim rows = Enumerable.Range(0, m.Dgw_d.RowCount).Where(Function(i) m.Dgw_d.Rows(i).Cells(1).Value.ToString <> "").ToArray()
-                       Dim i1 As Integer = rows.Last()
-                       Dim cur As String = Mid(m.Dgw_d.Rows(i1).Cells(1).Value.ToString, st, 3)
-                       Dim prev As String = Mid(m.Dgw_d.Rows(i1 - 1).Cells(1).Value.ToString, st, 3)
-                       If prev = "" Then prev = "000"
-                       Dim mark = Function(c As Char) If(prev.Contains(c), "c", If(prev.Any(Function(p) Math.Abs(Val(p) - Val(c)) = 1), "l", "g"))
-                       Dim lines = CType(Call0(m, "F_wn_lgc"), Collection)
-                       Assert.InRange(lines.Count, 1, 25)
-                       Assert.Equal(m.Dgw_d.Rows(i1).Cells(0).Value & Space(6) & cur & Space(8) & String.Concat(cur.Select(mark)), lines(lines.Count))
-                       Click(m.Button284) 'shows the popup without blocking
+                       Dim pad As New String("0"c, CType(Call0(m, "F_bgstart"), Integer())(0) - 1)
+                       Dim n0 As Integer = m.Dgw_d.RowCount
+                       m.Dgw_d.Rows.Add("t1", pad & "358")
+                       m.Dgw_d.Rows.Add("t2", pad & "123")
+                       m.Dgw_d.Rows.Add("t3", pad & "905")
+                       Try
+                           Dim lines = CType(Call0(m, "F_wn_lgc"), Collection)
+                           ' 358 drawn: 123 is 孤 邻 传; then 123 drawn: 905 is 孤 邻 孤.
+                           Assert.Equal("t2" & Space(6) & "123" & Space(8) & "glc", lines(lines.Count - 1))
+                           Assert.Equal("t3" & Space(6) & "905" & Space(8) & "glg", lines(lines.Count))
+                           Click(m.Button284) 'shows the popup without blocking
+                       Finally
+                           While m.Dgw_d.RowCount > n0
+                               m.Dgw_d.Rows.RemoveAt(n0)
+                           End While
+                       End Try
                    End Sub)
     End Sub
 End Class

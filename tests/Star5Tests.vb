@@ -160,11 +160,11 @@ Public Class Star5Tests
                        Dim m = Open5x()
                        Try
                            Reach(m.Cmb_weixt)
-                           m.Cmb_weixt.SelectedItem = "奇偶"
+                           m.Cmb_weixt.Text = "奇偶"
                            Dim kinds = CType(Call0(m, "F_5x_xt_kind"), ComboBox())
-                           kinds(1).SelectedItem = "奇"
+                           kinds(1).Text = "奇"
                            For i As Integer = 2 To 5
-                               kinds(i).SelectedItem = "*"
+                               kinds(i).Text = "*"
                            Next
                            m.Chk_xt_c1.Checked = True
                            m.RadioButton49.Checked = True 'K: a bet not matching one position is removed
@@ -205,6 +205,26 @@ Public Class Star5Tests
                            Assert.Contains("12890", Bets(m))
                        Finally
                            Click(m.Button201)
+                           Restore()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OmissionCountBoxKeepsHitBetsWithinTheTotalRange()
+        Harness.Ui(Sub()
+                       Dim m = Open5x()
+                       Try
+                           MakeBets(m, "12", "3", "4", "5", "6")
+                           m.Dgw_yl.Rows.Add(1, "H", "1", "0", "99", "D") 'every bet's 万 omission lies in 0-99
+                           m.CheckBox705.Enabled = True
+                           m.CheckBox705.Checked = True
+                           m.ComboBox5.Text = "1" : m.ComboBox4.Text = "1"
+                           Assert.Empty(Dismissing(Sub() Click(m.Button167)))
+                           Assert.Equal({"13456", "23456"}, Bets(m))
+                       Finally
+                           m.Dgw_yl.RowCount = 0
+                           m.CheckBox705.Checked = False : m.CheckBox705.Enabled = False
                            Restore()
                        End Try
                    End Sub)

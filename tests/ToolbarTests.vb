@@ -108,16 +108,21 @@ Public Class ToolbarTests
     Public Sub AboutShowsNameVersionLogoAndUnregistered()
         Harness.Ui(Sub()
                        Dim m = Harness.Main()
+                       Dim st = Harness.Forms.Fm_start
+                       Dim title = m.Text
+                       ' The title S_upSoft gives (S_upSoft also asks the web for updates, so it isn't run here).
+                       m.Text = st.SoftName & Space(1) & "v" & st.Softversion
                        Dim f = Harness.Forms.Fm_about
                        f.Show()
                        Try
-                           Assert.StartsWith("v", f.lb_vesion.Text)
-                           Assert.Equal(m.Text, f.Lb_softname.Text & f.lb_vesion.Text)
+                           Assert.Equal(st.SoftName & " ", f.Lb_softname.Text)
+                           Assert.Equal("v" & st.Softversion, f.lb_vesion.Text)
                            Assert.Equal("授权状态:未注册.", f.L_reg.Text)
                            Assert.NotNull(f.Pbox_about.BackgroundImage)
                            Assert.All(CType(KFUN.F_softIco(), System.Drawing.Icon()), Sub(i) Assert.NotNull(i))
                        Finally
                            f.Close()
+                           m.Text = title
                        End Try
                    End Sub)
     End Sub
