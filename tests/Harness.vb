@@ -63,7 +63,7 @@ Friend Module Harness
             Application.DoEvents()
             ' The program's background update finds no network here and, after three tries, says so in
             ' a message box that would stop every test behind it: that one box is closed.
-            Dim closer As New Timer With {.Interval = 500, .Enabled = True}
+            Dim closer As New System.Windows.Forms.Timer With {.Interval = 500, .Enabled = True}
             AddHandler closer.Tick, Sub()
                                         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
                                             If f.Text = "请检查网络..." Then f.Close()
