@@ -58,9 +58,11 @@ Friend Module Harness
             started = True
             Dim st As Fm_start = Forms.Fm_start
             GetType(Fm_start).GetMethod("SetFill", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(st, Nothing)
-            st.S_lotcmb(st.Softn)
-            Forms.Fm_main.Visible = True
-            Application.DoEvents()
+            ' The splash's timer lists the lotteries and shows the main window, then stops.
+            Do While st.TimerA.Enabled
+                Application.DoEvents()
+                Thread.Sleep(10)
+            Loop
             ' The program's background update finds no network here and, after three tries, says so in
             ' a message box that would stop every test behind it: that one box is closed.
             Dim closer As New System.Windows.Forms.Timer With {.Interval = 500, .Enabled = True}

@@ -41,6 +41,14 @@ Public Class HistoryTests
         Return seen
     End Function
 
+    ''' <summary>
+    ''' Harness.Ui with message boxes closed: choosing a period warns when the three periods before it
+    ''' have no result (S_YC_all), which these tests don't arrange.
+    ''' </summary>
+    Private Shared Sub Ui(ByVal work As Action)
+        Harness.Ui(Sub() Dismissing(work))
+    End Sub
+
     ''' <summary>The web stand-in (webstub.exe, beside the tests) on a free port, set as the proxy.</summary>
     Private Shared Function StartStub(ByVal draws As String, ByVal version As String) As Object
         Dim asm = Reflection.Assembly.LoadFrom(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "webstub.exe"))
@@ -52,7 +60,7 @@ Public Class HistoryTests
 
     <Fact>
     Public Sub ChoosingTheLotterySwitchesTableAndGrid()
-        Harness.Ui(Sub()
+        Ui(Sub()
                        Dim m = Harness.Main()
                        Try
                            ' No name gives code 0 (福彩3D): its table with this year's seven-digit periods.
@@ -74,12 +82,12 @@ Public Class HistoryTests
 
     <Fact>
     Public Sub ChoosingAPeriodLoadsItsResult()
-        Harness.Ui(Sub()
+        Ui(Sub()
                        Dim m = Harness.Main()
                        Dim p = Format(Now.AddDays(-1), "yyMMdd") & "05"
                        Row(p)(1) = "246"
                        m.S_view()
-                       Assert.Empty(Dismissing(Sub() m.Cmb_q.Text = p))
+                       m.Cmb_q.Text = p
                        Assert.Equal("246", m.Tbx_DataWar.Text)
                    End Sub)
     End Sub
@@ -89,18 +97,16 @@ Public Class HistoryTests
         Harness.Ui(Sub()
                        Dim m = Harness.Main()
                        Dim p = Today & "07"
-                       m.Cmb_q.Text = p
+                       Dismissing(Sub() m.Cmb_q.Text = p)
                        m.Tbx_DataWar.Text = "813"
-                       Assert.Empty(Dismissing(Sub() m.Btn_dataadd.PerformClick()))
+                       Dismissing(Sub() m.Btn_dataadd.PerformClick())
                        Assert.Equal("813", Row(p)(1))
                        Assert.Contains(m.Dgw_d.Rows.Cast(Of DataGridViewRow)(), Function(r) r.Cells(0).Value = p AndAlso r.Cells(1).Value = "813")
                        For Each bad In {"8a3|开奖数据只能是数字字符！", "8134|开奖数据的长度只能是3位！", "|请输入有效的开奖数据！"}
-                           m.Cmb_q.Text = p
+                           Dismissing(Sub() m.Cmb_q.Text = p)
                            m.Tbx_DataWar.Text = bad.Split("|"c)(0)
                            Dim boxes = Dismissing(Sub() m.Btn_dataadd.PerformClick())
-                           Assert.Single(boxes)
-                           Assert.StartsWith("谨慎操作...|", boxes(0))
-                           Assert.EndsWith(bad.Split("|"c)(1), boxes(0))
+                           Assert.Equal("谨慎操作...|提醒:" & vbCrLf & vbCrLf & bad.Split("|"c)(1), boxes.Single())
                            Assert.Equal("813", Row(p)(1))
                        Next
                    End Sub)
@@ -110,7 +116,7 @@ Public Class HistoryTests
     Public Sub DeletingOldPeriodsRemovesThemFromTheDatabase()
         Dim old = Format(Now.AddDays(-3), "yyMMdd") & "01"
         Dim kept = Format(Now.AddDays(-1), "yyMMdd") & "02"
-        Harness.Ui(Sub()
+        Ui(Sub()
                        Dim m = Harness.Main()
                        Harness.Forms.Fm_start.KnumsDataSet.calrofen.Rows.Add(old, "111")
                        Harness.Forms.Fm_start.S_mdbup()
@@ -125,18 +131,18 @@ Public Class HistoryTests
     Public Sub PruneBeforeTheAnalysisWindowRemovesEmptyPastPeriodsFromTheDatabase()
         Dim empty = Format(Now.AddDays(-4), "yyMMdd") & "03"
         Dim full = Format(Now.AddDays(-4), "yyMMdd") & "04"
-        Harness.Ui(Sub()
+        Ui(Sub()
                        Dim m = Harness.Main()
                        Harness.Forms.Fm_start.KnumsDataSet.calrofen.Rows.Add(empty)
                        Harness.Forms.Fm_start.KnumsDataSet.calrofen.Rows.Add(full, "222")
                        Harness.Forms.Fm_start.S_mdbup()
                        m.S_view()
-                       Dismissing(Sub() m.cTools_datas.PerformClick())
+                       m.cTools_datas.PerformClick()
                        Harness.Forms.Fm_data.Hide()
                    End Sub)
         Assert.Null(Saved(empty))
         Assert.Equal("222", Saved(full)(1))
-        Harness.Ui(Sub()
+        Ui(Sub()
                        Row(full).Delete()
                        Harness.Forms.Fm_start.S_mdbup()
                    End Sub)
@@ -150,7 +156,7 @@ Public Class HistoryTests
         Dim stub = StartStub(draws, Nothing)
         Dim m As Fm_main = Nothing, interval As Integer, label As String = ""
         Try
-            Harness.Ui(Sub()
+            Ui(Sub()
                            m = Harness.Main()
                            interval = m.Timer1.Interval
                            m.Timer1.Interval = 10
@@ -159,16 +165,16 @@ Public Class HistoryTests
             Dim until = Now.AddSeconds(60)
             Do While Not label.Contains("最新开奖") AndAlso Now < until
                 Threading.Thread.Sleep(200)
-                Harness.Ui(Sub() label = m.lb_m_wning.Text)
+                Ui(Sub() label = m.lb_m_wning.Text)
             Loop
             Assert.Equal("时时_最新开奖:" & Today & "12 456", label)
-            Harness.Ui(Sub()
+            Ui(Sub()
                            Assert.Equal("123", Row(Today & "11")(1))
                            Assert.Equal("456", Row(Today & "12")(1))
                            Assert.Contains(m.Dgw_d.Rows.Cast(Of DataGridViewRow)(), Function(r) r.Cells(0).Value = Today & "12" AndAlso r.Cells(1).Value = "456")
                        End Sub)
         Finally
-            Harness.Ui(Sub()
+            Ui(Sub()
                            m.Timer1.Stop()
                            m.Timer2.Stop()
                            m.Timer1.Interval = interval
