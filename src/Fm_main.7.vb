@@ -442,7 +442,7 @@ Partial Public Class Fm_main
         ' The suggested name embeds the period text from Cmb_q between "五星第" and "期_过滤方案".
         SaveF1.FileName = s_filename
         SaveF1.Filter = "大亨文档 (*.knumo)|*.knumo"
-        SaveF1.DefaultExt = "knums"
+        SaveF1.DefaultExt = "knumo"
         SaveF1.Title = "保存数字彩过滤方案..."
         Dim result As DialogResult = SaveF1.ShowDialog()   ' 显示Save对话框
         ' After Cancel, FileName still holds the preset name, so this test passes. The Cancel

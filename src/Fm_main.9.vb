@@ -163,7 +163,7 @@ Partial Public Class Fm_main
             ' clears it.
             SaveF1.FileName = Mode_File
             SaveF1.Filter = "大亨文档 (*.knumo)|*.knumo"
-            SaveF1.DefaultExt = "knums"
+            SaveF1.DefaultExt = "knumo"
             SaveF1.Title = "保存二星过滤方案..."
             Dim result1 As DialogResult = SaveF1.ShowDialog()   ' 显示保存文件对话框
             If SaveF1.FileName <> "" Then

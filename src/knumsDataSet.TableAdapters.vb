@@ -1,6 +1,5 @@
 ' Table adapters of knumsDataSet. knums.mdb is read through Mono.Data.Sqlite (SQLite) in place of the
 ' Jet provider, which can't be had here; the connection string is My.Settings.knumsConnectionString.
-Imports Mono.Data.Sqlite
 
 Namespace knumsDataSetTableAdapters
 
@@ -8,15 +7,15 @@ Namespace knumsDataSetTableAdapters
     Partial Public MustInherit Class knumsTableAdapter
         Inherits Global.System.ComponentModel.Component
 
-        Private _adapter As SqliteDataAdapter
+        Private _adapter As Global.Mono.Data.Sqlite.SqliteDataAdapter
         Private _clearBeforeFill As Boolean
 
         Protected Sub New(ByVal tableName As String)
             MyBase.New()
             Me.ClearBeforeFill = True
-            Me._adapter = New SqliteDataAdapter("SELECT s0, s1 FROM " & tableName & " ORDER BY s0", New SqliteConnection(Global.renvetia.My.MySettings.Default.knumsConnectionString))
+            Me._adapter = New Global.Mono.Data.Sqlite.SqliteDataAdapter("SELECT s0, s1 FROM " & tableName & " ORDER BY s0", New Global.Mono.Data.Sqlite.SqliteConnection(Global.renvetia.My.MySettings.Default.knumsConnectionString))
             Me._adapter.TableMappings.Add("Table", tableName)
-            Dim builder As New SqliteCommandBuilder(Me._adapter)
+            Dim builder As New Global.Mono.Data.Sqlite.SqliteCommandBuilder(Me._adapter)
             Me._adapter.InsertCommand = builder.GetInsertCommand()
             Me._adapter.UpdateCommand = builder.GetUpdateCommand()
             Me._adapter.DeleteCommand = builder.GetDeleteCommand()

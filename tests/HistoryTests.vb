@@ -102,7 +102,7 @@ Public Class HistoryTests
                        Dismissing(Sub() m.Btn_dataadd.PerformClick())
                        Assert.Equal("813", Row(p)(1))
                        Assert.Contains(m.Dgw_d.Rows.Cast(Of DataGridViewRow)(), Function(r) r.Cells(0).Value = p AndAlso r.Cells(1).Value = "813")
-                       For Each bad In {"8a3|开奖数据只能是数字字符！", "8134|开奖数据的长度只能是3位！", "|请输入有效的开奖数据！"}
+                       For Each bad In {"8a3|开奖数据只能是数字字符！", "8134|时时乐开奖数据的长度只能是3位！", "|请输入有效的开奖数据！"}
                            Dismissing(Sub() m.Cmb_q.Text = p)
                            m.Tbx_DataWar.Text = bad.Split("|"c)(0)
                            Dim boxes = Dismissing(Sub() m.Btn_dataadd.PerformClick())
@@ -118,7 +118,10 @@ Public Class HistoryTests
         Dim kept = Format(Now.AddDays(-1), "yyMMdd") & "02"
         Ui(Sub()
                        Dim m = Harness.Main()
-                       Harness.Forms.Fm_start.KnumsDataSet.calrofen.Rows.Add(old, "111")
+                       Dim t = Harness.Forms.Fm_start.KnumsDataSet.calrofen
+                       t.Rows.Add(old, "111")
+                       ' The prune before the analysis window drops yesterday's empty periods: keep one.
+                       If Not t.Rows.Cast(Of DataRow)().Any(Function(r) r(0).ToString() = kept) Then t.Rows.Add(kept)
                        Harness.Forms.Fm_start.S_mdbup()
                        m.R_Tool_svyday.PerformClick()
                        Assert.DoesNotContain(m.Cmb_q.Items.Cast(Of Object)(), Function(o) o.ToString() = old)
@@ -154,21 +157,22 @@ Public Class HistoryTests
         IO.File.WriteAllLines(draws, {Today & "11 123", Today & "12 456"})
         Dim proxy = WebRequest.DefaultWebProxy
         Dim stub = StartStub(draws, Nothing)
-        Dim m As Fm_main = Nothing, interval As Integer, label As String = ""
+        Dim m As Fm_main = Nothing, interval As Integer
         Try
+            ' The fetch and the polling run on the UI thread's timers, so the wait pumps messages there
+            ' (S_view's warning of incomplete periods is closed on the way).
             Ui(Sub()
                            m = Harness.Main()
+                           m.Timer1.Stop()
                            interval = m.Timer1.Interval
                            m.Timer1.Interval = 10
                            m.ToolStripMenuItem1.PerformClick()
-                       End Sub)
-            Dim until = Now.AddSeconds(60)
-            Do While Not label.Contains("最新开奖") AndAlso Now < until
-                Threading.Thread.Sleep(200)
-                Ui(Sub() label = m.lb_m_wning.Text)
-            Loop
-            Assert.Equal("时时_最新开奖:" & Today & "12 456", label)
-            Ui(Sub()
+                           Dim until = Now.AddSeconds(60)
+                           Do While Not m.lb_m_wning.Text.Contains("最新开奖") AndAlso Now < until
+                               Application.DoEvents()
+                               Threading.Thread.Sleep(20)
+                           Loop
+                           Assert.Equal("时时_最新开奖:" & Today & "12 456", m.lb_m_wning.Text)
                            Assert.Equal("123", Row(Today & "11")(1))
                            Assert.Equal("456", Row(Today & "12")(1))
                            Assert.Contains(m.Dgw_d.Rows.Cast(Of DataGridViewRow)(), Function(r) r.Cells(0).Value = Today & "12" AndAlso r.Cells(1).Value = "456")
