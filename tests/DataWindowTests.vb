@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The analysis window Fm_data, opened from the main window's toolbar over forty known draws of the
 ''' edition's lottery (时时乐, three digits): trend, statistics and prediction nodes of its tree.
@@ -23,10 +21,19 @@ Public Class DataWindowTests
         Return Harness.Forms.Fm_start.F_dbTb()(KFUN.F_reDataCode(Harness.Main().Cmb_lot.Text))
     End Function
 
-    ''' <summary>Adds the draws, opens the window from the toolbar and refreshes it as an update does.</summary>
+    Private Shared ReadOnly Aside As New Dictionary(Of DataRow, Object)
+
+    ''' <summary>
+    ''' Sets other tests' results aside, adds the draws, opens the window from the toolbar and refreshes it
+    ''' as an update does.
+    ''' </summary>
     Private Shared Function Open() As Fm_data
         Dim m = Harness.Main()
         Dim t = Table()
+        For Each r As DataRow In t.Select("s1 <> ''")
+            Aside(r) = r("s1")
+            r("s1") = DBNull.Value
+        Next
         For k As Integer = 0 To Draws.Length - 1
             t.Rows.Add(Period(k), Draws(k))
         Next
@@ -40,6 +47,10 @@ Public Class DataWindowTests
         For Each r As DataRow In Table().Select("s0 LIKE '000101%'")
             r.Delete()
         Next
+        For Each r In Aside.Keys
+            r("s1") = Aside(r)
+        Next
+        Aside.Clear()
         Harness.Forms.Fm_start.S_mdbup()
         Harness.Forms.Fm_data.S_DataSource()
     End Sub

@@ -1,5 +1,3 @@
-Imports System.Net
-
 ''' <summary>
 ''' Draw history on the main window: choosing the lottery and the period, entering a result, deleting
 ''' old periods, and the update from the result sites and the vendor's version page through the web
@@ -17,28 +15,6 @@ Public Class HistoryTests
         Dim t As New knumsDataSet.calrofenDataTable
         Call New knumsDataSetTableAdapters.calrofenTableAdapter().Fill(t)
         Return t.Rows.Cast(Of DataRow)().SingleOrDefault(Function(r) r(0).ToString() = period)
-    End Function
-
-    ''' <summary>Runs work, closing any message box it opens; returns "caption|text" of each box.</summary>
-    Private Shared Function Dismissing(ByVal work As Action) As List(Of String)
-        Dim seen As New List(Of String)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Modal AndAlso f.GetType().Name = "MessageBoxForm" Then
-                                       seen.Add(f.Text & "|" & f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
-                                       f.Close()
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            work()
-        Finally
-            t.Dispose()
-        End Try
-        Return seen
     End Function
 
     ''' <summary>

@@ -119,19 +119,6 @@ Public Class Star2Tests
                    End Sub)
     End Sub
 
-    ''' <summary>Answers the next showing of a file dialog with path, from a timer in its modal loop.</summary>
-    Private Shared Sub Answer(ByVal dlg As FileDialog, ByVal path As String)
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim f = CType(GetType(CommonDialog).GetField("form", Flags).GetValue(dlg), Form)
-                               If f Is Nothing OrElse Not f.Visible Then Exit Sub
-                               t.Stop()
-                               CType(GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(dlg), ComboBox).Text = path
-                               CType(GetType(FileDialog).GetField("openSaveButton", Flags).GetValue(dlg), Button).PerformClick()
-                           End Sub
-        t.Start()
-    End Sub
-
     <Fact>
     Public Sub FilterPlanSavesAndReopens()
         Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "star2plan" & Guid.NewGuid().ToString("N") & ".knumo")
@@ -145,12 +132,12 @@ Public Class Star2Tests
                            m.CheckBox605.Enabled = True
                            m.Cmb_2xtotalrcA.Text = "1"
                            m.Cmb_2xtotalrcB.Text = "2"
-                           Answer(m.SaveF1, path)
+                           Harness.Answer(m.SaveF1, path)
                            m.cToolS_ftplan_sv2x.PerformClick()
                            Assert.True(IO.File.Exists(path))
                            NoConditions(m)
                            Assert.False(m.CheckBox280.Checked)
-                           Answer(m.Openf1, path)
+                           Harness.Answer(m.Openf1, path)
                            m.cToolS_ftplan_op2x.PerformClick()
                            Assert.True(m.CheckBox187.Checked)
                            Assert.True(m.CheckBox280.Checked)

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The 3-star tab (Tab_ft3x) of the real main window: bets from balls, a filter run with a digit
 ''' group, a pattern group and the 重群 rule grid (remove and count branches, total range), bet
@@ -46,19 +44,6 @@ Public Class Star3Tests
             c.Checked = False
         Next
         Click(m.Button207) '重群 grid and boxes
-    End Sub
-
-    ''' <summary>Answers the next showing of a file dialog with path, from a timer in its modal loop.</summary>
-    Private Shared Sub Answer(ByVal dlg As FileDialog, ByVal path As String)
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim f = CType(GetType(CommonDialog).GetField("form", Flags).GetValue(dlg), Form)
-                               If f Is Nothing OrElse Not f.Visible Then Exit Sub
-                               t.Stop()
-                               CType(GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(dlg), ComboBox).Text = path
-                               CType(GetType(FileDialog).GetField("openSaveButton", Flags).GetValue(dlg), Button).PerformClick()
-                           End Sub
-        t.Start()
     End Sub
 
     <Fact>
@@ -126,11 +111,11 @@ Public Class Star3Tests
             Harness.Ui(Sub()
                            Dim m = Harness.Main()
                            MakeBets(m, "12", "3", "45")
-                           Answer(m.SaveF1, path)
+                           Harness.Answer(m.SaveF1, path)
                            m.cTool_3xzi_svs.PerformClick()
                            Assert.Equal({"134", "135", "234", "235"}, IO.File.ReadAllLines(path).OrderBy(Function(s) s).ToArray())
                            MakeBets(m, "9", "9", "9")
-                           Answer(m.Openf1, path)
+                           Harness.Answer(m.Openf1, path)
                            m.cTool_3xzi_op.PerformClick()
                            Assert.Equal({"134", "135", "234", "235"}, Bets(m))
                            Assert.Equal("4", m.Lb_num_3xzi.Text)
@@ -152,12 +137,12 @@ Public Class Star3Tests
                            m.Chk_rc_jr.Checked = True
                            m.Cmb_3x_rcA.Text = "0"
                            m.Cmb_3x_rcB.Text = "1"
-                           Answer(m.SaveF1, path)
+                           Harness.Answer(m.SaveF1, path)
                            m.cToolS_ftplan_sv3x.PerformClick()
                            Assert.True(IO.File.Exists(path))
                            NoConditions(m)
                            Assert.False(m.Chk_rc_jr.Checked)
-                           Answer(m.Openf1, path)
+                           Harness.Answer(m.Openf1, path)
                            m.cToolS_ftplan_op3x.PerformClick()
                            Assert.True(m.Chk_dan1_3.Checked)
                            Assert.True(m.TP_cg_jr_qj.Checked)

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The 5-star tab (Tab_ft5x) of the real main window, reached as another edition's user would:
 ''' a 5-digit lottery from the full list of Fm_start.S_lotcmb(0), with the 5-star page enabled
@@ -37,24 +35,6 @@ Public Class Star5Tests
         Reach(b)
         b.PerformClick()
     End Sub
-
-    ''' <summary>Runs work, closing any message box it opens; returns the boxes' titles.</summary>
-    Private Shared Function Dismissing(ByVal work As Action) As List(Of String)
-        Dim seen As New List(Of String)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Modal AndAlso f.GetType().Name = "MessageBoxForm" Then seen.Add(f.Text) : f.Close() : Exit For
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            work()
-        Finally
-            t.Dispose()
-        End Try
-        Return seen
-    End Function
 
     ''' <summary>Picks the balls whose digit is in pos(k) for position k (万 to 个), then Btn_touzhu.</summary>
     Private Shared Sub MakeBets(ByVal m As Fm_main, ByVal ParamArray pos() As String)
@@ -238,7 +218,7 @@ Public Class Star5Tests
                            MakeBets(m, "1", "23", "4", "5", "67")
                            Dim before = Bets(m)
                            Dim titles = Dismissing(Sub() m.cTool_5x_c3.PerformClick())
-                           Assert.Equal({"功能受限..."}, titles.ToArray()) 'unregistered: first 30 of each shown
+                           Assert.Equal({"功能受限..."}, titles.Select(Function(x) x.Split("|"c)(0)).ToArray()) 'unregistered: first 30 of each shown
                            Assert.Equal(14, m.Tab_5xfilter.SelectedIndex)
                            Assert.Equal("2", m.Label172.Text)
                            Assert.Equal("2", m.Label173.Text)

@@ -1,5 +1,3 @@
-Imports Mono.Data.Sqlite
-
 Public Class StartTests
     Private Shared Function Db() As SqliteConnection
         Dim c As New SqliteConnection(Global.renvetia.My.MySettings.Default.knumsConnectionString)

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The toolbar windows of the real program: settings (Fm_set) saved and imported through the main
 ''' window's file dialogs, prize check (Fm_award), about, registration and the calculator (Fm_xcal).
@@ -10,35 +8,8 @@ Public Class ToolbarTests
 
     ''' <summary>Runs act while a timer closes the first message box it raises; returns that box's caption.</summary>
     Private Shared Function BoxOf(ByVal act As Action) As String
-        Dim seen As String = Nothing
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.GetType().Name = "MessageBoxForm" Then t.Stop() : seen = f.Text : f.Close() : Exit For
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            act()
-        Finally
-            t.Dispose()
-        End Try
-        Return seen
+        Return Harness.Dismissing(act).Select(Function(x) x.Split("|"c)(0)).FirstOrDefault()
     End Function
-
-    ''' <summary>Answers the next ShowDialog of dlg (Mono's file dialog) with path, as a user typing it.</summary>
-    Private Shared Sub Answer(ByVal dlg As FileDialog, ByVal path As String)
-        Dim fld = Function(n As String) GetType(FileDialog).GetField(n, Flags).GetValue(dlg)
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim f As Form = fld("form")
-                               If f Is Nothing OrElse Not f.Visible Then Exit Sub
-                               t.Dispose()
-                               CType(fld("fileNameComboBox"), ComboBox).Text = path
-                               CType(fld("openSaveButton"), Button).PerformClick()
-                           End Sub
-        t.Start()
-    End Sub
 
     <Fact>
     Public Sub SettingsSavedClearedAndImportedComeBackTheSame()
@@ -52,7 +23,7 @@ Public Class ToolbarTests
                            s.Button3.PerformClick()
                            cmb(0).Text = "3" : cmb(14).Text = "个位" : cmb(31).Text = ""
                            Dim want = cmb.Select(Function(c) c.Text).ToArray()
-                           Answer(m.SaveF1, path)
+                           Harness.Answer(m.SaveF1, path)
                            s.Button2.PerformClick()
                            Assert.Equal(32, IO.File.ReadAllLines(path).Length)
                            s.Button4.PerformClick()
@@ -60,7 +31,7 @@ Public Class ToolbarTests
                            Assert.Equal(13, s.F_SetYN(2))
                            ' Defaults first, so a blank saved as something no item matches would keep "大小".
                            s.Button3.PerformClick()
-                           Answer(m.Openf1, path)
+                           Harness.Answer(m.Openf1, path)
                            s.Button1.PerformClick()
                            Assert.Equal(want, cmb.Select(Function(c) c.Text).ToArray())
                        Finally
