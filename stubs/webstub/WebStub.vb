@@ -7,11 +7,6 @@
 '   - the version page lists the version given on the command line;
 '   - the blacklist page lists only the codes given to it (it can only revoke, never unlock).
 ' Anything else gets 404. Nothing here is a fixed page.
-Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Text
-Imports System.Threading
 
 Public Class WebStub
     Private ReadOnly drawsFile As String
