@@ -114,4 +114,18 @@ Friend Module Harness
         If f.GetType().Name <> "MessageBoxForm" Then Return ""
         Return f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
     End Function
+
+    ''' <summary>Selects every tab page above c, so that c can be clicked (Mono clicks no hidden button).</summary>
+    Public Sub Reach(ByVal c As Control)
+        Dim p As Control = c
+        While p IsNot Nothing
+            If TypeOf p Is TabPage AndAlso TypeOf p.Parent Is TabControl Then CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
+            p = p.Parent
+        End While
+    End Sub
+
+    Public Sub Click(ByVal b As Button)
+        Reach(b)
+        b.PerformClick()
+    End Sub
 End Module

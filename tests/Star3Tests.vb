@@ -24,20 +24,6 @@ Public Class Star3Tests
         Click(m.Btn_3xtouzu)
     End Sub
 
-    ''' <summary>Selects every tab page above c, so that c can be clicked.</summary>
-    Private Shared Sub Reach(ByVal c As Control)
-        Dim p As Control = c
-        While p IsNot Nothing
-            If TypeOf p Is TabPage AndAlso TypeOf p.Parent Is TabControl Then CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
-            p = p.Parent
-        End While
-    End Sub
-
-    Private Shared Sub Click(ByVal b As Button)
-        Reach(b)
-        b.PerformClick()
-    End Sub
-
     ''' <summary>Unticks the conditions these tests set, as the user would.</summary>
     Private Shared Sub NoConditions(ByVal m As Fm_main)
         For Each c As CheckBox In CType(Call0(m, "F_alldan"), CheckBox()).Concat(CType(Call0(m, "F_xt_jr"), CheckBox()))

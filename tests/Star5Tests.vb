@@ -22,20 +22,6 @@ Public Class Star5Tests
         Harness.Forms.Fm_start.S_lotcmb(Harness.Forms.Fm_start.Softn)
     End Sub
 
-    ''' <summary>Selects every tab page above c, so that c can be clicked.</summary>
-    Private Shared Sub Reach(ByVal c As Control)
-        Dim p As Control = c
-        While p IsNot Nothing
-            If TypeOf p Is TabPage AndAlso TypeOf p.Parent Is TabControl Then CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
-            p = p.Parent
-        End While
-    End Sub
-
-    Private Shared Sub Click(ByVal b As Button)
-        Reach(b)
-        b.PerformClick()
-    End Sub
-
     ''' <summary>Picks the balls whose digit is in pos(k) for position k (万 to 个), then Btn_touzhu.</summary>
     Private Shared Sub MakeBets(ByVal m As Fm_main, ByVal ParamArray pos() As String)
         Dim balls = CType(Call0(m, "F_5xball"), Button())
