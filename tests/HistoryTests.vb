@@ -60,7 +60,7 @@ Public Class HistoryTests
     Public Sub ChoosingAPeriodLoadsItsResult()
         Ui(Sub()
                        Dim m = Harness.Main()
-                       Dim p = Format(Now.AddDays(-1), "yyMMdd") & "05"
+                       Dim p = Today & "05"
                        Row(p)(1) = "246"
                        m.S_view()
                        m.Cmb_q.Text = p
