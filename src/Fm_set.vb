@@ -8,9 +8,8 @@ Public Class Fm_set
     End Sub
 
     Private Sub Fm_set_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        ' Cancelling the close keeps this form alive so it can be shown again; it is only hidden
-        ' below.
-        e.Cancel = True
+        ' Shown with ShowDialog, closing only hides this form, so it keeps its settings and can be
+        ' shown again.
         Dim tmps As String = "", i As Integer
         ' The signature is every combo's text joined with no separator, in F_set_cmb order.
         For i = 0 To F_set_cmb.length - 1
@@ -23,7 +22,6 @@ Public Class Fm_set
             Fm_main.strset = tmps
         End If
 
-        Me.Hide()
         Fm_data.Close()
         ' The forecast reruns on every close, whether or not the settings changed.
         Fm_main.S_YC_all(1)

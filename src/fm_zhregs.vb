@@ -23,9 +23,9 @@ Public Class fm_zhregs
     End Sub
 
     Private Sub Btn_rg2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_rg2.Click
-        ' Hiding keeps this instance and anything typed in it. Load does not run again on the next
-        ' Show, so the boxes are not cleared.
-        Me.Hide()
+        ' Closing a dialog only hides it, which keeps this instance and anything typed in it. Load
+        ' does not run again on the next Show, so the boxes are not cleared.
+        Me.Close()
     End Sub
 
     ''*****以下为注册********************************************************

@@ -8,6 +8,7 @@ Namespace knumsDataSetTableAdapters
         Inherits Global.System.ComponentModel.Component
 
         Private _adapter As Global.Mono.Data.Sqlite.SqliteDataAdapter
+        Private _builder As Global.Mono.Data.Sqlite.SqliteCommandBuilder
         Private _clearBeforeFill As Boolean
 
         Protected Sub New(ByVal tableName As String)
@@ -15,10 +16,8 @@ Namespace knumsDataSetTableAdapters
             Me.ClearBeforeFill = True
             Me._adapter = New Global.Mono.Data.Sqlite.SqliteDataAdapter("SELECT s0, s1 FROM " & tableName & " ORDER BY s0", New Global.Mono.Data.Sqlite.SqliteConnection(Global.renvetia.My.MySettings.Default.knumsConnectionString))
             Me._adapter.TableMappings.Add("Table", tableName)
-            Dim builder As New Global.Mono.Data.Sqlite.SqliteCommandBuilder(Me._adapter)
-            Me._adapter.InsertCommand = builder.GetInsertCommand()
-            Me._adapter.UpdateCommand = builder.GetUpdateCommand()
-            Me._adapter.DeleteCommand = builder.GetDeleteCommand()
+            ' The commands read the table's schema, so they are built on the first Update, after Fm_start has checked that knums.mdb exists.
+            Me._builder = New Global.Mono.Data.Sqlite.SqliteCommandBuilder(Me._adapter)
         End Sub
 
         Public Property ClearBeforeFill() As Boolean
@@ -39,6 +38,11 @@ Namespace knumsDataSetTableAdapters
 
         Public Function Update(ByVal rows() As Global.System.Data.DataRow) As Integer
             If rows.Length = 0 Then Return 0
+            If Me._adapter.InsertCommand Is Nothing Then
+                Me._adapter.InsertCommand = Me._builder.GetInsertCommand()
+                Me._adapter.UpdateCommand = Me._builder.GetUpdateCommand()
+                Me._adapter.DeleteCommand = Me._builder.GetDeleteCommand()
+            End If
             Return Me._adapter.Update(rows)
         End Function
     End Class

@@ -64,4 +64,42 @@ Public Class StartTests
                        Harness.Forms.Fm_start.S_mdbup()
                    End Sub)
     End Sub
+
+    ''' <summary>Runs xdotool against the test display and returns what it prints.</summary>
+    Private Shared Function XDo(ByVal args As String) As String
+        Using p = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+            Dim out = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return out
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub StartWithoutTheDatabaseSaysSoAndCreatesNone()
+        ' The program as a user starts it, from a folder holding all but knums.mdb.
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "nomdb_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        For Each f In IO.Directory.GetFiles(IO.Path.GetDirectoryName(GetType(Fm_start).Assembly.Location))
+            If IO.Path.GetFileName(f) <> "knums.mdb" Then IO.File.Copy(f, IO.Path.Combine(dir, IO.Path.GetFileName(f)))
+        Next
+        Dim psi As New ProcessStartInfo("mono", "renvetia.exe") With {.WorkingDirectory = dir, .UseShellExecute = False}
+        psi.EnvironmentVariables("TMPDIR") = dir
+        Using p = Process.Start(psi)
+            Try
+                Dim box As String = ""
+                For i = 1 To 300
+                    box = XDo("search --name ""\.\.\.$""").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).FirstOrDefault(Function(w) XDo("getwindowname " & w).Trim() = "抱歉...")
+                    If box IsNot Nothing OrElse p.HasExited Then Exit For
+                    Thread.Sleep(100)
+                Next
+                Assert.NotNull(box)
+                XDo("key --window " & box & " Return")
+                Assert.True(p.WaitForExit(20000))
+                Assert.False(IO.File.Exists(IO.Path.Combine(dir, "knums.mdb")))
+            Finally
+                If Not p.HasExited Then p.Kill()
+                IO.Directory.Delete(dir, True)
+            End Try
+        End Using
+    End Sub
 End Class

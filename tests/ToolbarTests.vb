@@ -98,23 +98,65 @@ Public Class ToolbarTests
                    End Sub)
     End Sub
 
+    ''' <summary>Runs open, which shows dlg with ShowDialog as the toolbar does, and work on dlg from a timer once it shows.</summary>
+    Private Shared Sub WhileShown(ByVal dlg As Form, ByVal open As Action, ByVal work As Action)
+        Dim err As Exception = Nothing
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               If Not dlg.Visible Then Exit Sub
+                               t.Dispose()
+                               Try
+                                   work()
+                               Catch ex As Exception
+                                   err = ex
+                                   dlg.Close()
+                               End Try
+                           End Sub
+        t.Start()
+        open()
+        If err IsNot Nothing Then ExceptionDispatchInfo.Capture(err).Throw()
+    End Sub
+
+    <Fact>
+    Public Sub SettingsClosedFromTheToolbarKeepTheChangeAndGiveTheMainWindowBack()
+        Harness.Ui(Sub()
+                       Dim m = Harness.Main()
+                       Dim s = Harness.Forms.Fm_set
+                       Dim cmb As ComboBox() = s.F_set_cmb()
+                       Dim old = cmb(0).Text
+                       Try
+                           WhileShown(s, Sub() m.ToolS_set.PerformClick(), Sub()
+                                                                                cmb(0).Text = "3"
+                                                                                s.Close()
+                                                                            End Sub)
+                           Assert.True(m.Enabled)
+                           Assert.Equal(String.Concat(cmb.Select(Function(c) c.Text)), m.strset)
+                           WhileShown(s, Sub() m.ToolS_set.PerformClick(), Sub()
+                                                                                Assert.Equal("3", cmb(0).Text)
+                                                                                s.Close()
+                                                                            End Sub)
+                           Assert.True(m.Enabled)
+                       Finally
+                           cmb(0).Text = old
+                       End Try
+                   End Sub)
+    End Sub
+
     <Fact>
     Public Sub RegistrationRefusesASerialAndTrialGoesOn()
         Harness.Ui(Sub()
-                       Harness.Main()
+                       Dim m = Harness.Main()
                        Dim f = Harness.Forms.fm_zhregs
-                       f.Show()
-                       Try
-                           Dim code = f.T_rg1.Text
-                           f.T_rg2.Text = "ABCD" : f.T_rg3.Text = "1234" : f.T_rg4.Text = "EFGH" : f.T_rg5.Text = "5678"
-                           Assert.True(f.Btn_rg1.Enabled)
-                           Assert.Equal("抱歉...", BoxOf(Sub() f.Btn_rg1.PerformClick()))
-                           Assert.Equal(code, f.T_rg1.Text)
-                           f.Btn_rg2.PerformClick()
-                           Assert.False(f.Visible)
-                       Finally
-                           f.Hide()
-                       End Try
+                       WhileShown(f, Sub() m.Tools_key.PerformClick(), Sub()
+                                                                           Dim code = f.T_rg1.Text
+                                                                           f.T_rg2.Text = "ABCD" : f.T_rg3.Text = "1234" : f.T_rg4.Text = "EFGH" : f.T_rg5.Text = "5678"
+                                                                           Assert.True(f.Btn_rg1.Enabled)
+                                                                           Assert.Equal("抱歉...", BoxOf(Sub() f.Btn_rg1.PerformClick()))
+                                                                           Assert.Equal(code, f.T_rg1.Text)
+                                                                           f.Btn_rg2.PerformClick()
+                                                                       End Sub)
+                       Assert.False(f.Visible)
+                       Assert.True(m.Enabled)
                    End Sub)
     End Sub
 
