@@ -225,7 +225,7 @@ Partial Public Class Fm_data
                 Else
                     ee = ZiTzu.Rows.Count
                 End If
-                ff = ff + ZiTzu.Rows.Count
+                If Dgw_d.Rows(i).Cells(1).Value.ToString <> vbNullString Then ff = ff + ZiTzu.Rows.Count
 
 
                 Dgw_v.Rows.Add(aqihao, ajianhao, ZiTzu.Rows.Count)

@@ -282,7 +282,7 @@ Partial Public Class Fm_data
                 If Not ZiTzu.Rows.Count > c_zxmax Then
                     c_zxmax = ZiTzu.Rows.Count
                 End If
-                c_zs = c_zs + ZiTzu.Rows.Count
+                If Not Dgw_d.Rows(j).Cells(1).Value.ToString = Nothing Then c_zs = c_zs + ZiTzu.Rows.Count
                 Dgw_v.Rows.Add(q, stz, ZiTzu.Rows.Count)
                 Dim cf As Integer = 0
                 For j1 As Integer = 0 To ZiTzu.Rows.Count - 1

@@ -24,8 +24,8 @@ Partial Public Class Fm_main
 
 
     ''' <summary>
-    ''' Sorts the grid ascending on column 1, then rebuilds Dtb from the grid in that order. Every
-    ''' row gets rong = 0.
+    ''' Sorts Dtb ascending on its bets (zix), then rebuilds Dtb in that order. Every row gets
+    ''' rong = 0.
     ''' </summary>
     Public Sub S_Dtb_sort(ByVal Dtb As DataTable, ByVal Dgw As DataGridView)
         If Dgw.RowCount = 0 Then
@@ -34,9 +34,8 @@ Partial Public Class Fm_main
         End If
 
 
-        Dim direction As System.ComponentModel.ListSortDirection = System.ComponentModel.ListSortDirection.Ascending
-        ' The sort must run before the copy below, or Dtb takes the unsorted order.
-        Dgw.Sort(Dgw.Columns(1), direction)
+        ' The sorted copy must be taken before the Reset below, which drops every row.
+        Dim Dsrt As DataTable = New DataView(Dtb, "", "zix Asc", DataViewRowState.CurrentRows).ToTable()
 
         ' Reset drops all rows and columns, so the zix/rong schema has to be added again before
         ' any row goes in.
@@ -46,8 +45,8 @@ Partial Public Class Fm_main
 
         Dim r As Integer
 
-        For r = 0 To Dgw.RowCount - 1
-            Dtb.Rows.Add(Dgw.Rows(r).Cells(1).Value, 0)
+        For r = 0 To Dsrt.Rows.Count - 1
+            Dtb.Rows.Add(Dsrt.Rows(r).Item(0), 0)
         Next
 
     End Sub

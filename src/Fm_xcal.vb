@@ -13,6 +13,7 @@ Public Class Fm_xcal
         Try
             Tbx_xcal_rc.Text = Dcomps.Compute(Tbx_xcal.Text, "").ToString
         Catch ex As Exception
+            Tbx_xcal_rc.Text = ""
             S_MsgA("表达式有误,无法计算!" & vbCrLf & "请检查后重新输入。")
             Tbx_xcal.Select()
         End Try

@@ -226,4 +226,26 @@ Public Class DataWindowTests
                        End Try
                    End Sub)
     End Sub
+
+    <Fact>
+    Public Sub OneKeyBackTestsAverageTheDrawnPeriodsCounts()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           d.Cmb_d_q.Text = "10"
+                           For Each node In {"3星一键中奖", "2星一键中奖"}
+                               Choose(d, node)
+                               Dim s = Enumerable.Range(0, d.Dgw_v.RowCount).First(Function(r) Cell(d, r, 0) = "统计期数")
+                               ' The period still to come has no result and stays out of the average.
+                               Dim counts = Enumerable.Range(0, s).Where(Function(r) Cell(d, r, 1) <> "").Select(Function(r) CInt(Cell(d, r, 2))).ToArray()
+                               Assert.Equal(10, counts.Length)
+                               Assert.Equal("10", Cell(d, s, 1))
+                               Assert.Equal("平均注数:" & Int(counts.Sum() / 10), Cell(d, s, 2))
+                           Next
+                       Finally
+                           Harness.Forms.Fm_data.Cmb_d_q.Text = "-----"
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
 End Class

@@ -112,6 +112,30 @@ Public Class Star3Tests
     End Sub
 
     <Fact>
+    Public Sub SortKeepsEveryBetAndPutsThemInOrder()
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "star3sort" & Guid.NewGuid().ToString("N") & ".txt")
+        Dim file = Enumerable.Range(0, 100).Select(Function(k) ((k * 7919 + 123) Mod 1000).ToString("000")).ToArray()
+        Try
+            IO.File.WriteAllLines(path, file)
+            Harness.Ui(Sub()
+                           Dim m = Harness.Main()
+                           Harness.Answer(m.Openf1, path)
+                           m.cTool_3xzi_op.PerformClick()
+                           Assert.Equal("100", m.Lb_num_3xzi.Text)
+                           Dim groups As String = m.Lb_num_3xzu.Text
+                           m.cTool_3xzi_sort.PerformClick()
+                           Dim sorted = file.OrderBy(Function(s) s, StringComparer.Ordinal).ToArray()
+                           Assert.Equal(sorted, m.D3xzi.Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString()).ToArray())
+                           Assert.Equal("100", m.Lb_num_3xzi.Text)
+                           Assert.Equal(groups, m.Lb_num_3xzu.Text)
+                           Assert.Equal(sorted.Take(15).ToArray(), m.Dgw_3xzi.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value.ToString()).ToArray())
+                       End Sub)
+        Finally
+            IO.File.Delete(path)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FilterPlanSavesAndReopens()
         Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "star3plan" & Guid.NewGuid().ToString("N") & ".knumo")
         Try

@@ -131,7 +131,7 @@ Public Class ToolbarTests
                            Assert.Equal("72", f.Tbx_xcal_rc.Text)
                            f.Tbx_xcal.Text = "1+*2"
                            Assert.Equal("谨慎操作...", BoxOf(Sub() f.Btn_xcal.PerformClick()))
-                           Assert.Equal("72", f.Tbx_xcal_rc.Text)
+                           Assert.Equal("", f.Tbx_xcal_rc.Text)
                        Finally
                            f.Close()
                        End Try
