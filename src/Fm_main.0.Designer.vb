@@ -3566,7 +3566,7 @@ Partial Class Fm_main
         Me.ComboBox10.Location = New System.Drawing.Point(73, 3)
         Me.ComboBox10.Name = "ComboBox10"
         Me.ComboBox10.Size = New System.Drawing.Size(90, 21)
-        Me.ComboBox10.Items.AddRange(New Object() {"--------", "一键中奖", "超级容错", "--------", "滤中2容1", "滤中3容1", "滤中3容2", "滤中4容1", "滤中4容2", "滤中5容2", "滤中6容3"})
+        Me.ComboBox10.Items.AddRange(New Object() {"--------", "一键中奖", "超级容错", "--------", "滤中0容1", "滤中0容2", "滤中1容2", "滤中0容3", "滤中1容3", "滤中2容3"})
         '
         'Label223
         '
@@ -8350,14 +8350,14 @@ Partial Class Fm_main
         Me.Button192.Location = New System.Drawing.Point(119, 3)
         Me.Button192.Name = "Button192"
         Me.Button192.Size = New System.Drawing.Size(40, 23)
-        Me.Button192.Text = "添加"
+        Me.Button192.Text = "替换"
         '
         'Button193
         '
         Me.Button193.Location = New System.Drawing.Point(163, 3)
         Me.Button193.Name = "Button193"
         Me.Button193.Size = New System.Drawing.Size(40, 23)
-        Me.Button193.Text = "替换"
+        Me.Button193.Text = "添加"
         '
         'Label175
         '
@@ -8669,7 +8669,7 @@ Partial Class Fm_main
         Me.Button179.Location = New System.Drawing.Point(192, 159)
         Me.Button179.Name = "Button179"
         Me.Button179.Size = New System.Drawing.Size(40, 23)
-        Me.Button179.Text = "添加"
+        Me.Button179.Text = "替换"
         '
         'Label156
         '
@@ -8683,7 +8683,7 @@ Partial Class Fm_main
         Me.Button180.Location = New System.Drawing.Point(257, 159)
         Me.Button180.Name = "Button180"
         Me.Button180.Size = New System.Drawing.Size(40, 23)
-        Me.Button180.Text = "替换"
+        Me.Button180.Text = "添加"
         '
         'Label155
         '
@@ -9151,14 +9151,14 @@ Partial Class Fm_main
         Me.Button175.Location = New System.Drawing.Point(119, 159)
         Me.Button175.Name = "Button175"
         Me.Button175.Size = New System.Drawing.Size(40, 23)
-        Me.Button175.Text = "添加"
+        Me.Button175.Text = "替换"
         '
         'Button176
         '
         Me.Button176.Location = New System.Drawing.Point(163, 159)
         Me.Button176.Name = "Button176"
         Me.Button176.Size = New System.Drawing.Size(40, 23)
-        Me.Button176.Text = "替换"
+        Me.Button176.Text = "添加"
         '
         'Label4
         '
@@ -14825,14 +14825,14 @@ Partial Class Fm_main
         Me.Button303.Location = New System.Drawing.Point(223, 3)
         Me.Button303.Name = "Button303"
         Me.Button303.Size = New System.Drawing.Size(40, 23)
-        Me.Button303.Text = "添加"
+        Me.Button303.Text = "替换"
         '
         'Button304
         '
         Me.Button304.Location = New System.Drawing.Point(267, 3)
         Me.Button304.Name = "Button304"
         Me.Button304.Size = New System.Drawing.Size(40, 23)
-        Me.Button304.Text = "替换"
+        Me.Button304.Text = "添加"
         '
         'Label303
         '
@@ -15953,14 +15953,14 @@ Partial Class Fm_main
         '
         'ComboBox4
         '
-        Me.ComboBox4.Location = New System.Drawing.Point(298, 572)
+        Me.ComboBox4.Location = New System.Drawing.Point(372, 572)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(70, 21)
         Me.ComboBox4.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"})
         '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(372, 572)
+        Me.ComboBox5.Location = New System.Drawing.Point(298, 572)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(70, 21)
         Me.ComboBox5.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"})
@@ -17763,6 +17763,9 @@ Partial Class Fm_main
         Me.TabPage15.Controls.Add(Me.Label243)
         Me.TabPage15.Controls.Add(Me.Label74)
         Me.TabPage15.Controls.Add(Me.Cmb_weixt)
+        Me.TabPage15.Controls.Add(Me.Button340)
+        Me.TabPage15.Controls.Add(Me.Button341)
+        Me.TabPage15.Controls.Add(Me.Button342)
         Me.TabPage15.Controls.Add(Me.btn_release_weixt)
         Me.TabPage15.Controls.Add(Me.Cmb_xt_w1)
         Me.TabPage15.Controls.Add(Me.btn_cln_weixt)
@@ -20926,9 +20929,6 @@ Partial Class Fm_main
         Me.GroupBox100.Controls.Add(Me.Button339)
         Me.GroupBox100.Controls.Add(Me.Label349)
         Me.GroupBox100.Controls.Add(Me.Label350)
-        Me.GroupBox100.Controls.Add(Me.Button342)
-        Me.GroupBox100.Controls.Add(Me.Button341)
-        Me.GroupBox100.Controls.Add(Me.Button340)
         Me.GroupBox100.Location = New System.Drawing.Point(3, 371)
         Me.GroupBox100.Name = "GroupBox100"
         Me.GroupBox100.Size = New System.Drawing.Size(584, 178)
@@ -20988,24 +20988,24 @@ Partial Class Fm_main
         '
         'Button342
         '
-        Me.Button342.Location = New System.Drawing.Point(446, 18)
+        Me.Button342.Location = New System.Drawing.Point(638, 32)
         Me.Button342.Name = "Button342"
         Me.Button342.Size = New System.Drawing.Size(40, 23)
-        Me.Button342.Text = "前三"
+        Me.Button342.Text = "2"
         '
         'Button341
         '
-        Me.Button341.Location = New System.Drawing.Point(490, 18)
+        Me.Button341.Location = New System.Drawing.Point(568, 32)
         Me.Button341.Name = "Button341"
-        Me.Button341.Size = New System.Drawing.Size(40, 23)
-        Me.Button341.Text = "中三"
+        Me.Button341.Size = New System.Drawing.Size(66, 23)
+        Me.Button341.Text = "奇质大1"
         '
         'Button340
         '
-        Me.Button340.Location = New System.Drawing.Point(534, 18)
+        Me.Button340.Location = New System.Drawing.Point(498, 32)
         Me.Button340.Name = "Button340"
-        Me.Button340.Size = New System.Drawing.Size(40, 23)
-        Me.Button340.Text = "后三"
+        Me.Button340.Size = New System.Drawing.Size(66, 23)
+        Me.Button340.Text = "偶合小0"
         '
         'GroupBox101
         '
@@ -22344,7 +22344,7 @@ Partial Class Fm_main
         Me.Button286.Location = New System.Drawing.Point(330, 567)
         Me.Button286.Name = "Button286"
         Me.Button286.Size = New System.Drawing.Size(40, 23)
-        Me.Button286.Text = "添加"
+        Me.Button286.Text = "替换"
         '
         'CheckBox716
         '
@@ -22365,7 +22365,7 @@ Partial Class Fm_main
         Me.Button287.Location = New System.Drawing.Point(448, 567)
         Me.Button287.Name = "Button287"
         Me.Button287.Size = New System.Drawing.Size(40, 23)
-        Me.Button287.Text = "替换"
+        Me.Button287.Text = "添加"
         '
         'ComboBox11
         '
@@ -23148,7 +23148,7 @@ Partial Class Fm_main
         Me.ComboBox13.Location = New System.Drawing.Point(73, 3)
         Me.ComboBox13.Name = "ComboBox13"
         Me.ComboBox13.Size = New System.Drawing.Size(90, 21)
-        Me.ComboBox13.Items.AddRange(New Object() {"--------", "一键中奖", "--------", "滤中2容1", "滤中3容1", "滤中3容2", "滤中4容1", "滤中4容2", "滤中5容2", "滤中6容3"})
+        Me.ComboBox13.Items.AddRange(New Object() {"--------", "一键中奖", "--------", "滤中0容1", "滤中0容2", "滤中1容2", "滤中0容3", "滤中1容3", "滤中2容3"})
         '
         'Label312
         '

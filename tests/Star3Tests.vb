@@ -91,6 +91,37 @@ Public Class Star3Tests
     End Sub
 
     <Fact>
+    Public Sub DadiModeKeepsBetsWhoseCountOfHitPredictionsLiesInItsRange()
+        Harness.Ui(Sub()
+                       Dim m = Harness.Main()
+                       Dim ft = CType(Call0(m, "F_ycft"), CheckBox()), rc = CType(Call0(m, "F_ycrc"), CheckBox())
+                       Dim boxes = ft.Concat(rc).ToArray(), was = boxes.Select(Function(c) c.Checked).ToArray()
+                       Try
+                           Dismissing(Sub() m.Cmb_q.Text = Format(Now, "yyMMdd") & "05") 'fills the predictions
+                           For i As Integer = 0 To 12 '容 on the pair sum (Label232) and pair distance (Label234) predictions only
+                               ft(i).Checked = i >= 11
+                               rc(i).Checked = i >= 11
+                           Next
+                           Dim d = Function(b As String, pair As String, k As Integer) Val(b("百十个".IndexOf(pair(2 * k))))
+                           Dim hits = Function(b As String) If(m.Label232.Text.Contains(CStr((d(b, m.Label241.Text, 0) + d(b, m.Label241.Text, 1)) Mod 10)), 1, 0) +
+                                                             If(m.Label234.Text.Contains(CStr(Math.Abs(d(b, m.Label242.Text, 0) - d(b, m.Label242.Text, 1)))), 1, 0)
+                           For Each mode As String In {"滤中0容1", "滤中1容2"}
+                               MakeBets(m, "0123456789", "0123456789", "0123456789")
+                               Dim grid = Bets(m)
+                               Reach(m.ComboBox10)
+                               Assert.Empty(Dismissing(Sub() m.ComboBox10.Text = mode))
+                               Assert.Equal(grid.Where(Function(b) hits(b) >= Val(mode(2)) AndAlso hits(b) <= Val(mode(4))).ToArray(), Bets(m))
+                               Assert.InRange(Bets(m).Length, 1, 999)
+                           Next
+                       Finally
+                           For i As Integer = 0 To 25
+                               boxes(i).Checked = was(i)
+                           Next
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BetFileSavesAndReopens()
         Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "star3bets" & Guid.NewGuid().ToString("N") & ".txt")
         Try
