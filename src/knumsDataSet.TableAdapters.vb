@@ -16,7 +16,8 @@ Namespace knumsDataSetTableAdapters
             Me.ClearBeforeFill = True
             Me._adapter = New Global.Mono.Data.Sqlite.SqliteDataAdapter("SELECT s0, s1 FROM " & tableName & " ORDER BY s0", New Global.Mono.Data.Sqlite.SqliteConnection(Global.renvetia.My.MySettings.Default.knumsConnectionString))
             Me._adapter.TableMappings.Add("Table", tableName)
-            ' The commands read the table's schema, so they are built on the first Update, after Fm_start has checked that knums.mdb exists.
+            ' The builder makes the insert, update and delete commands when Update first needs them, so
+            ' knums.mdb is not opened before Fm_start has checked that it exists.
             Me._builder = New Global.Mono.Data.Sqlite.SqliteCommandBuilder(Me._adapter)
         End Sub
 
@@ -38,11 +39,6 @@ Namespace knumsDataSetTableAdapters
 
         Public Function Update(ByVal rows() As Global.System.Data.DataRow) As Integer
             If rows.Length = 0 Then Return 0
-            If Me._adapter.InsertCommand Is Nothing Then
-                Me._adapter.InsertCommand = Me._builder.GetInsertCommand()
-                Me._adapter.UpdateCommand = Me._builder.GetUpdateCommand()
-                Me._adapter.DeleteCommand = Me._builder.GetDeleteCommand()
-            End If
             Return Me._adapter.Update(rows)
         End Function
     End Class
