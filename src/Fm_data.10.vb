@@ -314,9 +314,9 @@ Partial Public Class Fm_data
                 ' This is the ratio of hits to shown rows, padded to at least two digits: 12 hits
                 ' in 50 rows gives "【A】 12  24%". The last entry has no line break, so the cell
                 ' does not end with an empty line.
-                kpres = kpres + "【" + sty_fm3(k) + "】" + k_kdq(k).ToString.PadLeft(3) + Space(2) + Format((k_kdq(k) / (krows) * 100), "00") + "%" + vbCrLf
+                kpres = kpres + "【" + sty_fm3(k) + "】" + k_kdq(k).ToString.PadLeft(3) + Space(2) + Format((k_kdq(k) / Math.Max(krows, 1) * 100), "00") + "%" + vbCrLf
             Else
-                kpres = kpres + "【" + sty_fm3(k) + "】" + k_kdq(k).ToString.PadLeft(3) + Space(2) + Format((k_kdq(k) / (krows) * 100), "00") + "%"
+                kpres = kpres + "【" + sty_fm3(k) + "】" + k_kdq(k).ToString.PadLeft(3) + Space(2) + Format((k_kdq(k) / Math.Max(krows, 1) * 100), "00") + "%"
             End If
         Next
         Bar.Value = 0
