@@ -416,7 +416,7 @@ Partial Public Class Fm_data
         Me.Dgw_v.Sort(Me.Dgw_v.Columns(0), Li)
         '-------------统计Dgw_d的数据期数
         For a = 0 To Dgw_d.RowCount - 1
-            If Dgw_d.Rows(a).Cells(1).Value.ToString <> Nothing Then
+            If a > (Drc) AndAlso Dgw_d.Rows(a).Cells(1).Value.ToString <> Nothing Then
                 m = m + 1
             End If
         Next '统计Dgw_d的数据期数
@@ -434,7 +434,7 @@ Partial Public Class Fm_data
         For a = 0 To Dgw_d.RowCount - 1
             j = j + 1
             t_qh1 = "" : t_qh2 = "" : kkn = 0
-            ' Skipped rows are not counted in t_q. m still counts them.
+            ' Skipped rows are counted in neither t_q nor m.
             If a > (Drc) Then
                 If Dgw_d.Rows(a).Cells(1).Value.ToString <> Nothing Then
                     t_q = t_q + 1
