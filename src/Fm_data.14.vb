@@ -432,7 +432,7 @@ Partial Public Class Fm_data
         direction = System.ComponentModel.ListSortDirection.Ascending
         Dgw_v.Sort(Dgw_v.Columns(0), direction)
 
-        For A = 0 To Dgw_d.RowCount - 1   '' 计算开奖期数
+        For A = 7 To Dgw_d.RowCount - 1   '' 计算开奖期数
             If Dgw_d.Rows(A).Cells(1).Value.ToString <> Nothing Then
                 Cishu = Cishu + 1
             End If
