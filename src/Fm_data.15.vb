@@ -85,9 +85,9 @@ Partial Public Class Fm_data
         direction = System.ComponentModel.ListSortDirection.Ascending
         Dgw_v.Sort(Dgw_v.Columns(0), direction)
 
-        ' cntb counts draws with a non-empty result, and the display window below is measured
-        ' against it.
-        For i = 0 To Dgw_d.RowCount - 1
+        ' cntb counts draws after row 0 with a non-empty result, and the display window below is
+        ' measured against it.
+        For i = 1 To Dgw_d.RowCount - 1
             If Dgw_d.Rows(i).Cells(1).Value.ToString <> Nothing Then
                 cntb = cntb + 1
             End If
