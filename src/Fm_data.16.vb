@@ -106,7 +106,7 @@ Partial Public Class Fm_data
         Dim SortOrder As System.ComponentModel.ListSortDirection = ComponentModel.ListSortDirection.Ascending
         Me.Dgw_v.Sort(Dgw_v.Columns(0), SortOrder)
 #Region "   ← ↓ 追加 仅3个（历史记录的最上面）有值"
-        For n = 0 To Me.Dgw_d.RowCount - 1
+        For n = 3 To Me.Dgw_d.RowCount - 1
             ' An empty string counts as no draw, since VB compares "" as equal to Nothing.
             If Me.Dgw_d.Rows(n).Cells(1).Value.ToString <> Nothing Then
                 Qishu_L = Qishu_L + 1
@@ -148,8 +148,8 @@ Partial Public Class Fm_data
                     Q_count = Q_count + 1
                     eQiuHM = Me.Dgw_d.Rows(n).Cells(0).Value
                     eQHM = Mid(Me.Dgw_d.Rows(n).Cells(1).Value.ToString, wz_js, 3)
-                    NoDDju = Me.Dgw_d.Rows(n - 2).Cells(1).Value.ToString
-                    FGZbiS = Me.Dgw_d.Rows(n - 1).Cells(1).Value.ToString
+                    NoDDju = Mid(Me.Dgw_d.Rows(n - 2).Cells(1).Value.ToString, wz_js, 3)
+                    FGZbiS = Mid(Me.Dgw_d.Rows(n - 1).Cells(1).Value.ToString, wz_js, 3)
                     If NoDDju <> Nothing Then
                         ' Marks from the draw two back go in first, and marks from the previous
                         ' draw overwrite them, so a digit found in both draws counts as 1.
