@@ -460,7 +460,7 @@ Partial Public Class Fm_data
         For i = 3 To Dgw_v.ColumnCount - 1
             ' Count plus its share of the shown rows. Example: 17 hits in 50 rows gives "17
             ' 34%".
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Value = A_lots1(i - 3) & Space(3) & Format(A_lots1(i - 3) / G2 * 100, "0").PadLeft(2) & "%"
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Value = A_lots1(i - 3) & Space(3) & Format(If(G2 > 0, A_lots1(i - 3) / G2 * 100, 0), "0").PadLeft(2) & "%"
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.BackColor = Color.PaleGreen
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.ForeColor = Color.Black
         Next
