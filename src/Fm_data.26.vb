@@ -369,7 +369,7 @@ Partial Public Class Fm_data
                         k(i) += 1
 
                     ElseIf re(i) = 0 Then
-                        ' z likewise only takes streaks that were closed by a miss.
+                        ' z takes streaks closed by a miss here; a streak still running is added after the loop.
                         If k(i) >= z(i) Then
                             z(i) = k(i)
                         End If
@@ -397,7 +397,7 @@ Partial Public Class Fm_data
             ' For s = 0 each draw adds star digits, so the base is s_num*star. For example, 100
             ' draws at 3 stars give 300 digits, and 36 sevens give 12.000% against the even
             ' 10.000%.
-            op(1) = Format(a(i) / (s_num * star) * 100, "0.000")                 '目前概率
+            op(1) = Format(a(i) / (s_num * If(s = 0, star, 1)) * 100, "0.000")                 '目前概率
             op(2) = "10.000"                                                '理论概率
             If s = 0 Then
                 ' The deviation is in percentage points from 10%, so the 36-of-300 case gives
@@ -405,6 +405,12 @@ Partial Public Class Fm_data
                 op(3) = Format(((a(i) / (s_num * star)) - 0.1) * 100, "0.000")    '偏差指数
             Else
                 op(3) = Format(((a(i) / s_num) - 0.1) * 100, "0.000")    '偏差指数
+            End If
+            If b(i) > c(i) Then
+                c(i) = b(i)
+            End If
+            If k(i) > z(i) Then
+                z(i) = k(i)
             End If
             op(4) = c(i).ToString                                                '最大遗漏
             op(5) = b(i).ToString                                                '当前遗漏
