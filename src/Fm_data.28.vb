@@ -131,6 +131,7 @@ Partial Public Class Fm_data
 
 
         ' Guards the division. With no draws every count is 0, so the observed rate shows 0.000.
+        hjsqj = hjsqi
         If hjsqi = 0 Then hjsqi = 1
 
         For i = 0 To 9
@@ -189,7 +190,7 @@ Partial Public Class Fm_data
         Next
 
         Dgw_v.Rows.Add()
-        Dgw_v.Rows.Add("统计期数", "最近:" & hjsqi & "期", "", "", "-为次数偏少")
+        Dgw_v.Rows.Add("统计期数", "最近:" & hjsqj & "期", "", "", "-为次数偏少")
     End Sub
 
     Private Sub S_TJ_xt(ByVal s As Integer, ByVal star As Integer) '号码形态统计，奇偶，大小，质合，012路
