@@ -317,7 +317,9 @@ Partial Public Class Fm_data
                 Next
                 Dgw_v.Rows.Add(J_qihao, J_result)
                 ' JG_4 maps the check columns 1, 3, 5, 7 of JBools to counters 0 to 3. A "×" ends
-                ' the correct run and extends the error run, and a "√" does the reverse.
+                ' the correct run and extends the error run, and a "√" does the reverse. A row
+                ' without a result has nothing to check, so it moves no run.
+                If Dgw_d.Rows(the_Br).Cells(1).Value.ToString <> Nothing Then
                 For bb = 1 To JBools.Length - 1 Step 2
                     JG_4 = ((bb + 1) / 2) - 1
                     If JBools(bb) = "×" Then
@@ -330,6 +332,7 @@ Partial Public Class Fm_data
                         b_count_dui(JG_4) = b_count_dui(JG_4) + 1
                     End If
                 Next
+                End If
                 ' A row without a result only shows the predictions, with "?" in the check
                 ' columns.
                 If Dgw_d.Rows(the_Br).Cells(1).Value.ToString <> Nothing Then
@@ -348,6 +351,10 @@ Partial Public Class Fm_data
                 JG_9 = JG_9 + 1
                 Bar.Value = JG_9
             End If
+        Next
+        For JG_4 = 0 To 3
+            If b_count_dui(JG_4) > b_count_dui_max(JG_4) Then b_count_dui_max(JG_4) = b_count_dui(JG_4)
+            If b_count_cuo(JG_4) > b_count_cuo_max(JG_4) Then b_count_cuo_max(JG_4) = b_count_cuo(JG_4)
         Next
         Bar.Value = 0
         Bar.Visible = False
