@@ -324,14 +324,14 @@ Partial Public Class Fm_data
             ' The last added row is the pending or unregistered row, and it is highlighted.
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(n).Style.BackColor = Color.PaleGreen
         Next
-        ' The last row is excluded, so its "?" is never counted as correct. Any check that is not
-        ' "×" counts as correct.
+        ' The last row is excluded, so its "?" is never counted as correct. Only a "√" check counts
+        ' as correct.
         For i = 0 To Dgw_v.RowCount - 2
             For n = 3 To Dgw_v.ColumnCount - 1 Step 2
                 If Dgw_v.Rows(i).Cells(n).Value = "×" Then
                     Dgw_v.Rows(i).Cells(n).Style.ForeColor = Color.Black
                     Dgw_v.Rows(i).Cells(n).Style.BackColor = Color.LightGray
-                Else
+                ElseIf Dgw_v.Rows(i).Cells(n).Value = "√" Then
                     c_ref((n - 1) / 2 - 1) = c_ref((n - 1) / 2 - 1) + 1
                 End If
             Next
