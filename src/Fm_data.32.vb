@@ -254,14 +254,14 @@ Partial Public Class Fm_data
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(k).Style.BackColor = Color.PaleGreen
         Next
 
-        ' The loop stops before the last row, so the prediction row is not counted. Any verify
-        ' cell other than "×" counts as correct. (k1-1)/2-1 maps column 3 to 0 and column 5 to 1.
+        ' The loop stops before the last row, so the prediction row is not counted. Any filled
+        ' verify cell other than "×" counts as correct. (k1-1)/2-1 maps column 3 to 0 and column 5 to 1.
         For k = 0 To Dgw_v.RowCount - 2 '统计正确 
             For k1 = 3 To Dgw_v.ColumnCount - 1 Step 2
                 If Dgw_v.Rows(k).Cells(k1).Value = "×" Then
                     Dgw_v.Rows(k).Cells(k1).Style.ForeColor = Color.Black
                     Dgw_v.Rows(k).Cells(k1).Style.BackColor = Color.LightGray
-                Else
+                ElseIf Dgw_v.Rows(k).Cells(k1).Value IsNot Nothing Then
                     zcs((k1 - 1) / 2 - 1) = zcs((k1 - 1) / 2 - 1) + 1
                 End If
             Next
