@@ -84,9 +84,9 @@ Partial Public Class Fm_data
             '求类，单双
             tp(0) = tp(0) Mod 4
             For j = 1 To 2
-                tp(j) = tp(j) Mod 2
+                tp(j) = tp(j) Mod 3
             Next
-            ' Mod 4 and mod 2 keep each position within its tt string.
+            ' Mod 4 and mod 3 keep each position within its tt string.
             For j = 0 To 2
                 tm_str = tm_str & Mid(tt(j), tp(j) + 1, 1)
             Next
@@ -254,7 +254,7 @@ Partial Public Class Fm_data
             Next 'dd 是2位一组的数
             For a = 4 To dd.Length - 1
                 tp(a) = tp(a) Mod 2
-                tm_str = tm_str & dd(tp(a) + 1)
+                tm_str = tm_str & dd(a)
             Next 'dd 是1位一组的数
         End If
         ' Sorting or filtering by skill gets the digit count ge and the parity flag.
