@@ -209,7 +209,7 @@ Partial Public Class Fm_data
 
             For i = 3 To 6
                 new_num4(i) = new_num4(i) Mod 2
-                str3 = str3 & Ba5(new_num4(i) + 4)
+                str3 = str3 & Ba5(i)
             Next
             '***  三位位码判断  ***
             str1 = KFun.F_Sort_Delkr(str1, akill, 5, jx1)
