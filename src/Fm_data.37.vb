@@ -268,13 +268,14 @@ Partial Public Class Fm_data
                 End If
                 If KJHSDAKW = 1 Then
                     Dgw_v.Rows.Add(bh, r2)
+                    If Dgw_d.Rows(N).Cells(1).Value.ToString <> Nothing Then
                     For n1 As Integer = 1 To N0.Length - 1 Step 2
                         Dim a6 As Integer
                         ' Maps verdict slots 1, 3, 5 … 11 to statistic index 0 … 5.
                         a6 = (n1 + 1) / 2 - 1
                         ' DD holds the current and longest miss runs, DL the hit runs. A run's
-                        ' length is compared with the longest only at the moment the opposite
-                        ' verdict ends it.
+                        ' length is compared with the longest when the opposite verdict ends it,
+                        ' and the runs still open are compared after the last row.
                         If N0(n1) = "×" Then
                             If z_lc_DL(a6) >= z_lx_DL(a6) Then z_lx_DL(a6) = z_lc_DL(a6)
                             z_lc_DL(a6) = 0
@@ -285,6 +286,7 @@ Partial Public Class Fm_data
                             z_lc_DL(a6) = z_lc_DL(a6) + 1
                         End If
                     Next
+                    End If
                     ' A row with no draw result gets "?" in every verdict column and is not added
                     ' to the period count T.
                     If Dgw_d.Rows(N).Cells(1).Value.ToString <> Nothing Then
@@ -338,23 +340,32 @@ Partial Public Class Fm_data
                 Bar.Value = a0
             End If
         Next
+        For N1 As Integer = 0 To 5
+            If z_lc_DD(N1) > z_lx_DD(N1) Then z_lx_DD(N1) = z_lc_DD(N1)
+            If z_lc_DL(N1) > z_lx_DL(N1) Then z_lx_DL(N1) = z_lc_DL(N1)
+        Next
         Bar.Value = 0
         Bar.Visible = False
         ' The last row added is the newest (possibly pending) period, so it is highlighted.
         For N1 As Integer = 0 To Dgw_v.ColumnCount - 1
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(N1).Style.BackColor = System.Drawing.Color.PaleGreen
         Next
-        ' The last row is excluded from hit counting. Any verdict other than × counts as a hit.
+        ' The last row is counted separately below. In every row only a √ verdict counts as a hit.
         ' Column 3 maps to index 0, column 5 to index 1, and so on.
         For N As Integer = 0 To Dgw_v.RowCount - 2
             For n1 As Integer = 3 To Dgw_v.ColumnCount - 1 Step 2
                 If Dgw_v.Rows(N).Cells(n1).Value = "×" Then
                     Dgw_v.Rows(N).Cells(n1).Style.ForeColor = Color.Black
                     Dgw_v.Rows(N).Cells(n1).Style.BackColor = System.Drawing.Color.LightGray
-                Else
+                ElseIf Dgw_v.Rows(N).Cells(n1).Value = "√" Then
                     My1((n1 - 1) / 2 - 1) = My1((n1 - 1) / 2 - 1) + 1
                 End If
             Next
+        Next
+        For n1 As Integer = 3 To Dgw_v.ColumnCount - 1 Step 2
+            If Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(n1).Value = "√" Then
+                My1((n1 - 1) / 2 - 1) = My1((n1 - 1) / 2 - 1) + 1
+            End If
         Next
         a0 = 0
         Dgw_v.Rows.Add()
