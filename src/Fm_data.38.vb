@@ -263,13 +263,14 @@ Partial Public Class Fm_data
 
                     Dgw_v.Rows.Add(R_no, C_no)
 
+                    If Dgw_d.Rows(i).Cells(1).Value.ToString <> Nothing Then
                     For sta_row1 = 1 To arr_cal.Length - 1 Step 2
                         ' Maps the flag slots 1, 3, 5 to counters 0, 1, 2.
                         k1 = (sta_row1 + 1) / 2 - 1
                         If arr_cal(sta_row1) = "×" Then
                             ' A wrong mark ends the right streak (i_czd) and extends the wrong
                             ' streak (arr_max). A right mark does the reverse. A maximum is taken
-                            ' only when a streak ends.
+                            ' when a streak ends, and once more after the last row.
                             If i_czd(k1) >= arr_nrow(k1) Then
                                 arr_nrow(k1) = i_czd(k1)
                             End If
@@ -283,6 +284,7 @@ Partial Public Class Fm_data
                             i_czd(k1) = i_czd(k1) + 1
                         End If
                     Next
+                    End If
 
 
                     ' Only drawn periods count toward R1 and get a mark. A row still to be drawn
@@ -348,6 +350,10 @@ Partial Public Class Fm_data
                 Bar.Value = zs
             End If
         Next
+        For k1 = 0 To 2
+            If arr_max(k1) > arr_num(k1) Then arr_num(k1) = arr_max(k1)
+            If i_czd(k1) > arr_nrow(k1) Then arr_nrow(k1) = i_czd(k1)
+        Next
         Bar.Value = 0
         Bar.Visible = False
 
@@ -357,14 +363,14 @@ Partial Public Class Fm_data
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(c_cnt).Style.BackColor = Color.PaleGreen
         Next
 
-        ' The newest row is left out. Any verify cell other than "×" counts as right.
+        ' The newest row is left out. Only a "√" verify cell counts as right.
         For sta_row1 = 0 To Dgw_v.RowCount - 2
             For c_cnt = 3 To Dgw_v.ColumnCount - 1 Step 2
 
                 If Dgw_v.Rows(sta_row1).Cells(c_cnt).Value = "×" Then
                     Dgw_v.Rows(sta_row1).Cells(c_cnt).Style.ForeColor = Color.Black
                     Dgw_v.Rows(sta_row1).Cells(c_cnt).Style.BackColor = Color.LightGray
-                Else
+                ElseIf Dgw_v.Rows(sta_row1).Cells(c_cnt).Value = "√" Then
                     arr_red((c_cnt - 1) / 2 - 1) = arr_red((c_cnt - 1) / 2 - 1) + 1
                 End If
             Next
