@@ -342,6 +342,7 @@ Partial Public Class Fm_data
                 End If
                 Dgw_v.Rows.Add(str1, str_dtime)                            '每组初始值正确
                 '把过关情况填入，并计算每组的最长连错和连对
+                If Dgw_d.Rows(k).Cells(1).Value.ToString <> Nothing Then
                 For i = 1 To kylot.Length - 1 Step 2
                     Dim B_num As Integer                                        '显示过关情况
                     ' i = 1, 3, 5, 7 maps to counter index 0..3. The division is exact, so
@@ -360,6 +361,7 @@ Partial Public Class Fm_data
                         Long_len(B_num) = Long_len(B_num) + 1
                     End If
                 Next        '保证最大连错，连对数据正确
+                End If
                 ' Rows with a draw get all eight cells. The row without a draw keeps its
                 ' predictions but shows "?" in place of the checks.
                 If Dgw_d.Rows(k).Cells(1).Value.ToString <> Nothing Then        '直接比较字符串是可行的
