@@ -138,9 +138,9 @@ Partial Public Class Fm_data
         For int_y = Dgw_d.RowCount - 1 To 0 Step -1 ' 代码二->求出最后一个开奖号码所在的行(int_lrow)，要与上面int_fkjg的作用区分开，很重要
             If Not Dgw_d.Rows(int_y).Cells(1).Value.ToString = Nothing Then int_lrow = int_y : Exit For
         Next
-        ' If the newest result is in row 0, or no row has a result, row 0 is used. On the last row
+        ' If no row has a result, row 0 is used. On the last row
         ' of Dgw_d it cannot move further.
-        If int_lrow > 0 Then
+        If int_fkjg > 0 Then
             If Not int_lrow + 1 > Dgw_d.RowCount - 1 Then int_lrow = int_lrow + 1 Else int_lrow = Dgw_d.RowCount - 1
         End If
 
