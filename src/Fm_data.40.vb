@@ -149,23 +149,27 @@ Partial Public Class Fm_data
                 Next
                 If n > 0 Then s_result(5) = "×" Else s_result(5) = "√"
                 '验证
+                If Dgw_d.Rows(p).Cells(1).Value.ToString <> vbNullString Then
                 For b = 1 To s_result.Length - 1 Step 2
                     ' Maps result slots 1, 3 and 5 to counters 0, 1 and 2.
                     kk = (b + 1) / 2 - 1
                     If s_result(b) = "×" Then
-                        ' The longest run is recorded only when the opposite result breaks the
-                        ' current run.
+                        ' The longest run is recorded as each run grows and when the opposite
+                        ' result breaks the current run.
                         If j_right(kk) >= jl_right(kk) Then jl_right(kk) = j_right(kk)
                         j_right(kk) = 0
                         j_wrong(kk) = j_wrong(kk) + 1
+                        If j_wrong(kk) > jl_wrong(kk) Then jl_wrong(kk) = j_wrong(kk)
                     Else
                         If j_wrong(kk) >= jl_wrong(kk) Then
                             jl_wrong(kk) = j_wrong(kk)
                         End If
                         j_wrong(kk) = 0
                         j_right(kk) = j_right(kk) + 1
+                        If j_right(kk) > jl_right(kk) Then jl_right(kk) = j_right(kk)
                     End If
                 Next
+                End If
 
                 If Dgw_d.Rows(p).Cells(1).Value.ToString <> "" Then
                     Dgw_v.Rows.Add(s_Data1, s_Data2)
