@@ -589,8 +589,8 @@ Partial Public Class Fm_data
             For fork = 0 To Dgw_v.ColumnCount - 1
                 .Rows(Dgw_v.RowCount - 1).Cells(fork).Style.BackColor = Color.PaleGreen
             Next
-            ' Stops before the last data row, so it is highlighted but not counted. Any mark other
-            ' than × counts as a hit; slot (forj-1)/2-1 maps columns 3..15 to 0..6.
+            ' Stops before the last data row, so it is highlighted but not counted. Only a √ mark
+            ' counts as a hit; slot (forj-1)/2-1 maps columns 3..15 to 0..6.
             For fori = 0 To Dgw_v.RowCount - 2 '---------------先算正确符号的总数
                 For forj = 3 To Dgw_v.ColumnCount - 1 Step 2
 
@@ -599,7 +599,7 @@ Partial Public Class Fm_data
                         Dgw_v.Rows(fori).Cells(forj).Style.ForeColor = Color.Black
                         Dgw_v.Rows(fori).Cells(forj).Style.BackColor = Color.LightGray
 
-                    Else
+                    ElseIf Dgw_v.Rows(fori).Cells(forj).Value = "√" Then
                         o_zh((forj - 1) / 2 - 1) = o_zh((forj - 1) / 2 - 1) + 1
                     End If
 
