@@ -439,9 +439,11 @@ Partial Public Class Fm_data
         Next
 
         '--- set row qn to calulate hit value
-        For i = 0 To Dgw_v.ColumnCount - 1
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.BackColor = Color.PaleGreen
-        Next
+        If Dgw_v.RowCount > 0 Then
+            For i = 0 To Dgw_v.ColumnCount - 1
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.BackColor = Color.PaleGreen
+            Next
+        End If
         ' The last row is that pending "?" period, so it is left out of the success counts.
         For x = 0 To Dgw_v.RowCount - 2
             For i = 2 To Dgw_v.ColumnCount - 2
