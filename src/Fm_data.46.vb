@@ -135,7 +135,7 @@ Partial Public Class Fm_data
         Bar.Maximum = CInt(Int(Dgw_d.RowCount / 100) + 1)
 
         Dim c_err As Integer = 0 '----当前连错----
-        ' The maximum streaks start at -1 and are only updated when a streak breaks.
+        ' The maximum streaks start at -1, are updated when a streak breaks, and take in the last streak after the loop.
         Dim c_cid As Integer = -1 '----最大连错----
         Dim b_s As Integer = 0 '----当前连对----
         Dim c_s As Integer = -1 '----最大连对----
@@ -293,17 +293,16 @@ Partial Public Class Fm_data
                 Next
                 '-----设置正确错误值-----
                 If cf = 0 Then
-                    ' A blank draw row shows "?" and is not counted in d_c, but it still breaks or
-                    ' extends the streaks.
+                    ' A blank draw row shows "?" and is counted neither in d_c nor in the streaks.
                     If Not Dgw_d.Rows(j).Cells(1).Value.ToString = Nothing Then
                         Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(3).Value = "×"
                         d_c += 1
+                        If Not b_s < c_s Then c_s = b_s
+                        b_s = 0
+                        c_err += 1
                     Else
                         Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(3).Value = "?"
                     End If
-                    If Not b_s < c_s Then c_s = b_s
-                    b_s = 0
-                    c_err += 1
                 Else
                     '----对----
                     If Not c_err < c_cid Then
@@ -337,6 +336,8 @@ Partial Public Class Fm_data
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j2).Style.BackColor = Color.PaleGreen
         Next
 
+        If Not b_s < c_s Then c_s = b_s
+        If Not c_err < c_cid Then c_cid = c_err
         ' c is forced to 1 so that the averages below never divide by zero.
         If c = 0 Then
             c = 1
@@ -450,9 +451,9 @@ Partial Public Class Fm_data
         If c_zx < 2 Then
             ic_q = 1
         Else
-            ' The win rate divides by one period fewer than were counted. For example, c_zx = 51
+            ' The win rate divides by the number of periods counted. For example, c_zx = 50
             ' and c_ok = 30 give 30 / 50 = 60%. The minimum divisor is 1.
-            ic_q = c_zx - 1
+            ic_q = c_zx
         End If
 
         Dgw_v.Rows.Add()
