@@ -177,7 +177,6 @@ Partial Public Class Fm_data
                             Dgw_v.Rows(hyi - 1).Cells(k4).Value = "●"
                             Dgw_v.Rows(hyi - 1).Cells(k4).Style.ForeColor = Color.Red
                         Else
-                            Zsz_k_md(k4 - 2) = Zsz_k_md(k4 - 2) + 1
                             Dgw_v.Rows(hyi - 1).Cells(k4).Value = Zsz_k_md(k4 - 2)
                         End If
 
@@ -187,7 +186,6 @@ Partial Public Class Fm_data
                             Dgw_v.Rows(hyi - 1).Cells(k4 + 10).Value = "●"
                             Dgw_v.Rows(hyi - 1).Cells(k4 + 10).Style.ForeColor = Color.Blue
                         Else
-                            Zsz_md(k4 - 2) = Zsz_md(k4 - 2) + 1
                             Dgw_v.Rows(hyi - 1).Cells(k4 + 10).Value = Zsz_md(k4 - 2)
                         End If
                     Next
@@ -357,12 +355,12 @@ Partial Public Class Fm_data
                 For k1 = 1 To KM.Length
                     k2 = Val(Mid(KM, k1, 1))
                     kma(k2) = 1
-                Next
 
-                If Zsz_md(k2) < Zsz_js_md(k2) Then
-                Else
-                    Zsz_js_md(k2) = Zsz_md(k2)
-                End If
+                    If Zsz_md(k2) < Zsz_js_md(k2) Then
+                    Else
+                        Zsz_js_md(k2) = Zsz_md(k2)
+                    End If
+                Next
 
                 For k3 = 0 To kma.Length - 1
 
