@@ -440,10 +440,10 @@ Partial Public Class Fm_data
         For i = 1 To K_v_null.Length - 1
             If i <> K_v_null.Length - 1 Then
                 K_v_0 = K_v_0 & "【" & i.ToString & "】" & K_v_null(i).ToString.PadLeft(3) & _
-                        Space(2) & Format(K_v_null(i) / i0 * 100, "00") & "%" & vbCrLf
+                        Space(2) & Format(K_v_null(i) / Math.Max(i0, 1) * 100, "00") & "%" & vbCrLf
             Else
                 K_v_0 = K_v_0 & "【" & i.ToString & "】" & K_v_null(i).ToString.PadLeft(3) & _
-                        Space(2) & Format(K_v_null(i) / i0 * 100, "00") & "%"
+                        Space(2) & Format(K_v_null(i) / Math.Max(i0, 1) * 100, "00") & "%"
             End If
         Next
 
