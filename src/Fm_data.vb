@@ -39,6 +39,7 @@ Partial Public Class Fm_data
                 Exit For
             End If
         Next
+        If Dgw_v.RowCount < 4 Then Exit Sub
         If sta51 > 0 Then
             ' The first PaleGreen cell in the last row marks where markable columns start. If none
             ' is found, the scan starts at column 0.
@@ -50,7 +51,6 @@ Partial Public Class Fm_data
             Next
         End If
 
-        If Dgw_v.RowCount < 2 Then Exit Sub
         If sta51 > 0 Then
             For i = sta52 To Dgw_v.ColumnCount - 1
                 If Dgw_v.Rows(Dgw_v.RowCount - 4).Cells(i).Selected = True Then
@@ -209,7 +209,7 @@ Partial Public Class Fm_data
                 TVW.Nodes(0).Nodes(0).Nodes.Add(strtree1(i))
             Next
 
-            ' Only this branch honours a1. The other branch always adds every strtree2 entry.
+            ' Both branches honour a1 for the strtree2 entries.
             For i = 0 To a1
                 TVW.Nodes(0).Nodes(1).Nodes.Add(strtree2(i))
             Next
@@ -237,7 +237,7 @@ Partial Public Class Fm_data
             For i = 0 To strtree1.Length - 1
                 TVW.Nodes(0).Nodes(0).Nodes.Add(strtree1(i))
             Next
-            For i = 0 To strtree2.Length - 1
+            For i = 0 To a1
                 TVW.Nodes(0).Nodes(1).Nodes.Add(strtree2(i))
             Next
             For i = 0 To a2
