@@ -133,7 +133,7 @@ Partial Public Class Fm_main
             Dim stmp5 As String = ""
             For ii = 1 To str.Length
                 ' A digit run becomes a bet only when a non-digit follows it and it has exactly
-                ' the wanted length; a run of any other length stays in the buffer.
+                ' the wanted length; a run of any other length is dropped.
                 If IsNumeric(Mid(str, ii, 1)) And Mid(str, ii, 1) <> "." Then
                     stmp5 = stmp5 & Mid(str, ii, 1)
                 Else
@@ -145,6 +145,7 @@ Partial Public Class Fm_main
                         bar1.Value = Math.Min(jj, bar1.Maximum)
                         bar1.PerformStep()
                     End If
+                    stmp5 = ""
                 End If
             Next
             If dgw.RowCount = 0 Then
@@ -309,6 +310,7 @@ Partial Public Class Fm_main
                         bar1.Value = Math.Min(jj5x, bar1.Maximum)
                         bar1.PerformStep()
                     End If
+                    str2 = ""
                 End If
             Next
 
