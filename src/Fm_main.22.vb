@@ -38,12 +38,12 @@ Partial Public Class Fm_main
                         If Dgw_danzu.Rows(i).Cells(j).Value = Nothing Then
                             vals = vals & "|"
                         Else
-                            vals = vals & Dgw_danzu.Rows(i).Cells(j).Value
+                            vals = vals & Dgw_danzu.Rows(i).Cells(j).Value & "|"
                         End If
                     Next
-                    ' The duplicate key is the condition cells joined in column order without
-                    ' separators. An empty cell adds "|" instead of nothing.
-                    If vals = Tbx_fj1_0.Text & Tbx_fj1_1.Text & s_c Then
+                    ' The duplicate key is the condition cells joined in column order, each
+                    ' followed by "|". An empty cell adds only "|".
+                    If vals = Tbx_fj1_0.Text & "|" & Tbx_fj1_1.Text & "|" & s_c & "|" Then
                         KFun.S_MsgA("已有相同条件,无需重复添加!")
                         Exit Sub
                     End If
@@ -373,11 +373,11 @@ Partial Public Class Fm_main
                 For i As Integer = Dgw_duangw.RowCount - 1 To 0 Step -1
                     vals = ""
                     For j As Integer = 1 To Dgw_duangw.ColumnCount - 1
-                        vals = vals & Dgw_duangw.Rows(i).Cells(j).Value
+                        vals = vals & Dgw_duangw.Rows(i).Cells(j).Value & "|"
                     Next
-                    ' The duplicate key is the row cells joined without separators in column
-                    ' order, compared with the new entry joined the same way.
-                    If vals = ckm(0) & ckm(1) & ckm(2) & sel_num & sel_kin Then
+                    ' The duplicate key is the row cells joined in column order, each followed by
+                    ' "|", compared with the new entry joined the same way.
+                    If vals = ckm(0) & "|" & ckm(1) & "|" & ckm(2) & "|" & sel_num & "|" & sel_kin & "|" Then
                         KFun.S_MsgA("已有相同条件,无需重复添加!")
                         Exit Sub
                     End If

@@ -1158,15 +1158,16 @@ Public Class KFUN
             Dim str As String = ""
             Dim j1 As Integer
 
-            ' The key joins columns 1 onward and leaves out column 0, which is renumbered below. A
-            ' cell whose Value is Nothing adds "*", so it matches a cell that holds "*".
+            ' The key joins columns 1 onward, each followed by "|", and leaves out column 0, which
+            ' is renumbered below. A cell whose Value is Nothing adds "*|", so it matches a cell
+            ' that holds "*".
             If s.ColumnCount > 1 Then
 
                 For j1 = 1 To s.ColumnCount - 1
                     If s.Rows(i).Cells(j1).Value = Nothing Then
-                        str += "*"
+                        str += "*|"
                     Else
-                        str &= s.Rows(i).Cells(j1).Value
+                        str &= s.Rows(i).Cells(j1).Value & "|"
                     End If
 
                 Next
@@ -1181,9 +1182,9 @@ Public Class KFUN
 
                     For j2 As Integer = 1 To s.ColumnCount - 1
                         If s.Rows(j).Cells(j2).Value = Nothing Then
-                            str1 += "*"
+                            str1 += "*|"
                         Else
-                            str1 &= s.Rows(j).Cells(j2).Value
+                            str1 &= s.Rows(j).Cells(j2).Value & "|"
                         End If
 
                     Next
