@@ -277,6 +277,9 @@ Partial Public Class Fm_main
                 Next
             End If
         Next
+        If cssx(1) Is Nothing Then
+            Exit Sub
+        End If
         S_ComSet_Chk(F_ylouChk_3x, 0, 1000, 1000)
         S_ComSet_Rad(F_ylouRad_3x, 0, 1000, 1000)
         ComboBox11.Text = Nothing
