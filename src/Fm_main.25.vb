@@ -368,7 +368,7 @@ Partial Public Class Fm_main
             If k = "投注和" Then kstart = 0 : kend = 2
             If k = "大码和" Then kstart = 0 : kend = 27
             If k = "小码和" Then kstart = 0 : kend = 12
-            If k = "奇码和" Then kstart = 0 : kend = 2
+            If k = "奇码和" Then kstart = 0 : kend = 27
             If k = "偶码和" Then kstart = 0 : kend = 24
             If k = "质码和" Then kstart = 0 : kend = 21
             If k = "合码和" Then kstart = 0 : kend = 27
