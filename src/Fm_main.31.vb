@@ -593,19 +593,19 @@ Partial Public Class Fm_main
                 For yy = Dgw_2xcuwei.RowCount - 1 To 0 Step -1
                     dgw_txt = ""
                     ' Column 0 holds the row number and is left out. Columns 1 to the end are
-                    ' joined with no separator, and an empty cell adds "|". The result is compared
-                    ' with the new condition joined the same way, e.g. "12", "5", "12", "K" gives
-                    ' "12512K".
+                    ' joined with "|" after each cell, and an empty cell adds only "|". The result
+                    ' is compared with the new condition joined the same way, e.g. "12", "5",
+                    ' "12", "K" gives "12|5|12|K|".
                     For dd As Integer = 1 To Dgw_2xcuwei.ColumnCount - 1
                         If Dgw_2xcuwei.Rows(yy).Cells(dd).Value = Nothing Then
                             dgw_txt = dgw_txt & "|"
                         Else
-                            dgw_txt = dgw_txt & Dgw_2xcuwei.Rows(yy).Cells(dd).Value
+                            dgw_txt = dgw_txt & Dgw_2xcuwei.Rows(yy).Cells(dd).Value & "|"
                         End If
                     Next
                     ' Only the add path runs this check. A replace can write a condition equal to
                     ' another row.
-                    If dgw_txt = first_txt & scd_txt & thr_txt & ffr_txt Then S_MsgA("已有相同条件,无需重复添加!") : Exit Sub
+                    If dgw_txt = first_txt & "|" & scd_txt & "|" & thr_txt & "|" & ffr_txt & "|" Then S_MsgA("已有相同条件,无需重复添加!") : Exit Sub
                 Next
             End If
             ' Column 0 gets RowCount + 1 as a 1-based row number. A replace below leaves that

@@ -138,9 +138,9 @@ Partial Public Class Fm_main
             For i = Dgw_5x_duangw.RowCount - 1 To 0 Step -1
                 vals = ""
                 For j = 1 To Dgw_5x_duangw.ColumnCount - 1
-                    vals = vals & Dgw_5x_duangw.Rows(i).Cells(j).Value
+                    vals = vals & Dgw_5x_duangw.Rows(i).Cells(j).Value & "|"
                 Next
-                If vals = ckm(0) & ckm(1) & ckm(2) & ckm(3) & ckm(4) & sel_num & sel_kin Then
+                If vals = ckm(0) & "|" & ckm(1) & "|" & ckm(2) & "|" & ckm(3) & "|" & ckm(4) & "|" & sel_num & "|" & sel_kin & "|" Then
                     KFun.S_MsgA("已有相同条件,无需重复添加!")
                     Exit Sub
                 End If
