@@ -283,7 +283,7 @@ Partial Public Class Fm_main
 
         r = MsgBox("提醒:" & vbCrLf & vbCrLf & _
                    "  确实要清除所有过滤设置?" & vbCrLf & vbCrLf & _
-                   "  是请按‘确定’,否则请按‘取消’!", MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, _
+                   "  是请按‘确定’,否则请按‘取消’!", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, _
                    "谨慎操作...")
 
         ' Cancel leaves every setting as it was.
