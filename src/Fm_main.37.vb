@@ -168,10 +168,11 @@ Partial Public Class Fm_main
             Dim ss As String = ""
             If Dgw_5x_xt.RowCount > 0 Then
                 For i = Dgw_5x_xt.RowCount - 1 To 0 Step -1
+                    ss = ""
                     For j = 1 To Dgw_5x_xt.ColumnCount - 1
                         ss = ss + Dgw_5x_xt.Rows(i).Cells(j).Value
                     Next
-                    If ss = Cmb_weixt.Text + sxt + syc Then KFun.S_MsgA("已有相同设置,无需重复添加!") : Exit Sub
+                    If ss = Cmb_weixt.Text + sxt + syc + sedittype Then KFun.S_MsgA("已有相同设置,无需重复添加!") : Exit Sub
                 Next
             End If
             ' Column order here (row number, type, pattern, counts, K/D) is the order S_cal_5x_xt
