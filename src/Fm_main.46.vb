@@ -304,7 +304,7 @@ Partial Public Class Fm_main
             strk = strk & F_weiyilou_3x("123", 0)(i) & vbCrLf
         Next
         s = s & strk
-        Help.ShowPopup(Me, s, New Point())
+        Help.ShowPopup(Me, s, New Point(Me.Left + 400, Me.Top + 140))
     End Sub
 
     '五星位置遗漏
