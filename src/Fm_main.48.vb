@@ -101,7 +101,7 @@ Partial Public Class Fm_main
         End If
 
         If kd = 5 Then
-            For i = F_wn_award(5, s5).count - 1 To 1 Step -1
+            For i = F_wn_award(5, s5).count To 1 Step -1
                 cc = 0
                 sd1 = Mid(CStr(F_wn_award(5, s5)(i)), (F_wn_award(5, s5)(i).length - 4), star)
                 For j = 1 To sd1.Length - 1
