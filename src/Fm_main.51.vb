@@ -114,7 +114,7 @@ Partial Public Class Fm_main
             End If
         Next
         '跟码排列组合
-        If Rowsbn - 3 > 0 Then
+        If Rowsbn - 3 >= 0 Then
             For C1 = Rowsbn - 1 To Rowsbn - 3 Step -1
                 If Dgw_d.Rows(C1).Cells(1).Value.ToString <> Nothing Then
                     arr.Add(Mid(Dgw_d.Rows(C1).Cells(1).Value, C123, LEN123))
@@ -183,7 +183,7 @@ Partial Public Class Fm_main
             End If
         Next
         '跟码排列组合
-        If Rowsbn - 3 > 0 Then
+        If Rowsbn - 3 >= 0 Then
             For C1 = Rowsbn - 1 To Rowsbn - 3 Step -1
                 If Dgw_d.Rows(C1).Cells(1).Value.ToString <> Nothing Then
                     arr.Add(Dgw_d.Rows(C1).Cells(1).Value)
