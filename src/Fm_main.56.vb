@@ -173,7 +173,7 @@ Partial Public Class Fm_main
             Dim X As MsgBoxResult = MsgBox("提醒:" & vbCrLf & vbCrLf & "    发现您已经设置了一些二星过滤项目！" & vbCrLf & vbCrLf & "    设置前是否清除已有的设置？" & vbCrLf & vbCrLf & _
                                            "  ●先清除再添加，请按‘是’，" & vbCrLf & _
                                            "  ●不清除，继续添加，请按‘否’，" & vbCrLf & _
-                                           "  ●我想考虑清楚了再决定下一步，请按‘取消’!", MsgBoxStyle.YesNoCancel + vbCritical + vbQuestion, "谨慎操作...")
+                                           "  ●我想考虑清楚了再决定下一步，请按‘取消’!", MsgBoxStyle.YesNoCancel + vbQuestion, "谨慎操作...")
             ' On Yes, existing settings are cleared before the window opens, so the new settings
             ' do not stack on the old ones.
             If X = MsgBoxResult.Yes Then
