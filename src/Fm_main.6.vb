@@ -233,10 +233,9 @@ Partial Public Class Fm_main
         Openf1.Title = "打开数字彩过滤方案..."
         Openf1.FileName = ""
 
-        ' Clears the current filters so the loaded plan does not merge with them.
-        If F_filter_set_yn() > 0 Then S_cln_filter()
-
         If Openf1.ShowDialog = Windows.Forms.DialogResult.OK Then
+            ' Clears the current filters so the loaded plan does not merge with them.
+            If F_filter_set_yn() > 0 Then S_cln_filter()
             Me.Update()
             If Openf1.FileName <> "" Then optext = Openf1.FileName
         Else
