@@ -395,7 +395,7 @@ Partial Public Class Fm_main
             & "    设置前是否清除已有的设置？" & vbCrLf & vbCrLf _
             & "  ●先清除再添加，请按‘是’，" & vbCrLf _
             & "  ●不清除，继续添加，请按‘否’，" & vbCrLf _
-            & "  ●我想考虑清楚了再决定下一步，请按‘取消’!", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, "谨慎操作...")
+            & "  ●我想考虑清楚了再决定下一步，请按‘取消’!", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "谨慎操作...")
             If msgr = MsgBoxResult.Yes Then
                 S_cln_filter()
                 S_ycsetfilter()
