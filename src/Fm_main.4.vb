@@ -461,7 +461,7 @@ Partial Public Class Fm_main
         ' strset is rebuilt before ShowDialog, so it holds the combo texts as they were when the
         ' dialog opened.
         For i = 0 To Fm_set.F_set_cmb.length - 1
-            strset = strset & Fm_set.F_set_cmb(i).text
+            strset = strset & Fm_set.F_set_cmb(i).text & vbNullChar
         Next
 
         Fm_set.ShowDialog()

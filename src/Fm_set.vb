@@ -11,9 +11,9 @@ Public Class Fm_set
         ' Shown with ShowDialog, closing only hides this form, so it keeps its settings and can be
         ' shown again.
         Dim tmps As String = "", i As Integer
-        ' The signature is every combo's text joined with no separator, in F_set_cmb order.
+        ' The signature is every combo's text, each followed by a separator, in F_set_cmb order.
         For i = 0 To F_set_cmb.length - 1
-            tmps &= F_set_cmb(i).text
+            tmps &= F_set_cmb(i).text & vbNullChar
         Next
         ' Old results are cleared only when the signature differs, and before the new one is
         ' stored.

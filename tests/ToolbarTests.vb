@@ -130,7 +130,7 @@ Public Class ToolbarTests
                                                                                 s.Close()
                                                                             End Sub)
                            Assert.True(m.Enabled)
-                           Assert.Equal(String.Concat(cmb.Select(Function(c) c.Text)), m.strset)
+                           Assert.Equal(String.Concat(cmb.Select(Function(c) c.Text & vbNullChar)), m.strset)
                            WhileShown(s, Sub() m.ToolS_set.PerformClick(), Sub()
                                                                                 Assert.Equal("3", cmb(0).Text)
                                                                                 s.Close()
