@@ -170,6 +170,7 @@ Partial Public Class Fm_main
                         dgw.Rows.Add(dgw.RowCount + 1, stmp2x)
                         stmp2x = ""
                     End If
+                    stmp2x = ""
                 End If
             Next
 
@@ -189,6 +190,7 @@ Partial Public Class Fm_main
                         dgw.Rows.Add(dgw.RowCount + 1, stmp3x)
                         stmp3x = ""
                     End If
+                    stmp3x = ""
                 End If
 
             Next
@@ -338,6 +340,7 @@ Partial Public Class Fm_main
                         D2xzi.Rows.Add(str2, 0)
                         str2 = ""
                     End If
+                    str2 = ""
                 End If
             Next
 
@@ -360,6 +363,7 @@ Partial Public Class Fm_main
                         D3xzi.Rows.Add(str2, 0)
                         str2 = ""
                     End If
+                    str2 = ""
                 End If
 
             Next
