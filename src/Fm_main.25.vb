@@ -365,7 +365,7 @@ Partial Public Class Fm_main
         ' to 2.
         If s = 1 Then kstart = 0 : kend = 9
         If s = 2 Then
-            If k = "投注和" Then kstart = 0 : kend = 2
+            If k = "投注和" Then kstart = 0 : kend = 27
             If k = "大码和" Then kstart = 0 : kend = 27
             If k = "小码和" Then kstart = 0 : kend = 12
             If k = "奇码和" Then kstart = 0 : kend = 27
