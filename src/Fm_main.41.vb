@@ -291,6 +291,9 @@ Partial Public Class Fm_main
                 Next
             End If
         Next
+        If TArr(1) Is Nothing Then
+            Exit Sub
+        End If
         KFunc.S_ComSet_Chk(F_ylouChk(), 0, 1000, 1000)
         KFunc.S_ComSet_Rad(F_ylouRad(), 0, 1000, 1000)
         Cmb_yl_va.Text = Nothing
