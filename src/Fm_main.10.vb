@@ -422,7 +422,7 @@ Partial Public Class Fm_main
         Dim I As Integer
         '第一步 询问用户是否清除:是-〉清数据 否:-> 退出
         r = MsgBox("提醒:" & vbCrLf & vbCrLf & "  确实要清除所有过滤设置?" & vbCrLf & vbCrLf & _
-                                "  是请按‘确定’,否则请按‘取消’!", MsgBoxStyle.Critical Or MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, _
+                                "  是请按‘确定’,否则请按‘取消’!", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, _
                             "谨慎操作...")
         ' Only OK goes on. Cancel leaves every setting untouched.
         If r = MsgBoxResult.Ok Then '是:执行清除 

@@ -68,7 +68,7 @@ Partial Public Class Fm_main
         End If
         ' Too few ticked '容' boxes only warns, and OK still builds the pool.
         If Zr > zrX Then
-            S = MsgBox("提醒:" & vbCrLf & vbCrLf & "    您想生成" & ComboBox10.Text & "的容错大底，" & vbCrLf & "    但您勾选的‘容’选择框个数少于" & Zr & "," & vbCrLf & "    这样，得到的容错结果可能不是您所预期的！" & vbCrLf & vbCrLf & "    继续还是返回重新设置？", vbCritical + vbQuestion + vbOKCancel, "谨慎操作...")
+            S = MsgBox("提醒:" & vbCrLf & vbCrLf & "    您想生成" & ComboBox10.Text & "的容错大底，" & vbCrLf & "    但您勾选的‘容’选择框个数少于" & Zr & "," & vbCrLf & "    这样，得到的容错结果可能不是您所预期的！" & vbCrLf & vbCrLf & "    继续还是返回重新设置？", vbQuestion + vbOKCancel, "谨慎操作...")
             If S = MsgBoxResult.Ok Then
                 S_3xRcdadi(Zh, Zr)
             Else

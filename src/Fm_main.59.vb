@@ -48,12 +48,11 @@ Partial Public Class Fm_main
         If n = 0 Then KFunc.S_MsgA("请至少勾选一个预测项后的‘滤’选择框！") : Exit Sub
         If F_5x_filter_set_yn() > 0 Then '已有设置了的过滤项目，询问是否清空？
             ' The style flags add up, so AbortRetryIgnore (2) plus OKCancel (1) gives 3, which
-            ' shows Yes/No/Cancel buttons. Critical (16) plus Question (32) gives 48, the
-            ' exclamation icon. The Case branches depend on that Yes/No/Cancel sum.
+            ' shows Yes/No/Cancel buttons. The Case branches depend on that Yes/No/Cancel sum.
             Select Case MsgBox("提醒:" & vbCrLf & vbCrLf & "    发现您已经设置了一些过滤项目！" & vbCrLf & vbCrLf &
           "    设置前是否清除已有的设置？" & vbCrLf & vbCrLf & "  ●先清除再添加，请按‘是’，" & vbCrLf &
           "  ●不清除，继续添加，请按‘否’，" & vbCrLf & "  ●我想考虑清楚了再决定下一步，请按‘取消’!",
-          vbAbortRetryIgnore + vbCritical + vbOKCancel + vbQuestion, "谨慎操作...")
+          vbAbortRetryIgnore + vbOKCancel + vbQuestion, "谨慎操作...")
                 Case vbYes
                     S_5x_cln_filter()
                     S_5x_SetYcFilter()
@@ -93,7 +92,7 @@ Partial Public Class Fm_main
         If k4 > k2 Then
             Select Case MsgBox("提醒:" & vbCrLf & vbCrLf & "    您想生成" & ComboBox13.Text & "的容错大底，" & vbCrLf &
 "    但您勾选的‘容’选择框个数少于" & k4 & "," & vbCrLf & "    这样，得到的容错结果可能不是您所预期的！" & vbCrLf & vbCrLf & "    继续还是返回重新设置？",
-vbQuestion + vbCritical + vbOKCancel, "谨慎操作...")
+vbQuestion + vbOKCancel, "谨慎操作...")
                 Case vbOK
                     S_5xRcDadi(k3, k4)
                 Case vbCancel

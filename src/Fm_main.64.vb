@@ -254,7 +254,7 @@ Partial Public Class Fm_main
         End If
         r = MsgBox("提醒:" & vbCrLf & vbCrLf & _
                    "  确实要清除所有过滤设置?" & vbCrLf & vbCrLf & _
-                   "  是请按‘确定’,否则请按‘取消’!", MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, _
+                   "  是请按‘确定’,否则请按‘取消’!", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, _
                    "谨慎操作...")
         If r <> MsgBoxResult.Ok Then Exit Sub
 
