@@ -74,6 +74,29 @@ Public Class Star2Tests
     End Sub
 
     <Fact>
+    Public Sub RuleGridAddsANewConditionOnceEvenWhereItsDigitsJoinLikeAnother()
+        Harness.Ui(Sub()
+                       Dim m = Harness.Main()
+                       NoConditions(m)
+                       m.Dgw_2xcuwei.Rows.Add(1, "12", "5", "1", "K")
+                       Dim balls = CType(Call0(m, "F_2xcuwei"), Button())
+                       For i As Integer = 0 To 19
+                           balls(i).BackColor = If(If(i < 10, "1", "25").Contains(balls(i).Text), System.Drawing.Color.HotPink, System.Drawing.Color.WhiteSmoke)
+                       Next
+                       For Each c As CheckBox In CType(Call0(m, "F_2xcuwei_selcw"), CheckBox())
+                           c.Checked = c.Text = "1"
+                       Next
+                       m.RadioButton55.Checked = True
+                       Dim add = Sub() GetType(Fm_main).GetMethod("S_add_2xcuwei", Flags).Invoke(m, {0})
+                       Assert.Empty(Harness.Dismissing(add))
+                       Assert.Equal(2, m.Dgw_2xcuwei.RowCount)
+                       Assert.Single(Harness.Dismissing(add))
+                       Assert.Equal(2, m.Dgw_2xcuwei.RowCount)
+                       NoConditions(m)
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CountBoxesKeepRowsWhoseMissesLieInTheTotalRange()
         Harness.Ui(Sub()
                        Dim m = Harness.Main()

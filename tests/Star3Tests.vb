@@ -136,10 +136,24 @@ Public Class Star3Tests
                            m.cTool_3xzi_op.PerformClick()
                            Assert.Equal({"134", "135", "234", "235"}, Bets(m))
                            Assert.Equal("4", m.Lb_num_3xzi.Text)
+                           ' A run of the wrong length is dropped, and the bets after it still load.
+                           IO.File.WriteAllLines(path, {"134", "1234", "235"})
+                           Harness.Answer(m.Openf1, path)
+                           m.cTool_3xzi_op.PerformClick()
+                           Assert.Equal({"134", "235"}, Bets(m))
                        End Sub)
         Finally
             IO.File.Delete(path)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub OmissionRuleListClickedWithNoRowChosenDoesNothing()
+        Harness.Ui(Sub()
+                       Dim m = Harness.Main()
+                       m.Dgw_3xyl.RowCount = 0
+                       Call0(m, "Dgw_3xyl_CellClick", m.Dgw_3xyl, New DataGridViewCellEventArgs(0, -1))
+                   End Sub)
     End Sub
 
     <Fact>
