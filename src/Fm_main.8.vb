@@ -13,12 +13,11 @@ Partial Public Class Fm_main
         Openf1.Title = "打开数字彩过滤方案..."
         Openf1.FileName = ""
 
-        ' Any current five-digit filter is cleared before the dialog opens, so it stays cleared
-        ' even if the user then cancels.
-        If F_5x_filter_set_yn() > 0 Then
-            S_5x_cln_filter()
-        End If
         If Openf1.ShowDialog = DialogResult.OK Then
+            ' Any current five-digit filter is cleared first, so the plan does not merge with it.
+            If F_5x_filter_set_yn() > 0 Then
+                S_5x_cln_filter()
+            End If
             ' The form is repainted once the dialog closes, before the slower restore begins.
             Me.Update()
             If Openf1.FileName <> "" Then

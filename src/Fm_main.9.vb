@@ -204,13 +204,12 @@ Partial Public Class Fm_main
         Openf1.Title = "打开数字彩过滤方案..."
         Openf1.FileName = ""
 
-        ' The loaders below only set boxes to checked and only append rows, so current settings
-        ' are cleared first; otherwise the plan would merge with them. The clearing happens before
-        ' the dialog, so cancelling also leaves the settings cleared.
-        If F_2x_filter_set_yn() > 0 Then
-            S_2x_cln_filter()
-        End If
         If Openf1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            ' The loaders below only set boxes to checked and only append rows, so current
+            ' settings are cleared first; otherwise the plan would merge with them.
+            If F_2x_filter_set_yn() > 0 Then
+                S_2x_cln_filter()
+            End If
             Me.Update()
             If Openf1.FileName <> "" Then
                 Span = Openf1.FileName
