@@ -209,7 +209,7 @@ Partial Public Class Fm_data
                 TVW.Nodes(0).Nodes(0).Nodes.Add(strtree1(i))
             Next
 
-            ' Both branches honour a1 for the strtree2 entries.
+            ' Only this branch honours a1. The other branch always adds every strtree2 entry.
             For i = 0 To a1
                 TVW.Nodes(0).Nodes(1).Nodes.Add(strtree2(i))
             Next
@@ -237,7 +237,7 @@ Partial Public Class Fm_data
             For i = 0 To strtree1.Length - 1
                 TVW.Nodes(0).Nodes(0).Nodes.Add(strtree1(i))
             Next
-            For i = 0 To a1
+            For i = 0 To strtree2.Length - 1
                 TVW.Nodes(0).Nodes(1).Nodes.Add(strtree2(i))
             Next
             For i = 0 To a2
