@@ -480,7 +480,7 @@ Partial Public Class Fm_main
     Private Sub CheckBox114_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox114.CheckedChanged
         mKFun.S_ComSet_ChkRC(F_5x_cnums_yy, CheckBox117)
     End Sub
-    Private Sub CheckBox113_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox239.CheckedChanged
+    Private Sub CheckBox239_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox239.CheckedChanged
         mKFun.S_ComSet_ChkRC(F_5x_cnums_yy, CheckBox117)
     End Sub
     Private Sub CheckBox115_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox115.CheckedChanged
