@@ -331,9 +331,8 @@ Partial Public Class Fm_data
             .Rows.Add("", "次数→")
             For i = 3 To .ColumnCount - 1
                 ' Shows each count and its share of the shown draws. Example: 12 hits in 50 draws
-                ' shows as "12   24%". The division is done in Double, so zero shown draws does
-                ' not throw.
-                .Rows(.RowCount - 1).Cells(i).Value = tg_T1(i - 3) & Space(3) & Format((((CDbl(tg_T1(i - 3))) / (CDbl(tg_NO))) * 100), "0").PadLeft(2) & "%"
+                ' shows as "12   24%". With zero shown draws the share shows as 0%.
+                .Rows(.RowCount - 1).Cells(i).Value = tg_T1(i - 3) & Space(3) & Format(If(tg_NO > 0, CDbl(tg_T1(i - 3)) / tg_NO * 100, 0), "0").PadLeft(2) & "%"
                 .Rows(.RowCount - 1).Cells(i).Style.BackColor = Color.PaleGreen
                 .Rows(.RowCount - 1).Cells(i).Style.ForeColor = Color.Black
             Next

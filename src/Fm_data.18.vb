@@ -313,9 +313,9 @@ Partial Public Class Fm_data
                 ' Each line reads "【length】count  percent". For example, 12 of 50 shown draws with
                 ' two distinct digits gives "【2】 12  24%". The last line has no line break, so no
                 ' blank line follows it.
-                H_end = H_end & "【" & i.ToString & "】" & H_N(i).ToString.PadLeft(3) & Space(2) & Format((((H_N(i) / H_js_q) * 100)), "00") & "%" & vbCrLf
+                H_end = H_end & "【" & i.ToString & "】" & H_N(i).ToString.PadLeft(3) & Space(2) & Format((((H_N(i) / Math.Max(H_js_q, 1)) * 100)), "00") & "%" & vbCrLf
             Else
-                H_end = H_end & "【" & i.ToString & "】" & H_N(i).ToString.PadLeft(3) & Space(2) & Format((((H_N(i) / H_js_q) * 100)), "00") & "%"
+                H_end = H_end & "【" & i.ToString & "】" & H_N(i).ToString.PadLeft(3) & Space(2) & Format((((H_N(i) / Math.Max(H_js_q, 1)) * 100)), "00") & "%"
             End If
 
         Next

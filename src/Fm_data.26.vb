@@ -207,14 +207,13 @@ Partial Public Class Fm_data
         Dim qus_st As String = ""
         Dim qus_bl As String = ""
         For i = 1 To qus.Length - 1
-            ' Each line gives the rows with i distinct digits and their share of k. The division
-            ' is floating point, so with no rows k is 0 and the shares show as not a number
-            ' instead of throwing.
-            qus_st &= "【" & i.ToString & "】:" & qus(i).ToString.PadLeft(4) & " " & Format(qus(i) / k * 100, "0").PadLeft(3) & "%" & vbNewLine
+            ' Each line gives the rows with i distinct digits and their share of k. With no rows
+            ' k is 0 and the shares show as 0%.
+            qus_st &= "【" & i.ToString & "】:" & qus(i).ToString.PadLeft(4) & " " & Format(qus(i) / Math.Max(k, 1) * 100, "0").PadLeft(3) & "%" & vbNewLine
         Next
         ' This is the share of rows that matched at least once earlier: 12 of 50 rows gives "
         ' 24%".
-        qus_bl = Format(m / k * 100, "0").PadLeft(4) & "%"
+        qus_bl = Format(m / Math.Max(k, 1) * 100, "0").PadLeft(4) & "%"
         '添加特别说明
         Dgw_v.Rows.Add("开奖期")
         Dgw_v.Rows.Add("数据:", "", "", "长度/次数/比率", "重出比率", "          功能说明")
