@@ -123,9 +123,9 @@ Partial Public Class Fm_data
                     j = j + 1
                     qishu = Dgw_d.Rows(i).Cells(0).Value
                     kj_data = Mid(Dgw_d.Rows(i).Cells(1).Value, hang1, hang2)
-                    ' The previous draw is read whole rather than through Mid, so every digit in
-                    ' it counts as a repeat.
-                    kj_data0 = Dgw_d.Rows(i - 1).Cells(1).Value.ToString
+                    ' The previous draw is read through the same Mid, so only its analysed
+                    ' digits count as repeats.
+                    kj_data0 = Mid(Dgw_d.Rows(i - 1).Cells(1).Value.ToString, hang1, hang2)
 
                     For k = 1 To kj_data0.Length
                         kjdata_(Val(Mid(kj_data0, k, 1))) = 1
