@@ -217,7 +217,7 @@ Partial Public Class Fm_data
                 Dim t(3) As Integer : dz(k) += 1 : t(k) = 1
                 ' A hit records the finished miss run as the longest miss and extends the hit
                 ' streak. A miss records the finished streak and extends the miss run. A run still
-                ' open at the last draw is not in the maxima; it shows only as the current value.
+                ' open at the last draw is taken into the maxima before they are shown.
                 For j = 0 To 3
                     If t(j) = 1 Then : If nz(j) >= dq(j) Then : dq(j) = nz(j) : End If
                         nz(j) = 0 : zz(j) += 1
@@ -239,6 +239,8 @@ Partial Public Class Fm_data
         Dim mc(3 - 1) As String : mc(0) = "豹  子" : mc(1) = "组选三" : mc(2) = "组选六"
 
         For i = 1 To 3
+            If nz(i) > dq(i) Then dq(i) = nz(i)
+            If zz(i) > zd(i) Then zd(i) = zz(i)
             ' The deviation is observed minus theoretical, in percentage points. Five triples in
             ' 300 draws gives 1.667 - 1.000 = 0.667.
             t1(0) = dz(i) : t1(1) = Format((dz(i) / num * 100), "0.000") : t1(2) = ll(i - 1) : t1(3) = Format(((dz(i) / num - ll1(i - 1)) * 100), "0.000") : t1(4) = dq(i).ToString
@@ -392,6 +394,8 @@ Partial Public Class Fm_data
                 End If
             End If
 
+            If lw(i) > dq(i) Then dq(i) = lw(i)
+            If lc(i) > zz(i) Then zz(i) = lc(i)
             sw(4) = dq(i).ToString : sw(5) = lw(i).ToString : If zz(i) > 0 Then : zz(i) = zz(i) - 1
             End If : sw(6) = zz(i).ToString : If lc(i) > 0 Then : lc(i) = lc(i) - 1
             End If : sw(7) = lc(i).ToString

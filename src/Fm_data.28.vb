@@ -99,9 +99,9 @@ Partial Public Class Fm_data
                 tmpvl(tmpknum) = 1
 
                 ' One-hot step over all ten values per draw. A hit closes the running gap and
-                ' extends the streak; a miss closes the streak and extends the gap. The maximum
-                ' gap is folded in only on a hit, so a gap still open at the end shows only in
-                ' 当前遗漏.
+                ' extends the streak; a miss closes the streak and extends the gap. A gap or
+                ' streak still open at the end is folded into its maximum before the rows are
+                ' shown.
                 For ii = 0 To tmpvl.Length - 1
                     If tmpvl(ii) = 1 Then
                         If YC(ii) >= ZDYL(ii) Then
@@ -169,6 +169,8 @@ Partial Public Class Fm_data
             Else
                 rowvl(3) = Format(((Count(i) / hjsqi) - jvl1(i)) * 100, "0.000")
             End If
+            If YC(i) > ZDYL(i) Then ZDYL(i) = YC(i)
+            If LC(i) > ZDLC(i) Then ZDLC(i) = LC(i)
             rowvl(4) = ZDYL(i).ToString
             rowvl(5) = YC(i).ToString
             ' A streak is shown as repeats after the first hit: hits in 3 consecutive draws show
@@ -438,6 +440,8 @@ Partial Public Class Fm_data
                     rowvl(3) = Format(((Count(i) / hjsqi) - jvl2(i)) * 100, "0.000")
                 End If
             End If
+            If YC(i) > ZDYL(i) Then ZDYL(i) = YC(i)
+            If LC(i) > ZDLC(i) Then ZDLC(i) = LC(i)
             rowvl(4) = ZDYL(i).ToString
             rowvl(5) = YC(i).ToString
             If ZDLC(i) > 0 Then ZDLC(i) -= 1
@@ -693,6 +697,8 @@ Partial Public Class Fm_data
             ' This deviation is a plain fraction, not percentage points: 0.20 observed against
             ' 0.16 theory shows 0.040.
             arrvl(3) = Format((hjsqi2 / hjsqi) - (s * s) / 100, "0.000")
+            If tmpnum1 > tmpnum2 Then tmpnum2 = tmpnum1
+            If tmpnum3 > tmpnum4 Then tmpnum4 = tmpnum3
             arrvl(4) = tmpnum2.ToString
             arrvl(5) = tmpnum1.ToString
             ' Same convention as above: a streak shows repeats after the first hit.

@@ -49,8 +49,8 @@ Partial Public Class Fm_data
                 J_tmp(Zt_hao) = 1
                 For n = 0 To J_tmp.Length - 1
                     If J_tmp(n) = 1 Then
-                        ' The longest miss is only updated when the zone comes up again. A gap
-                        ' still open at the last draw shows only in the current miss column.
+                        ' The longest miss is updated here when the zone comes up again. A gap
+                        ' still open at the last draw is taken in before the rows are shown.
                         If Z_yl(n) >= M_llc(n) Then
                             M_llc(n) = Z_yl(n)
                         Else : End If
@@ -78,6 +78,8 @@ Partial Public Class Fm_data
             ' This is the deviation in percentage points against 20% per zone. For example, 25
             ' hits in 100 draws gives 5.000, and a leading "-" marks a shortfall.
             J_jg(3) = Format(((J_ys(Khao_col) / Jsq) - 0.2) * 100, "0.000")
+            If Z_yl(Khao_col) > M_llc(Khao_col) Then M_llc(Khao_col) = Z_yl(Khao_col)
+            If T_llc(Khao_col) > Ce_llc(Khao_col) Then Ce_llc(Khao_col) = T_llc(Khao_col)
             J_jg(4) = M_llc(Khao_col).ToString
             J_jg(5) = Z_yl(Khao_col).ToString
             ' A run of k consecutive hits is shown as k-1, so a single hit shows 0. The current
@@ -207,6 +209,8 @@ Partial Public Class Fm_data
             J_jg(1) = Format((J_ys(Khao_col) / Jsq) * 100, "0.0000")
             J_jg(2) = Format(LL_jg(Khao_col) * 100, "0.0000")
             J_jg(3) = Format(((J_ys(Khao_col) / Jsq) - LL_jg(Khao_col)) * 100, "0.0000")
+            If Z_yl(Khao_col) > M_llc(Khao_col) Then M_llc(Khao_col) = Z_yl(Khao_col)
+            If T_llc(Khao_col) > Ce_llc(Khao_col) Then Ce_llc(Khao_col) = T_llc(Khao_col)
             J_jg(4) = M_llc(Khao_col).ToString
             J_jg(5) = Z_yl(Khao_col).ToString
             ' As in the zone tally, a run of k hits is shown as k-1.
