@@ -242,6 +242,7 @@ Partial Public Class Fm_data
         '-------------------------------------------------
         Dim i As Int32, j As Int32
         Dim s_num As Int32
+        Dim s_numj As Int32
         Dim qw As String
 
         Dim p As Int32
@@ -385,6 +386,7 @@ Partial Public Class Fm_data
             op(i) = ""
         Next
         ' This keeps the divisions below from dividing by zero when the file has no draws.
+        s_numj = s_num
         If s_num = 0 Then
             s_num = 1
         End If
@@ -443,7 +445,7 @@ Partial Public Class Fm_data
         Next
         '特别说明
         Dgw_v.Rows.Add()
-        Dgw_v.Rows.Add("统计期数", "最近:" & s_num & "期", "", "", "-为次数偏少")
+        Dgw_v.Rows.Add("统计期数", "最近:" & s_numj & "期", "", "", "-为次数偏少")
 
 
     End Sub

@@ -201,7 +201,7 @@ Partial Public Class Fm_data
     ''' <remarks></remarks>
     Private Sub S_TJ_zuxian(ByVal star As Integer)
         Call S_addcolu_tj(8)
-        Dim i, j, num As Integer : num = 0
+        Dim i, j, num, numj As Integer : num = 0
         Dim wz As Integer = CType(F_tjcs(star)(0), Integer) '提取数字位
         Dim th As Integer = CType(F_tjcs(star)(1), Integer) '提取几星
         Dim cy As String() = New String(9 - 1) {"组选情况", "出现次数", "目前概率", "理论概率", "偏差指数", "最大遗漏", "当前遗漏", "最大连出", "当前连出"}
@@ -230,6 +230,7 @@ Partial Public Class Fm_data
 
         ' Forcing num to 1 keeps the division defined when there are no draws, so every rate shows
         ' 0.
+        numj = num
         Dim t1(8 - 1) As String : t1(0) = "" : t1(1) = "" : t1(2) = "" : t1(3) = "" : t1(4) = "" : t1(5) = "" : t1(6) = "" : t1(7) = "" : If num = 0 Then : num = 1
         End If
         ' These match three-digit groups: 10, 270 and 720 of the 1000 outcomes are triples,
@@ -260,8 +261,8 @@ Partial Public Class Fm_data
         Next
         Dgw_v.Rows.Add()
 
-        ' num here is at least 1, even when no draws were counted.
-        Dgw_v.Rows.Add("统计期数", "最近:" & num & "期", "", "", "-为次数偏少")
+        ' numj is the count taken before that guard, so it shows 0 when no draws were counted.
+        Dgw_v.Rows.Add("统计期数", "最近:" & numj & "期", "", "", "-为次数偏少")
     End Sub
 
     ''' <summary>
@@ -272,7 +273,7 @@ Partial Public Class Fm_data
     ''' <remarks></remarks>
     Private Sub S_TJ_he(ByVal s As Integer, ByVal star As Integer)
         Call S_addcolu_tj(8)
-        Dim num, i, j, k, l As Integer : num = 0
+        Dim num, i, j, k, l, numj As Integer : num = 0
         Dim whl As Integer '提取是否连位
         ' whl only picks the header wording below; which digits are summed does not depend on it.
         If klot = 0 Or klot = 2 Or klot = 3 Or klot = 4 Or klot = 6 Or klot = 8 Or klot = 10 Then : whl = 1
@@ -356,6 +357,7 @@ Partial Public Class Fm_data
         Ws(15) = 0.03246 : Ws(16) = 0.03795 : Ws(17) = 0.04335 : Ws(18) = 0.0484 : Ws(19) = 0.0528 : Ws(20) = 0.05631 : Ws(21) = 0.05875 : Ws(22) = 0.06 : Ws(23) = 0.06 : Ws(24) = 0.05875 : Ws(25) = 0.05631 : Ws(26) = 0.0528 : Ws(27) = 0.0484 : Ws(28) = 0.04335 : Ws(29) = 0.03795 : Ws(30) = 0.03246
         Ws(31) = 0.0271 : Ws(32) = 0.02205 : Ws(33) = 0.01745 : Ws(34) = 0.0134 : Ws(35) = 0.00996 : Ws(36) = 0.00715 : Ws(37) = 0.00495 : Ws(38) = 0.0033 : Ws(39) = 0.0021 : Ws(40) = 0.00126 : Ws(41) = 0.0007 : Ws(42) = 0.00035 : Ws(43) = 0.00015 : Ws(44) = 0.00005 : Ws(45) = 0.00001
 
+        numj = num
         If num = 0 Then : num = 1
         End If
         For i = 0 To hjs
@@ -408,7 +410,7 @@ Partial Public Class Fm_data
             End If
         Next
         Dgw_v.Rows.Add()
-        Dgw_v.Rows.Add("统计期数", "最近:" & num & "期", "", "", "-为次数偏低")
+        Dgw_v.Rows.Add("统计期数", "最近:" & numj & "期", "", "", "-为次数偏低")
     End Sub
 
 End Class

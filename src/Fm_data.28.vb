@@ -377,6 +377,7 @@ Partial Public Class Fm_data
         jvl2 = {0.064, 0.048, 0.048, 0.048, 0.036, 0.036, 0.048, 0.036, 0.036, 0.048, 0.036, 0.036, 0.036, 0.027, 0.027, 0.036, 0.027, 0.027, 0.048, 0.036, 0.036, 0.036, 0.027, 0.027, 0.036, 0.027, 0.027}
 
 
+        hjsqj = hjsqi
         If hjsqi = 0 Then hjsqi = 1
 
         For i = 0 To tjsz
@@ -458,7 +459,7 @@ Partial Public Class Fm_data
         Next
 
         Dgw_v.Rows.Add()
-        Dgw_v.Rows.Add("统计期数", "最近:" & hjsqi & "期", "", "", "-为次数偏少")
+        Dgw_v.Rows.Add("统计期数", "最近:" & hjsqj & "期", "", "", "-为次数偏少")
     End Sub
 
     ''' <summary>
@@ -471,7 +472,7 @@ Partial Public Class Fm_data
 
         Dim i, ii, iii, iiii, iiiii As Integer
         Dim i2, i3, i4 As Integer
-        Dim hjsqi, hjsqi2 As Integer
+        Dim hjsqi, hjsqi2, hjsqj As Integer
 
         hjsqi = 0
         hjsqi2 = 0
@@ -688,6 +689,7 @@ Partial Public Class Fm_data
             Dim arrvl() As String
             arrvl = {"", "", "", "", "", "", "", ""}
 
+            hjsqj = hjsqi
             If hjsqi = 0 Then hjsqi = 1
             arrvl(0) = hjsqi2.ToString
             arrvl(1) = Format(hjsqi2 / hjsqi * 100, "0.000") & "%"
@@ -726,8 +728,8 @@ Partial Public Class Fm_data
         Next
 
         Dgw_v.Rows.Add()
-        ' hjsqi comes from the last set's pass. Every pass counts the same draws.
-        Dgw_v.Rows.Add("", "统计期数", "最近:" & hjsqi & "期", "", "", "-为次数偏少")
+        ' hjsqj comes from the last set's pass. Every pass counts the same draws.
+        Dgw_v.Rows.Add("", "统计期数", "最近:" & hjsqj & "期", "", "", "-为次数偏少")
 
     End Sub
 End Class

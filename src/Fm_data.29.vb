@@ -9,7 +9,7 @@ Partial Public Class Fm_data
     ''' </summary>
     Private Sub S_TJ_quduang()
         S_addcolu_tj(8)
-        Dim Khao_col, Zt_hao, Jsq, B, C, n As Integer
+        Dim Khao_col, Zt_hao, Jsq, B, C, n, Jsqj As Integer
         Jsq = 0
         B = F_tjcs(3)(0)
         C = F_tjcs(3)(1)
@@ -69,6 +69,7 @@ Partial Public Class Fm_data
         Dim J_jg(7) As String
         J_jg(0) = "" : J_jg(1) = "" : J_jg(2) = "" : J_jg(3) = "" : J_jg(4) = "" : J_jg(5) = "" : J_jg(6) = "" : J_jg(7) = ""
         ' This guards the division, and with no draws every rate is 0.
+        Jsqj = Jsq
         If Jsq = 0 Then Jsq = 1
         For Khao_col = 0 To 4
             J_jg(0) = J_ys(Khao_col).ToString
@@ -100,7 +101,7 @@ Partial Public Class Fm_data
         Next
         ' The blank row separates the footer from the statistics.
         Dgw_v.Rows.Add()
-        Dgw_v.Rows.Add("统计期数", "最近:" & Jsq & "期", "", "", "-为次数偏少")
+        Dgw_v.Rows.Add("统计期数", "最近:" & Jsqj & "期", "", "", "-为次数偏少")
     End Sub
 
     ''' <summary>
@@ -115,6 +116,7 @@ Partial Public Class Fm_data
         Dim B As Integer
         Dim C As Integer
         Dim Jsq As Integer
+        Dim Jsqj As Integer
         Jsq = 0
         B = F_tjcs(5)(0)
         C = F_tjcs(5)(1)
@@ -192,6 +194,7 @@ Partial Public Class Fm_data
         Dim J_jg(7) As String
         J_jg(0) = "" : J_jg(1) = "" : J_jg(2) = "" : J_jg(3) = "" : J_jg(4) = "" : J_jg(5) = "" : J_jg(6) = "" : J_jg(7) = ""
         Dim LL_jg(9) As Double
+        Jsqj = Jsq
         If Jsq = 0 Then Jsq = 1
 
         ' Index 0 is left at 0, and the nine values sum to 1.
@@ -228,7 +231,7 @@ Partial Public Class Fm_data
             End If
         Next
         Dgw_v.Rows.Add()
-        Dgw_v.Rows.Add("统计期数", "最近:" & Jsq & "期", "", "", "-为次数偏低")
+        Dgw_v.Rows.Add("统计期数", "最近:" & Jsqj & "期", "", "", "-为次数偏低")
     End Sub
 
     Public Function F_5xKill(ByVal str As String)
