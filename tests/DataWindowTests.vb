@@ -248,4 +248,66 @@ Public Class DataWindowTests
                        End Try
                    End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ClassTrendsCountTheChosenPeriods()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           d.Cmb_d_q.Text = "10"
+                           Dim shown As New List(Of String)
+                           For Each node In {"冷温热", "传邻孤", "复隔中", "定位冷温热", "定位传邻孤", "定位复隔中"}
+                               Choose(d, node)
+                               shown.Add(Cell(d, Enumerable.Range(0, d.Dgw_v.RowCount).First(Function(r) Cell(d, r, 0) = "统计期"), 1))
+                           Next
+                           Assert.Equal(Enumerable.Repeat("10", 6), shown)
+                       Finally
+                           Harness.Forms.Fm_data.Cmb_d_q.Text = "-----"
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HundredsStatisticsShowEachDigitsShareAndTheGapStillOpen()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           Choose(d, "三星百位")
+                           For digit As Integer = 0 To 9
+                               Dim g = digit.ToString()
+                               Assert.Equal(Format(Draws.Count(Function(s) s.Substring(0, 1) = g) / 40 * 100, "0.000") & "%", Cell(d, digit, 2))
+                           Next
+                           ' Without the last three draws, digit 1's longest gap is the one still open: 12 draws after draw 24.
+                           For k As Integer = 37 To 39
+                               Dim p = Period(k)
+                               d.Dgw_d.Rows.Cast(Of DataGridViewRow)().Single(Function(r) r.Cells(0).Value.ToString() = p).Cells(1).Value = ""
+                           Next
+                           Choose(d, "三星百位")
+                           Assert.Equal(Gap(36, Function(s) s.Substring(0, 1) = "1").ToString(), Cell(d, 1, 5))
+                       Finally
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TwoStarPositionOmissionViewShowsEachDigitsGap()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           d.Cmb_d_q.Text = "-----"
+                           Choose(d, "二星位遗")
+                           Assert.Equal(Period(39), Cell(d, 39, 0))
+                           For pos As Integer = 0 To 1
+                               For digit As Integer = 0 To 9
+                                   Dim p = pos + 1, g = digit.ToString() '十/个位
+                                   Assert.Equal(Shown(Gap(39, Function(s) s.Substring(p, 1) = g)), Cell(d, 39, 2 + pos * 10 + digit))
+                               Next
+                           Next
+                       Finally
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
 End Class
