@@ -168,9 +168,8 @@ Partial Public Class Fm_data
                         End If
                     Next
 
-                    ' The maximum takes the gap just before it is reset. A gap enters the maximum
-                    ' only when a hit closes it, so a gap still open at the last draw is not
-                    ' counted.
+                    ' The maximum takes the gap just before it is reset. A gap still open at the
+                    ' last draw is taken in before the maxima are shown.
                     If KJ_Result(kjdata_y(0)) >= Max_KJ_Result(kjdata_y(0)) Then Max_KJ_Result(kjdata_y(0)) = KJ_Result(kjdata_y(0))
                     If KJ_JB(kjdata_y(1)) >= Max_KJ_JS(kjdata_y(1)) Then Max_KJ_JS(kjdata_y(1)) = KJ_JB(kjdata_y(1))
                     If KJ_JS(kjdata_y(2)) >= Max_KJ_JG(kjdata_y(2)) Then Max_KJ_JG(kjdata_y(2)) = KJ_JS(kjdata_y(2))
@@ -314,6 +313,9 @@ Partial Public Class Fm_data
 
         Dgw_v.Rows.Add("最大遗漏")
         For i = 0 To 2
+            If KJ_Result(i) > Max_KJ_Result(i) Then Max_KJ_Result(i) = KJ_Result(i)
+            If KJ_JB(i) > Max_KJ_JS(i) Then Max_KJ_JS(i) = KJ_JB(i)
+            If KJ_JS(i) > Max_KJ_JG(i) Then Max_KJ_JG(i) = KJ_JS(i)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i + 3).Value = Max_KJ_Result(i)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i + 6).Value = Max_KJ_JS(i)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i + 9).Value = Max_KJ_JG(i)

@@ -90,7 +90,7 @@ Partial Public Class Fm_data
                 ' throws.
                 H_bj = KFun.F_bianju(H_jg)
                 ' The slot still holds the gap before this hit, so the longest gap is recorded
-                ' before the slot is reset. A gap still open at the end never reaches H_Tjmax.
+                ' before the slot is reset. A gap still open at the end is taken in below.
                 If H_TjNum(H_bj) >= H_Tjmax(H_bj) Then H_Tjmax(H_bj) = H_TjNum(H_bj)
                 ' KW marks the hit so the pass below resets it to 0 while adding 1 to every other
                 ' slot.
@@ -154,6 +154,7 @@ Partial Public Class Fm_data
             Dgw_v.Rows.Item(Dgw_v.RowCount - 1).Cells(i).Style.ForeColor = Color.Black
         Next
         For i = 0 To H_Tjmax.Length - 1
+            If H_TjNum(i) > H_Tjmax(i) Then H_Tjmax(i) = H_TjNum(i)
             ' Longest gaps above 358 are shown as 0.
             If H_Tjmax(i) > 358 Then H_Tjmax(i) = 0
         Next
@@ -336,6 +337,7 @@ Partial Public Class Fm_data
         Next
         Dgw_v.Rows.Add("最大遗漏")
         For i = 4 To Dgw_v.ColumnCount - 1
+            If H_TJ_num(i - 4) > H_Tj_max(i - 4) Then H_Tj_max(i - 4) = H_TJ_num(i - 4)
             Dgw_v.Rows.Item(Dgw_v.RowCount - 1).Cells(i).Value = H_Tj_max(i - 4)
             Dgw_v.Rows.Item(Dgw_v.RowCount - 1).Cells(i).Style.BackColor = Color.Khaki
             Dgw_v.Rows.Item(Dgw_v.RowCount - 1).Cells(i).Style.ForeColor = Color.Black

@@ -310,4 +310,24 @@ Public Class DataWindowTests
                        End Try
                    End Sub)
     End Sub
+
+    <Fact>
+    Public Sub MarginTrendsLongestGapTakesInTheGapStillOpen()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           Choose(d, "边距")
+                           Dim margin = Function(s As String) 9 - s.Max(Function(ch) Val(ch)) + s.Min(Function(ch) Val(ch))
+                           Dim r = d.Dgw_v.RowCount - 1
+                           Assert.Equal("最大遗漏", Cell(d, r, 1))
+                           For v As Integer = 0 To 9
+                               Dim w = v
+                               ' The longest run of draws without v, the one still open after draw 39 included.
+                               Assert.Equal(Enumerable.Range(0, 40).Max(Function(n) Gap(n, Function(s) margin(s) = w)).ToString(), Cell(d, r, 3 + v))
+                           Next
+                       Finally
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
 End Class
