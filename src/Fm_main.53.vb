@@ -382,20 +382,20 @@ Partial Public Class Fm_main
         If CheckBox666.Checked Then
             DW3xci = Label239.Text  '位置
             TEXT1 = P3xyc(10)
-            Dim tS63s681() As String
+            Dim SF_pair() As String
             For I = D3xzi.Rows.Count - 1 To 0 Step -1
                 R1 = 0
                 SF = D3xzi.Rows(I).Item(0)
 
                 ' Each place pair is stored in both orders, so a listed pair matches regardless of
                 ' order. Example: "385" with 百/十 gives "38" and "83".
-                ReDim tS63s681(0 To 5)
-                tS63s681(0) = Mid(SF, 1, 2)  '前 百/十
-                tS63s681(1) = Mid(SF, 2, 1) + Mid(SF, 1, 1) '12
-                tS63s681(2) = Mid(SF, 2, 2) '中 十/个
-                tS63s681(3) = Mid(SF, 3, 1) + Mid(SF, 2, 1) '23
-                tS63s681(4) = Mid(SF, 1, 1) + Mid(SF, 3, 1) '后 百/个
-                tS63s681(5) = Mid(SF, 3, 1) + Mid(SF, 1, 1) '13
+                ReDim SF_pair(0 To 5)
+                SF_pair(0) = Mid(SF, 1, 2)  '前 百/十
+                SF_pair(1) = Mid(SF, 2, 1) + Mid(SF, 1, 1) '12
+                SF_pair(2) = Mid(SF, 2, 2) '中 十/个
+                SF_pair(3) = Mid(SF, 3, 1) + Mid(SF, 2, 1) '23
+                SF_pair(4) = Mid(SF, 1, 1) + Mid(SF, 3, 1) '后 百/个
+                SF_pair(5) = Mid(SF, 3, 1) + Mid(SF, 1, 1) '13
                 If DW3xci = "百/十" Then
                     ' Exit For leaves only the J loop and K keeps going, but R1 is only ever set
                     ' to 1, so the outcome is the same.
@@ -403,7 +403,7 @@ Partial Public Class Fm_main
                         ' TEXT1 holds two-character pairs with one separator between them, so a
                         ' pair starts at every third character.
                         For J = 1 To TEXT1.Length Step 3
-                            If tS63s681(K) = Mid(TEXT1, J, 2) Then
+                            If SF_pair(K) = Mid(TEXT1, J, 2) Then
                                 R1 = 1
                                 Exit For
                             End If
@@ -412,7 +412,7 @@ Partial Public Class Fm_main
                 ElseIf DW3xci = "十/个" Then
                     For K = 2 To 3
                         For J = 1 To TEXT1.Length Step 3
-                            If tS63s681(K) = Mid(TEXT1, J, 2) Then
+                            If SF_pair(K) = Mid(TEXT1, J, 2) Then
                                 R1 = 1
                                 Exit For
                             End If
@@ -421,7 +421,7 @@ Partial Public Class Fm_main
                 ElseIf DW3xci = "百/个" Then
                     For K = 4 To 5
                         For J = 1 To TEXT1.Length Step 3
-                            If tS63s681(K) = Mid(TEXT1, J, 2) Then
+                            If SF_pair(K) = Mid(TEXT1, J, 2) Then
                                 R1 = 1
                                 Exit For
                             End If
@@ -431,7 +431,7 @@ Partial Public Class Fm_main
                 ElseIf DW3xci = "百十个" Then
                     For K = 0 To 5
                         For J = 1 To TEXT1.Length Step 3
-                            If tS63s681(K) = Mid(TEXT1, J, 2) Then
+                            If SF_pair(K) = Mid(TEXT1, J, 2) Then
                                 R1 = 1
                                 Exit For
                             End If
