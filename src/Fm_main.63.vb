@@ -182,7 +182,7 @@ Partial Public Class Fm_main
                 If hlcz = vbNullString Then hlcz = "000"
                 Dim gasc(9) As Integer, lgc_tmp As String = ""
                 For k = 1 To hlcz.Length
-                    gasc(CInt(Val(Mid(hlcz, k, 1)))) = 1
+                    gasc(Val(Mid(hlcz, k, 1))) = 1
                 Next
                 For k = 0 To 9
                     If gasc(k) = 1 Then

@@ -157,7 +157,7 @@ Public Class WebStub
 
     ' "123" -> "1 2 3" (sep " ") or "1,2,3" (sep ",").
     Private Shared Function Spread(ByVal digits As String, ByVal sep As String) As String
-        Return String.Join(sep, digits.Select(Function(ch) ch.ToString()).ToArray())
+        Return String.Join(sep, digits.Select(Function(ch) ch.ToString()))
     End Function
 
     ' 福彩3D / 排列: one row a line: 17 chars, period, 14 chars, the digits spaced ("1 2 3"), then at
