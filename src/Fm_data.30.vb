@@ -358,9 +358,11 @@ Partial Public Class Fm_data
         Next
         Bar.Value = 0
         Bar.Visible = False
-        For bb = 0 To Dgw_v.ColumnCount - 1
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(bb).Style.BackColor = Color.PaleGreen
-        Next
+        If Dgw_v.RowCount > 0 Then
+            For bb = 0 To Dgw_v.ColumnCount - 1
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(bb).Style.BackColor = Color.PaleGreen
+            Next
+        End If
         ' The final row is left out of the √ count.
         For the_Br = 0 To Dgw_v.RowCount - 2
             For bb = 3 To Dgw_v.ColumnCount - 1 Step 2

@@ -320,10 +320,12 @@ Partial Public Class Fm_data
         Next
         Bar.Value = 0
         Bar.Visible = False
-        For n = 0 To Dgw_v.ColumnCount - 1        '设置列色
-            ' The last added row is the pending or unregistered row, and it is highlighted.
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(n).Style.BackColor = Color.PaleGreen
-        Next
+        If Dgw_v.RowCount > 0 Then
+            For n = 0 To Dgw_v.ColumnCount - 1        '设置列色
+                ' The last added row is the pending or unregistered row, and it is highlighted.
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(n).Style.BackColor = Color.PaleGreen
+            Next
+        End If
         ' The last row is excluded, so its "?" is never counted as correct. Only a "√" check counts
         ' as correct.
         For i = 0 To Dgw_v.RowCount - 2

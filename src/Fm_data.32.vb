@@ -250,9 +250,11 @@ Partial Public Class Fm_data
         Bar.Value = 0 : Bar.Visible = False '影藏 
         '----------------------------
 
-        For k = 0 To Dgw_v.ColumnCount - 1 '最后一行的颜色 
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(k).Style.BackColor = Color.PaleGreen
-        Next
+        If Dgw_v.RowCount > 0 Then
+            For k = 0 To Dgw_v.ColumnCount - 1 '最后一行的颜色 
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(k).Style.BackColor = Color.PaleGreen
+            Next
+        End If
 
         ' The loop stops before the last row, so the prediction row is not counted. Any filled
         ' verify cell other than "×" counts as correct. (k1-1)/2-1 maps column 3 to 0 and column 5 to 1.

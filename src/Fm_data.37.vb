@@ -347,9 +347,11 @@ Partial Public Class Fm_data
         Bar.Value = 0
         Bar.Visible = False
         ' The last row added is the newest (possibly pending) period, so it is highlighted.
-        For N1 As Integer = 0 To Dgw_v.ColumnCount - 1
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(N1).Style.BackColor = System.Drawing.Color.PaleGreen
-        Next
+        If Dgw_v.RowCount > 0 Then
+            For N1 As Integer = 0 To Dgw_v.ColumnCount - 1
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(N1).Style.BackColor = System.Drawing.Color.PaleGreen
+            Next
+        End If
         ' The last row is counted separately below. In every row only a √ verdict counts as a hit.
         ' Column 3 maps to index 0, column 5 to index 1, and so on.
         For N As Integer = 0 To Dgw_v.RowCount - 2
@@ -362,11 +364,13 @@ Partial Public Class Fm_data
                 End If
             Next
         Next
-        For n1 As Integer = 3 To Dgw_v.ColumnCount - 1 Step 2
-            If Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(n1).Value = "√" Then
-                My1((n1 - 1) / 2 - 1) = My1((n1 - 1) / 2 - 1) + 1
-            End If
-        Next
+        If Dgw_v.RowCount > 0 Then
+            For n1 As Integer = 3 To Dgw_v.ColumnCount - 1 Step 2
+                If Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(n1).Value = "√" Then
+                    My1((n1 - 1) / 2 - 1) = My1((n1 - 1) / 2 - 1) + 1
+                End If
+            Next
+        End If
         a0 = 0
         Dgw_v.Rows.Add()
         For N1 As Integer = 2 To Dgw_v.ColumnCount - 2 Step 2

@@ -358,10 +358,12 @@ Partial Public Class Fm_data
         Bar.Visible = False
 
         '--显示结值---
-        For c_cnt = 0 To Dgw_v.ColumnCount - 1
-            ' The last row added in the loop is the newest period.
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(c_cnt).Style.BackColor = Color.PaleGreen
-        Next
+        If Dgw_v.RowCount > 0 Then
+            For c_cnt = 0 To Dgw_v.ColumnCount - 1
+                ' The last row added in the loop is the newest period.
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(c_cnt).Style.BackColor = Color.PaleGreen
+            Next
+        End If
 
         ' The newest row is left out. Only a "√" verify cell counts as right.
         For sta_row1 = 0 To Dgw_v.RowCount - 2

@@ -386,9 +386,11 @@ Partial Public Class Fm_data
         Bar.Value = 0
         Bar.Visible = False
         '--------------------------------------------------------------验证完全部期数
-        For i = 0 To Dgw_v.ColumnCount - 1    '验证完成后，最后的一行单独设置颜色
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.BackColor = System.Drawing.Color.PaleGreen
-        Next
+        If Dgw_v.RowCount > 0 Then
+            For i = 0 To Dgw_v.ColumnCount - 1    '验证完成后，最后的一行单独设置颜色
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.BackColor = System.Drawing.Color.PaleGreen
+            Next
+        End If
         ' The last data row is left out of both the recolouring and the success count. The count
         ' treats any check that is not × as correct.
         For k = 0 To Dgw_v.RowCount - 2

@@ -205,9 +205,11 @@ Partial Public Class Fm_data
                 Dgw_v.Rows(p).Cells(1).Value = Mid(Dgw_v.Rows(p).Cells(1).Value, 2, 2)
             End If
         Next
-        For b = 0 To Dgw_v.ColumnCount - 1
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(b).Style.BackColor = Color.PaleGreen
-        Next
+        If Dgw_v.RowCount > 0 Then
+            For b = 0 To Dgw_v.ColumnCount - 1
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(b).Style.BackColor = Color.PaleGreen
+            Next
+        End If
         ' Stops before the last row, which is the pending draw's row and not counted.
         For p = 0 To Dgw_v.RowCount - 2
             For b = 3 To Dgw_v.ColumnCount - 1 Step 2

@@ -586,9 +586,11 @@ Partial Public Class Fm_data
 
         With Dgw_v
 
-            For fork = 0 To Dgw_v.ColumnCount - 1
-                .Rows(Dgw_v.RowCount - 1).Cells(fork).Style.BackColor = Color.PaleGreen
-            Next
+            If .RowCount > 0 Then
+                For fork = 0 To Dgw_v.ColumnCount - 1
+                    .Rows(Dgw_v.RowCount - 1).Cells(fork).Style.BackColor = Color.PaleGreen
+                Next
+            End If
             ' Stops before the last data row, so it is highlighted but not counted. Only a √ mark
             ' counts as a hit; slot (forj-1)/2-1 maps columns 3..15 to 0..6.
             For fori = 0 To Dgw_v.RowCount - 2 '---------------先算正确符号的总数

@@ -322,10 +322,12 @@ Partial Public Class Fm_data
         Next
 
         ' Highlights the last scored row, which is the newest or pending draw.
-        For j = 0 To Dgw_v.ColumnCount - 1
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j).Style.BackColor = Color.PaleGreen
+        If Dgw_v.RowCount > 0 Then
+            For j = 0 To Dgw_v.ColumnCount - 1
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j).Style.BackColor = Color.PaleGreen
 
-        Next
+            Next
+        End If
         ' Prevents division by zero in the average and the win rate when no row was scored.
         If r = 0 Then
             r = 1

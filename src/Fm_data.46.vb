@@ -331,10 +331,12 @@ Partial Public Class Fm_data
             End If
         Next
         Dim j2 As Integer = 0
-        For j2 = 0 To Dgw_v.ColumnCount - 1
-            ' The last data row, the next undrawn period, is highlighted.
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j2).Style.BackColor = Color.PaleGreen
-        Next
+        If Dgw_v.RowCount > 0 Then
+            For j2 = 0 To Dgw_v.ColumnCount - 1
+                ' The last data row, the next undrawn period, is highlighted.
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j2).Style.BackColor = Color.PaleGreen
+            Next
+        End If
 
         If Not b_s < c_s Then c_s = b_s
         If Not c_err < c_cid Then c_cid = c_err

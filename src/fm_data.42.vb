@@ -467,9 +467,11 @@ Partial Public Class Fm_data
             End If
         Next
         ' This highlights the last evaluated row, which is the trailing row without a result.
-        For nn = 0 To Dgw_v.ColumnCount - 1
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(nn).Style.BackColor = Color.PaleGreen
-        Next
+        If Dgw_v.RowCount > 0 Then
+            For nn = 0 To Dgw_v.ColumnCount - 1
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(nn).Style.BackColor = Color.PaleGreen
+            Next
+        End If
 
         ' Stopping at RowCount - 2 leaves that trailing row out of the √ counts in bj.
         For i = 0 To Dgw_v.RowCount - 2
@@ -764,9 +766,11 @@ Partial Public Class Fm_data
                 Dgw_v.Rows(i).Cells(Dgw_v.ColumnCount - 1).Style.ForeColor = Color.Red
             End If
         Next
-        For nn = 0 To Dgw_v.ColumnCount - 1
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(nn).Style.BackColor = Color.PaleGreen
-        Next
+        If Dgw_v.RowCount > 0 Then
+            For nn = 0 To Dgw_v.ColumnCount - 1
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(nn).Style.BackColor = Color.PaleGreen
+            Next
+        End If
         For i = 0 To Dgw_v.RowCount - 2
             For nn = 2 To Dgw_v.ColumnCount - 2
                 If Dgw_v.Rows(i).Cells(nn).Value = "×" Then
