@@ -247,8 +247,10 @@ Partial Public Class Fm_data
                 If KJHSDAKW = 1 Then
                     Dgw_v.Rows.Add(RTitle, RResul)
                     ' n = 1,3,…,11 maps to ns 0…5. x_1 and y_1 are the current wrong and right
-                    ' runs; x_x and y_y are the longest. A run is folded into its maximum only
-                    ' when the opposite mark arrives.
+                    ' runs; x_x and y_y are the longest. A run is folded into its maximum when
+                    ' the opposite mark arrives, and once more after the last row. The pending
+                    ' row has no check, so it moves no run.
+                    If Dgw_d.Rows(M_X).Cells(1).Value.ToString <> Nothing Then
                     For n = 1 To a_result.Length - 1 Step 2    '遗漏统计
                         ns = (n + 1) / 2 - 1
                         If a_result(n) = "×" Then
@@ -265,6 +267,7 @@ Partial Public Class Fm_data
                             y_1(ns) = y_1(ns) + 1
                         End If
                     Next
+                    End If
                     ' Only drawn rows count toward m1. The pending row shows its predictions with
                     ' "?" in place of a check.
                     If Dgw_d.Rows(M_X).Cells(1).Value.ToString <> Nothing Then
@@ -317,6 +320,10 @@ Partial Public Class Fm_data
                 m2 = m2 + 1
                 Bar.Value = m2
             End If
+        Next
+        For ns = 0 To 5
+            If x_1(ns) > x_x(ns) Then x_x(ns) = x_1(ns)
+            If y_1(ns) > y_y(ns) Then y_y(ns) = y_1(ns)
         Next
         Bar.Value = 0
         Bar.Visible = False

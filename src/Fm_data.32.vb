@@ -167,13 +167,15 @@ Partial Public Class Fm_data
 
                 If KJHSDAKW = 1 Then
                     Dgw_v.Rows.Add(New Object() {str, strb})
+                    If Dgw_d.Rows(k).Cells(1).Value.ToString <> Nothing Then
                     For k1 = 1 To jgs.Length - 1 Step 2
                         nt = (k1 + 1) / 2 - 1
                         If jgs(k1) = "×" Then
                             ' nt is 0 for the first verify column and 1 for the second. zhs0 is
                             ' the current miss run and zlx0 the longest miss run. zdx0 is the
                             ' current hit run and zhs the longest hit run. A run is compared with
-                            ' its maximum only when the opposite outcome ends it.
+                            ' its maximum when the opposite outcome ends it, and once more after
+                            ' the last row. A row without a result moves no run.
                             If zdx0(nt) < zhs(nt) Then
                             Else
                                 zhs(nt) = zdx0(nt)
@@ -189,6 +191,7 @@ Partial Public Class Fm_data
                             zdx0(nt) = zdx0(nt) + 1
                         End If
                     Next
+                    End If
                     ' A row without a result gets "?" in both verify columns and is not counted in
                     ' zqs.
                     If Dgw_d.Rows(k).Cells(1).Value.ToString <> Nothing Then
@@ -246,6 +249,10 @@ Partial Public Class Fm_data
             If strnk Mod 100 = 0 Then
                 strnm = strnm + 1 : Bar.Value = strnm
             End If '显示进度条 
+        Next
+        For nt = 0 To 1
+            If zhs0(nt) > zlx0(nt) Then zlx0(nt) = zhs0(nt)
+            If zdx0(nt) > zhs(nt) Then zhs(nt) = zdx0(nt)
         Next
         Bar.Value = 0 : Bar.Visible = False '影藏 
         '----------------------------

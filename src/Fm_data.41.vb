@@ -481,11 +481,13 @@ Partial Public Class Fm_data
             If KJHSDAKW = 1 Then
 
                 Dgw_v.Rows.Add(a0, a6)
+                If Dgw_d.Rows(fori).Cells(1).Value.ToString <> Nothing Then
                 For c1 = 1 To an_js.Length - 1 Step 2
 
                     ' Maps mark index 1,3,...,13 to counter slot 0..6. o_qs and o_js are the
                     ' current and longest miss runs; o_dh and o_js2 are the current and longest
-                    ' hit runs. A longest run is updated only when the opposite mark ends it.
+                    ' hit runs. A longest run is updated when the opposite mark ends it, and
+                    ' once more after the last row. A row without a result moves no run.
                     tzws_st = (c1 + 1) / 2 - 1
                     If an_js(c1) = "×" Then
                         If o_dh(tzws_st) >= o_js2(tzws_st) Then
@@ -502,6 +504,7 @@ Partial Public Class Fm_data
                     End If
 
                 Next
+                End If
 
                 ' A row with no result yet gets the filter outputs, and "?" in place of the marks.
                 ' kcs_d counts only rows that have a result.
@@ -580,6 +583,10 @@ Partial Public Class Fm_data
                 w_s7 = w_s7 + 1
                 Bar.Value = w_s7
             End If
+        Next
+        For c1 = 0 To 6
+            If o_qs(c1) > o_js(c1) Then o_js(c1) = o_qs(c1)
+            If o_dh(c1) > o_js2(c1) Then o_js2(c1) = o_dh(c1)
         Next
         Bar.Value = 0
         Bar.Visible = False

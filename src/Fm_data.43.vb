@@ -395,6 +395,7 @@ Partial Public Class Fm_data
 
                 '--- add row value
                 Dgw_v.Rows.Add(qn, kill_hew_yn)
+                If Dgw_d.Rows(row_i).Cells(1).Value.ToString <> Nothing Then
                 For i = 0 To all_yn.Length - 1
                     If all_hit(i) = "×" Then
                         err_no += 1 '--- Error count
@@ -408,6 +409,7 @@ Partial Public Class Fm_data
                         lianxu_ok(i) += 1
                     End If
                 Next
+                End If
                 If Dgw_d.Rows(row_i).Cells(1).Value.ToString <> Nothing Then
                     count_no += 1
                     For i = 2 To Dgw_v.ColumnCount - 2
@@ -426,6 +428,10 @@ Partial Public Class Fm_data
                 bar_row_i += 1
                 Bar.Value = bar_row_i
             End If
+        Next
+        For i = 0 To 9
+            If lianxu_no(i) > mis_before(i) Then mis_before(i) = lianxu_no(i)
+            If lianxu_ok(i) > mis_last(i) Then mis_last(i) = lianxu_ok(i)
         Next
 
         '--- for display all number hit

@@ -424,6 +424,7 @@ Partial Public Class Fm_data
 
                 '添加和显示值
                 Dgw_v.Rows.Add(c1, c2)
+                If Dgw_d.Rows(i).Cells(1).Value.ToString <> Nothing Then
                 For nn = 0 To zj.Length - 1
                     If szj(nn) = "×" Then
                         gs = gs + 1
@@ -434,6 +435,7 @@ Partial Public Class Fm_data
                         b4(nn) = 0 : b2(nn) = b2(nn) + 1
                     End If
                 Next
+                End If
 
                 ' The trailing row with no result shows "?" and gets no total. rq and b1 count
                 ' only real draws.
@@ -456,6 +458,10 @@ Partial Public Class Fm_data
             If ks Mod 100 = 0 Then
                 hw = hw + 1 : Bar.Value = hw
             End If
+        Next
+        For nn = 0 To 12
+            If b2(nn) > b3(nn) Then b3(nn) = b2(nn)
+            If b4(nn) > b5(nn) Then b5(nn) = b4(nn)
         Next
         '调节进度条
         Bar.Value = 0 : Bar.Visible = False
@@ -729,6 +735,7 @@ Partial Public Class Fm_data
 
                 '添加和显示值
                 Dgw_v.Rows.Add(c1, c2)
+                If Dgw_d.Rows(i).Cells(1).Value.ToString <> Nothing Then
                 For nn = 0 To zj.Length - 1
                     If szj(nn) = "×" Then
                         gs = gs + 1
@@ -739,6 +746,7 @@ Partial Public Class Fm_data
                         b4(nn) = 0 : b2(nn) = b2(nn) + 1
                     End If
                 Next
+                End If
 
                 If Dgw_d.Rows(i).Cells(1).Value.ToString <> Nothing Then
                     rq = rq + 1
@@ -757,6 +765,10 @@ Partial Public Class Fm_data
             If ks Mod 100 = 0 Then
                 hw = hw + 1 : Bar.Value = hw
             End If
+        Next
+        For nn = 0 To 11
+            If b2(nn) > b3(nn) Then b3(nn) = b2(nn)
+            If b4(nn) > b5(nn) Then b5(nn) = b4(nn)
         Next
         Bar.Value = 0 : Bar.Visible = False
 
