@@ -263,14 +263,14 @@ Partial Public Class Fm_data
             Next
         End If
 
-        ' The loop stops before the last row, so the prediction row is not counted. Any filled
-        ' verify cell other than "×" counts as correct. (k1-1)/2-1 maps column 3 to 0 and column 5 to 1.
+        ' The loop stops before the last row, so the prediction row is not counted. Only a "√"
+        ' verify cell counts as correct. (k1-1)/2-1 maps column 3 to 0 and column 5 to 1.
         For k = 0 To Dgw_v.RowCount - 2 '统计正确 
             For k1 = 3 To Dgw_v.ColumnCount - 1 Step 2
                 If Dgw_v.Rows(k).Cells(k1).Value = "×" Then
                     Dgw_v.Rows(k).Cells(k1).Style.ForeColor = Color.Black
                     Dgw_v.Rows(k).Cells(k1).Style.BackColor = Color.LightGray
-                ElseIf Dgw_v.Rows(k).Cells(k1).Value IsNot Nothing Then
+                ElseIf Dgw_v.Rows(k).Cells(k1).Value = "√" Then
                     zcs((k1 - 1) / 2 - 1) = zcs((k1 - 1) / 2 - 1) + 1
                 End If
             Next
