@@ -398,7 +398,7 @@ Partial Public Class Fm_data
         For the_Br = 3 To Dgw_v.ColumnCount - 1 Step 2
             ' For example, 30 correct out of 40 gives "75%". PadLeft keeps single-digit rates
             ' aligned.
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(the_Br).Value = Format((b_count((the_Br - 1) / 2 - 1) / JG_7) * 100, "0").PadLeft(2) + "%"
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(the_Br).Value = Format((b_count((the_Br - 1) / 2 - 1) / Math.Max(JG_7, 1)) * 100, "0").PadLeft(2) + "%"
         Next
         Dgw_v.Rows.Add()
         Dgw_v.Rows.Add("", "最大连错")
