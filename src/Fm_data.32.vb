@@ -385,7 +385,7 @@ Partial Public Class Fm_data
         ElseIf ge = 3 Then
             nzhs(0) = nzhs(0) Mod 4
             For k = 1 To 2
-                nzhs(k) = nzhs(k) Mod 2
+                nzhs(k) = nzhs(k) Mod 3
             Next
             For k = 0 To 2
                 str = str + Mid(cdsz(k), nzhs(k) + 1, 1)
@@ -551,7 +551,7 @@ Partial Public Class Fm_data
         ElseIf ge = 3 Then
             nzhs(0) = nzhs(0) Mod 4
             For k = 1 To 2
-                nzhs(k) = nzhs(k) Mod 2
+                nzhs(k) = nzhs(k) Mod 3
             Next
             For k = 0 To 2
                 str_k = str_k + Mid(cdsz(k), nzhs(k) + 1, 1)
