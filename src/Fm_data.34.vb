@@ -177,9 +177,9 @@ Partial Public Class Fm_data
             Next
             For i = 4 To 5
                 new_num4(i) = new_num4(i) Mod 2
-                ' Picks the whole element Ba4(4) or Ba4(5). Both passes choose from the same pair,
-                ' so one digit can be appended twice.
-                str3 = str3 & Ba4(new_num4(i) + 4)
+                ' Ba4(4) and Ba4(5) are single digits and are always added, as hh(4) and hh(5)
+                ' in F_JH_Fushi, so 4 and 5 are among the six units candidates.
+                str3 = str3 & Ba4(i)
             Next
             '***  三位位码判断  ***
             str1 = KFun.F_Sort_Delkr(str1, akill, 4, jx1)
@@ -199,7 +199,7 @@ Partial Public Class Fm_data
             Next
             For i = 4 To 5
                 new_num3(i) = new_num3(i) Mod 2
-                str2 = str2 & Ba4(new_num3(i) + 4)
+                str2 = str2 & Ba4(i)
             Next
             '*** 个 ***
             For i = 0 To 2
