@@ -330,4 +330,112 @@ Public Class DataWindowTests
                        End Try
                    End Sub)
     End Sub
+
+    ''' <summary>The first row of Dgw_v whose cell c reads text.</summary>
+    Private Shared Function RowOf(ByVal d As Fm_data, ByVal c As Integer, ByVal text As String) As Integer
+        Return Enumerable.Range(0, d.Dgw_v.RowCount).First(Function(r) Cell(d, r, c) = text)
+    End Function
+
+    ''' <summary>The rows of a back-test view above its summary, each naming a period.</summary>
+    Private Shared Function DataRows(ByVal d As Fm_data) As Integer()
+        Return Enumerable.Range(0, d.Dgw_v.RowCount).TakeWhile(Function(r) Cell(d, r, 0) <> "").ToArray()
+    End Function
+
+    ''' <summary>The check columns of a back-test view: those where its summary row r shows a number.</summary>
+    Private Shared Function Checks(ByVal d As Fm_data, ByVal r As Integer) As Integer()
+        Return Enumerable.Range(2, d.Dgw_v.ColumnCount - 2).Where(Function(c) IsNumeric(Cell(d, r, c))).ToArray()
+    End Function
+
+    ''' <summary>The longest run of mark in column c of the data rows; cells without a check neither end nor extend it.</summary>
+    Private Shared Function Run(ByVal d As Fm_data, ByVal c As Integer, ByVal mark As String) As Integer
+        Dim n = 0, most = 0
+        For Each r In DataRows(d)
+            Dim v = Cell(d, r, c)
+            If v = mark Then n += 1 Else If v = "√" Or v = "×" Then n = 0
+            most = Math.Max(most, n)
+        Next
+        Return most
+    End Function
+
+    <Fact>
+    Public Sub BackTestsCountOnlyCheckedHitsAsCorrect()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           For Each q In {"-----", "3"}
+                               d.Cmb_d_q.Text = q
+                               For Each node In {"3星第123489项", "3星第5-7项", "2星第4-10项"}
+                                   Choose(d, node)
+                                   ' The last two drawn periods show "[未注册]" and have no checks to count.
+                                   Dim ok = RowOf(d, 1, "正确期数"), all = RowOf(d, 0, "统计期数")
+                                   For Each c In Checks(d, ok)
+                                       Dim k = c
+                                       Assert.Equal(DataRows(d).Count(Function(r) Cell(d, r, k) = "√"), CInt(Cell(d, ok, c)))
+                                       Assert.InRange(CInt(Cell(d, ok, c)), 0, CInt(Cell(d, all, c)))
+                                   Next
+                               Next
+                           Next
+                       Finally
+                           Harness.Forms.Fm_data.Cmb_d_q.Text = "-----"
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BackTestsLongestRunsIncludeTheLastRun()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           For Each q In {"-----", "1", "3"}
+                               d.Cmb_d_q.Text = q
+                               For Each node In {"3星第123489项", "3星第5-7项", "3星第10-13项", "3星预测总容错", "2星第1-3项", "2星第4-10项", "2星预测总容错"}
+                                   Choose(d, node)
+                                   Dim miss = RowOf(d, 1, "最大连错"), hit = RowOf(d, 1, "最大连对")
+                                   For Each c In Checks(d, miss)
+                                       Assert.Equal(Run(d, c, "×"), CInt(Cell(d, miss, c)))
+                                       Assert.Equal(Run(d, c, "√"), CInt(Cell(d, hit, c)))
+                                   Next
+                               Next
+                           Next
+                       Finally
+                           Harness.Forms.Fm_data.Cmb_d_q.Text = "-----"
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BackTestsOpenWithoutRowsForAPeriodCountThatIsNoNumber()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           Choose(d, "3星第123489项")
+                           d.Cmb_d_q.Text = "x" 'reads as 0 periods
+                           For Each node In {"3星第123489项", "3星第5-7项", "3星第10-13项", "3星预测总容错", "3星一键中奖", "2星第1-3项", "2星第4-10项", "2星预测总容错", "2星一键中奖"}
+                               Choose(d, node)
+                               Assert.Empty(DataRows(d))
+                           Next
+                       Finally
+                           Harness.Forms.Fm_data.Cmb_d_q.Text = "-----"
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ThreeStarOneKeyLongestMissRunLeavesOutThePeriodToCome()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           d.Cmb_d_q.Text = "3"
+                           Choose(d, "3星一键中奖")
+                           Assert.Equal("?", Cell(d, DataRows(d).Last(), 3)) 'the period to come, no miss
+                           Assert.Equal(Run(d, 3, "×"), CInt(Cell(d, RowOf(d, 1, "最大连错:"), 3)))
+                       Finally
+                           Harness.Forms.Fm_data.Cmb_d_q.Text = "-----"
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
 End Class
