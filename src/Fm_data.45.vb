@@ -265,7 +265,10 @@ Partial Public Class Fm_data
                 End If
 
 
-                If T > 0 Then
+                If Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(1).Value.ToString = vbNullString Then
+                    ' A row without a result shows "?" and is neither a hit nor a miss.
+                    Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(3).Value = "?"
+                ElseIf T > 0 Then
                     k += 1
                     If Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(1).Value.ToString <> vbNullString Then
                         Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(3).Value = "×"

@@ -424,14 +424,17 @@ Public Class DataWindowTests
     End Sub
 
     <Fact>
-    Public Sub ThreeStarOneKeyLongestMissRunLeavesOutThePeriodToCome()
+    Public Sub OneKeyBackTestsLeaveThePeriodToComeOutOfTheirCounts()
         Harness.Ui(Sub()
                        Try
                            Dim d = Open()
                            d.Cmb_d_q.Text = "3"
-                           Choose(d, "3星一键中奖")
-                           Assert.Equal("?", Cell(d, DataRows(d).Last(), 3)) 'the period to come, no miss
-                           Assert.Equal(Run(d, 3, "×"), CInt(Cell(d, RowOf(d, 1, "最大连错:"), 3)))
+                           For Each node In {"3星一键中奖", "2星一键中奖"}
+                               Choose(d, node)
+                               Assert.Equal("?", Cell(d, DataRows(d).Last(), 3)) 'the period to come, no miss
+                               Assert.Equal(Run(d, 3, "×"), CInt(Cell(d, RowOf(d, 1, "最大连错:"), 3)))
+                               Assert.Equal(DataRows(d).Count(Function(r) Cell(d, r, 3) = "√"), CInt(Cell(d, RowOf(d, 1, "正确期数:"), 3)))
+                           Next
                        Finally
                            Harness.Forms.Fm_data.Cmb_d_q.Text = "-----"
                            Remove()
