@@ -174,6 +174,9 @@ Public Class DataWindowTests
                            Assert.Equal("●", Cell(d, r, 5))
                            click()
                            Assert.Equal("", Cell(d, r, 5))
+                           ' Another lottery empties the grid and leaves the label; a click on its header then does nothing.
+                           d.Dgw_v.RowCount = 0
+                           GetType(Fm_data).GetMethod("Dgw_v_CellCliCLK", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d, {d.Dgw_v, New DataGridViewCellEventArgs(0, -1)})
                        Finally
                            Remove()
                        End Try
