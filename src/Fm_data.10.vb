@@ -94,8 +94,8 @@ Partial Public Class Fm_data
                 '数字化开号
                 k_icol = Fm_main.F_cal_updn(kq_code)
                 ' The gap is read before the hit resets it, so ijs keeps the longest run that
-                ' ended in a hit. A run still open at the last draw is not included, and draws
-                ' before the shown window still count.
+                ' ended in a hit. A run still open at the last draw is taken in before ijs is
+                ' shown, and draws before the shown window still count.
                 If Not (iloutp(k_icol) < ijs(k_icol)) Then
                     ijs(k_icol) = iloutp(k_icol)    '最大
                 End If
@@ -167,6 +167,7 @@ Partial Public Class Fm_data
 
         Dgw_v.Rows.Add("最大遗漏")
         For i = 3 To Dgw_v.ColumnCount - 1 '标题 '升降
+            If iloutp(i - 3) > ijs(i - 3) Then ijs(i - 3) = iloutp(i - 3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Value = ijs(i - 3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.ForeColor = Color.Black '需要在最后一行特殊设色，要放循环外否则会冲掉下序数字
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.BackColor = Color.Khaki '需要在最后一行特殊设色，要放循环外否则会冲掉下序数字
@@ -339,6 +340,7 @@ Partial Public Class Fm_data
         Next
         Dgw_v.Rows.Add("最大遗漏")
         For i = 3 To Dgw_v.ColumnCount - 1 '标题 '升降
+            If iloutp(i - 3) > ijs(i - 3) Then ijs(i - 3) = iloutp(i - 3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Value = ijs(i - 3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.ForeColor = Color.Black '需要在最后一行特殊设色，要放循环外否则会冲掉下序数字
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.BackColor = Color.Khaki '需要在最后一行特殊设色，要放循环外否则会冲掉下序数字

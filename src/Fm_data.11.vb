@@ -385,12 +385,17 @@ Partial Public Class Fm_data
         '-----
         Dgw_v.Rows.Add("最大遗漏")
         For cn5 = 3 To 12
+            If o_sut(cn5 - 3) > m_sut(cn5 - 3) Then m_sut(cn5 - 3) = o_sut(cn5 - 3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(cn5).Value = m_sut(cn5 - 3)
         Next
         For cn3 = 0 To 2
+            If o_sut3(cn3) > m_sut3(cn3) Then m_sut3(cn3) = o_sut3(cn3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(cn3 + 13).Value = m_sut3(cn3)
         Next
         For cn3 = 0 To 1
+            If b_sut2(cn3) > bt_sut2(cn3) Then bt_sut2(cn3) = b_sut2(cn3)
+            If b_sut3(cn3) > bt_sut3(cn3) Then bt_sut3(cn3) = b_sut3(cn3)
+            If o_sut2(cn3) > m_sut2(cn3) Then m_sut2(cn3) = o_sut2(cn3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(cn3 + 16).Value = bt_sut2(cn3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(cn3 + 18).Value = bt_sut3(cn3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(cn3 + 20).Value = m_sut2(cn3)
@@ -563,6 +568,7 @@ Partial Public Class Fm_data
         '-----
         Dgw_v.Rows.Add("最大遗漏")
         For cn5 = 3 To Dgw_v.ColumnCount - 1
+            If K_sut(cn5 - 3) > bsut(cn5 - 3) Then bsut(cn5 - 3) = K_sut(cn5 - 3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(cn5).Value = bsut(cn5 - 3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(cn5).Style.ForeColor = Color.Black
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(cn5).Style.BackColor = Color.Khaki

@@ -128,7 +128,7 @@ Partial Public Class Fm_data
                     For X_Count = 0 To QU.Length - 1
                         If QU(X_Count) = 0 Then                             ' 遗漏期数赋值
                             ' Hit counts cover only the displayed rows. Longest gaps cover every
-                            ' row, but a gap still open at the last draw is not included.
+                            ' row, the gap still open at the last draw included.
                             QU_M(X_Count) += 1
                             Dgw_v.Rows(D_row - 1).Cells(X_Count + 3).Value = "●"
                             Dgw_v.Rows(D_row - 1).Cells(X_Count + 3).Style.ForeColor = Color.Blue
@@ -174,6 +174,7 @@ Partial Public Class Fm_data
 
         Dgw_v.Rows.Add("最大遗漏")                               ' 最大遗漏写入 DGW 表最后
         For Rn = 3 To Dgw_v.ColumnCount - 1
+            If QU(Rn - 3) > QL(Rn - 3) Then QL(Rn - 3) = QU(Rn - 3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(Rn).Value = QL(Rn - 3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(Rn).Style.ForeColor = Color.Black
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(Rn).Style.BackColor = Color.Khaki
@@ -446,6 +447,9 @@ Partial Public Class Fm_data
 
         Dgw_v.Rows.Add("最大遗漏")                               ' 最大遗漏写入 DGW 表最后
         For Rn = 0 To 1
+            If QU(Rn) > Wq_U(Rn) Then Wq_U(Rn) = QU(Rn)
+            If QL(Rn) > Wq_L(Rn) Then Wq_L(Rn) = QL(Rn)
+            If QU_M(Rn) > Wq_M(Rn) Then Wq_M(Rn) = QU_M(Rn)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(Rn + 3).Value = Wq_U(Rn)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(Rn + 5).Value = Wq_L(Rn)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(Rn + 7).Value = Wq_M(Rn)

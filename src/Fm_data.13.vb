@@ -270,6 +270,9 @@ Partial Public Class Fm_data
         Next
         Me.Dgw_v.Rows.Add("最大遗漏")
         For a = 0 To 2
+            If nnn(a) > qz_a(a) Then qz_a(a) = nnn(a)
+            If nnn1(a) > qz_a1(a) Then qz_a1(a) = nnn1(a)
+            If nnn2(a) > qz_a2(a) Then qz_a2(a) = nnn2(a)
             Me.Dgw_v.Rows(Me.Dgw_v.RowCount - 1).Cells(a + 3).Value = qz_a(a)
             Me.Dgw_v.Rows(Me.Dgw_v.RowCount - 1).Cells(a + 6).Value = qz_a1(a)
             Me.Dgw_v.Rows(Me.Dgw_v.RowCount - 1).Cells(a + 9).Value = qz_a2(a)
@@ -450,8 +453,9 @@ Partial Public Class Fm_data
                     Else : kkn = F_TxtFGZ(t_qh1, t_qh2)
                     End If
 
-                    ' Same rule as the remainder view: the longest absence is updated only when
-                    ' the pattern hits again, before its counter is reset.
+                    ' Same rule as the remainder view: the longest absence is updated when the
+                    ' pattern hits again, before its counter is reset, and for the absence still
+                    ' open at the end before it is shown.
                     If qz_n(kkn) < qz_c(kkn) Then
                     Else
                         qz_c(kkn) = qz_n(kkn)
@@ -512,6 +516,7 @@ Partial Public Class Fm_data
         Next
         Me.Dgw_v.Rows.Add("最大遗漏")
         For a = 3 To Me.Dgw_v.ColumnCount - 1
+            If qz_n(a - 3) > qz_c(a - 3) Then qz_c(a - 3) = qz_n(a - 3)
             Me.Dgw_v.Rows(Me.Dgw_v.RowCount - 1).Cells(a).Value = qz_c(a - 3)
             Me.Dgw_v.Rows(Me.Dgw_v.RowCount - 1).Cells(a).Style.ForeColor = Color.Black
             Me.Dgw_v.Rows(Me.Dgw_v.RowCount - 1).Cells(a).Style.BackColor = Color.Khaki

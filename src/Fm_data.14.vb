@@ -163,7 +163,7 @@ Partial Public Class Fm_data
                 Next i1
                 ' The hit category's running gap is compared with its longest before the reset
                 ' below; reversing these steps would lose the gap that just ended. Gaps still open
-                ' after the last draw never reach the longest-gap row.
+                ' after the last draw are taken in before the longest-gap row is shown.
                 If Not A_zsh_b(Bzhong(0)) < A_zsh_b_max(Bzhong(0)) Then
                     A_zsh_b_max(Bzhong(0)) = A_zsh_b(Bzhong(0))
                 End If
@@ -308,6 +308,9 @@ Partial Public Class Fm_data
 
         Dgw_v.Rows.Add("最大遗漏")
         For A = 0 To 2
+            If A_zsh_b(A) > A_zsh_b_max(A) Then A_zsh_b_max(A) = A_zsh_b(A)
+            If A_zsh_s(A) > A_zsh_s_max(A) Then A_zsh_s_max(A) = A_zsh_s(A)
+            If A_zsh_g(A) > A_zsh_g_max(A) Then A_zsh_g_max(A) = A_zsh_g(A)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(A + 3).Value = A_zsh_b_max(A)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(A + 6).Value = A_zsh_s_max(A)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(A + 9).Value = A_zsh_g_max(A)
@@ -635,6 +638,9 @@ Partial Public Class Fm_data
 
         Dgw_v.Rows.Add("最大遗漏")
         For A = 0 To 2
+            If A_zsh_b(A) > A_zsh_b_max(A) Then A_zsh_b_max(A) = A_zsh_b(A)
+            If A_zsh_s(A) > A_zsh_s_max(A) Then A_zsh_s_max(A) = A_zsh_s(A)
+            If A_zsh_g(A) > A_zsh_g_max(A) Then A_zsh_g_max(A) = A_zsh_g(A)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(A + 3).Value = A_zsh_b_max(A)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(A + 6).Value = A_zsh_s_max(A)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(A + 9).Value = A_zsh_g_max(A)

@@ -180,8 +180,8 @@ Partial Public Class Fm_data
 
 #Region "   ← ↓ 未遗漏值"
                     ' The longest gap is taken from the gap that is ending, before it is reset. A
-                    ' gap still open after the last draw is not counted. Example: class 2 at gap 4
-                    ' with max 3 becomes max 4 and gap 0.
+                    ' gap still open after the last draw is taken in before the maxima are shown.
+                    ' Example: class 2 at gap 4 with max 3 becomes max 4 and gap 0.
                     If BZZi(FGZbi_huan(0)) < BZZi_max(FGZbi_huan(0)) Then
                     Else
                         BZZi_max(FGZbi_huan(0)) = BZZi(FGZbi_huan(0))
@@ -329,6 +329,9 @@ Partial Public Class Fm_data
         Next
         Me.Dgw_v.Rows.Add("最大遗漏")
         For n = 0 To 2
+            If BZZi(n) > BZZi_max(n) Then BZZi_max(n) = BZZi(n)
+            If SZZi(n) > SZZi_max(n) Then SZZi_max(n) = SZZi(n)
+            If ZZZi(n) > ZZZi_max(n) Then ZZZi_max(n) = ZZZi(n)
             Me.Dgw_v.Rows(Me.Dgw_v.RowCount - 1).Cells(n + 3).Value = BZZi_max(n)
             Me.Dgw_v.Rows(Me.Dgw_v.RowCount - 1).Cells(n + 6).Value = SZZi_max(n)
             Me.Dgw_v.Rows(Me.Dgw_v.RowCount - 1).Cells(n + 9).Value = ZZZi_max(n)
@@ -489,6 +492,7 @@ Partial Public Class Fm_data
         Next
         Me.Dgw_v.Rows.Add("最大遗漏")
         For i = 3 To Me.Dgw_v.ColumnCount - 1
+            If LmNum_ok_s_ci(i - 3) > LmNum_v_zzhi_max(i - 3) Then LmNum_v_zzhi_max(i - 3) = LmNum_ok_s_ci(i - 3)
             Me.Dgw_v.Rows(Me.Dgw_v.RowCount - 1).Cells(i).Value = LmNum_v_zzhi_max(i - 3)
             Me.Dgw_v.Rows(Me.Dgw_v.RowCount - 1).Cells(i).Style.BackColor = Color.Khaki
             Me.Dgw_v.Rows(Me.Dgw_v.RowCount - 1).Cells(i).Style.ForeColor = Color.Black

@@ -89,9 +89,9 @@ Partial Public Class Fm_data
                 v_Vlue = Mid(CStr(Dgw_d.Rows(ib).Cells(1).Value), i9, i3)
                 ' ic indexes arrays sized 0 to 9, so F_modnum must return 0 to 9 here.
                 ic = KFun.F_modnum(v_Vlue)
-                ' A longest gap is only recorded when the value comes back, so a gap still open
-                ' after the last draw is not counted. Example: a value hit at draws 1 and 5
-                ' reaches 3 during draws 2 to 4, and 3 is stored at draw 5.
+                ' A longest gap is recorded when the value comes back, and a gap still open after
+                ' the last draw is taken in before the row is shown. Example: a value hit at draws
+                ' 1 and 5 reaches 3 during draws 2 to 4, and 3 is stored at draw 5.
                 If tg_H(ic) >= tg_T2(ic) Then
                     tg_T2(ic) = tg_H(ic) '高遗漏
                 End If
@@ -159,6 +159,7 @@ Partial Public Class Fm_data
             Next
             .Rows.Add("最大遗漏")
             For i = 3 To .ColumnCount - 1
+                If tg_H(i - 3) > tg_T2(i - 3) Then tg_T2(i - 3) = tg_H(i - 3)
                 .Rows(.RowCount - 1).Cells(i).Value = tg_T2(i - 3)
                 .Rows(.RowCount - 1).Cells(i).Style.BackColor = Color.Khaki
                 .Rows(.RowCount - 1).Cells(i).Style.ForeColor = Color.Black
@@ -338,6 +339,7 @@ Partial Public Class Fm_data
             Next
             ' Longest gaps above 358 are shown as 0 in the last row.
             For ib = 0 To tg_T2.Length - 1
+                If tg_H(ib) > tg_T2(ib) Then tg_T2(ib) = tg_H(ib)
                 If tg_T2(ib) > 358 Then tg_T2(ib) = 0
             Next
             .Rows.Add("", "最大遗漏")
@@ -419,8 +421,8 @@ Partial Public Class Fm_data
                     v_Lot = Mid(Dgw_d.Rows(ib).Cells(1).Value.ToString, i9, i) '得到号码
                     ' ic must be 0 to 8, because tg_Op, tg_op1 and tg_pbol have nine slots.
                     ic = KFun.F_Pbol_3D(v_Lot, szi)
-                    ' The longest gap is recorded before the KW reset, as in the other tables, and
-                    ' only when the value comes back.
+                    ' The longest gap is recorded before the KW reset, as in the other tables, when
+                    ' the value comes back; the gap still open at the end is taken in below.
                     If tg_Op(ic) >= tg_op1(ic) Then tg_op1(ic) = tg_Op(ic) '高遗漏
                     tg_Op(ic) = KW
                     For k = 0 To tg_Op.Length - 1
@@ -476,6 +478,7 @@ Partial Public Class Fm_data
             Next
             ' Longest gaps above 358 are shown as 0 here too.
             For ib = 0 To tg_op1.Length - 1
+                If tg_Op(ib) > tg_op1(ib) Then tg_op1(ib) = tg_Op(ib)
                 If tg_op1(ib) > 358 Then
                     tg_op1(ib) = 0
                 End If

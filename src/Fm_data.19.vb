@@ -281,6 +281,11 @@ Partial Public Class Fm_data
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.BackColor = Color.Khaki
         Next
         For i = 0 To 5
+            If ItsGy(i) > ItsGy_cz(i) Then ItsGy_cz(i) = ItsGy(i)
+            If ItsZf(i) > ItsZf_cz(i) Then ItsZf_cz(i) = ItsZf(i)
+            If ItsDx(i) > ItsDx_cz(i) Then ItsDx_cz(i) = ItsDx(i)
+            If ItsBz(i) > ItsBz_cz(i) Then ItsBz_cz(i) = ItsBz(i)
+            If ItsDz(i) > ItsDz_cz(i) Then ItsDz_cz(i) = ItsDz(i)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i + 2).Value = ItsGy_cz(i)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i + 8).Value = ItsZf_cz(i)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i + 14).Value = ItsDx_cz(i)
@@ -431,6 +436,7 @@ Partial Public Class Fm_data
 
         Dgw_v.Rows.Add("最大遗漏")
         For i = 3 To Dgw_v.ColumnCount - 1
+            If It_wz(i - 3) > It_wz_cz(i - 3) Then It_wz_cz(i - 3) = It_wz(i - 3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Value = It_wz_cz(i - 3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.BackColor = Color.Khaki
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.ForeColor = Color.Black

@@ -290,6 +290,11 @@ Partial Public Class Fm_data
         Next
 
         For i = 0 To 1
+            If m1(i) > yl1(i) Then yl1(i) = m1(i)
+            If m2(i) > yl2(i) Then yl2(i) = m2(i)
+            If m3(i) > yl3(i) Then yl3(i) = m3(i)
+            If m4(i) > yl4(i) Then yl4(i) = m4(i)
+            If m5(i) > yl5(i) Then yl5(i) = m5(i)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i + 3).Value = yl1(i)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i + 5).Value = yl2(i)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i + 7).Value = yl3(i)

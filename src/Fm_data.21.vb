@@ -314,6 +314,11 @@ Partial Public Class Fm_data
 
         Dgw_v.Rows.Add("最大遗漏")
         For j = 0 To 1
+            If yl_zs1(j) > max_yl_zs1(j) Then max_yl_zs1(j) = yl_zs1(j)
+            If yl_zs2(j) > max_yl_zs2(j) Then max_yl_zs2(j) = yl_zs2(j)
+            If yl_zs3(j) > max_yl_zs3(j) Then max_yl_zs3(j) = yl_zs3(j)
+            If yl_zs4(j) > max_yl_zs4(j) Then max_yl_zs4(j) = yl_zs4(j)
+            If yl_zs5(j) > max_yl_zs5(j) Then max_yl_zs5(j) = yl_zs5(j)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j + 3).Value = max_yl_zs1(j)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j + 5).Value = max_yl_zs2(j)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j + 7).Value = max_yl_zs3(j)

@@ -123,8 +123,8 @@ Partial Public Class Fm_data
 
                 ' The gap that is about to close is compared with the recorded maximum before the
                 ' counter is reset. Example: a kind absent for 7 draws and then drawn raises the
-                ' max to 7 if it was 7 or less. A gap still open after the last draw never reaches
-                ' these maxima.
+                ' max to 7 if it was 7 or less. A gap still open after the last draw is taken into
+                ' these maxima before they are shown.
                 If kst1(kb0(0)) >= kst_q1(kb0(0)) Then kst_q1(kb0(0)) = kst1(kb0(0))
                 If kst2(kb0(1)) >= kst_q2(kb0(1)) Then kst_q2(kb0(1)) = kst2(kb0(1))
                 If kst3(kb0(2)) >= kst_q3(kb0(2)) Then kst_q3(kb0(2)) = kst3(kb0(2))
@@ -289,6 +289,11 @@ Partial Public Class Fm_data
         ' The maxima cover the whole history, not just the displayed draws.
         Dgw_v.Rows.Add("最大遗漏")
         For k1 = 0 To 1
+            If kst1(k1) > kst_q1(k1) Then kst_q1(k1) = kst1(k1)
+            If kst2(k1) > kst_q2(k1) Then kst_q2(k1) = kst2(k1)
+            If kst3(k1) > kst_q3(k1) Then kst_q3(k1) = kst3(k1)
+            If kst4(k1) > kst_q4(k1) Then kst_q4(k1) = kst4(k1)
+            If kst5(k1) > kst_q5(k1) Then kst_q5(k1) = kst5(k1)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(k1 + 3).Value = kst_q1(k1)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(k1 + 5).Value = kst_q2(k1)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(k1 + 7).Value = kst_q3(k1)

@@ -115,9 +115,9 @@ Partial Public Class Fm_data
                     XH(n - 1) = a_t Mod 3
                 Next
 
-                ' The longest gap for a residue is recorded only when that residue hits again,
-                ' so a miss streak still running at the last draw never counts towards the
-                ' 最大遗漏 row.
+                ' The longest gap for a residue is recorded when that residue hits again, and a
+                ' miss streak still running at the last draw is taken in before the 最大遗漏 row
+                ' is shown.
                 If s5_w_lw(XH(0)) >= s5_w_lw_Y1(XH(0)) Then s5_w_lw_Y1(XH(0)) = s5_w_lw(XH(0))
                 If s5_q_lw(XH(1)) >= s5_q_lw_Y1(XH(1)) Then s5_q_lw_Y1(XH(1)) = s5_q_lw(XH(1))
                 If s5_b_lw(XH(2)) >= s5_b_lw_Y1(XH(2)) Then s5_b_lw_Y1(XH(2)) = s5_b_lw(XH(2))
@@ -288,6 +288,11 @@ Partial Public Class Fm_data
         Next
         Dgw_v.Rows.Add("最大遗漏")
         For n = 0 To 2
+            If s5_w_lw(n) > s5_w_lw_Y1(n) Then s5_w_lw_Y1(n) = s5_w_lw(n)
+            If s5_q_lw(n) > s5_q_lw_Y1(n) Then s5_q_lw_Y1(n) = s5_q_lw(n)
+            If s5_b_lw(n) > s5_b_lw_Y1(n) Then s5_b_lw_Y1(n) = s5_b_lw(n)
+            If s5_s_lw(n) > s5_s_lw_Y1(n) Then s5_s_lw_Y1(n) = s5_s_lw(n)
+            If s5_g_lw(n) > s5_g_lw_Y1(n) Then s5_g_lw_Y1(n) = s5_g_lw(n)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(n + 3).Value = s5_w_lw_Y1(n)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(n + 6).Value = s5_q_lw_Y1(n)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(n + 9).Value = s5_b_lw_Y1(n)

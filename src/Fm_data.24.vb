@@ -153,7 +153,7 @@ Partial Public Class Fm_data
                 End If
                 '============================
                 Ar_z12 = Ar_z12 Mod 10
-                ' A group's longest gap is only recorded when it is hit again, so the running gap
+                ' A group's longest gap is recorded when it is hit again, so the running gap
                 ' must be compared here, before it is overwritten with the KW marker.
                 If Ar_max0(Ar_z12) >= Ar_max(Ar_z12) Then Ar_max(Ar_z12) = Ar_max0(Ar_z12)
                 ' KW marks "hit in this draw". The loops below turn KW into 0 and add 1 to every
@@ -300,15 +300,20 @@ Partial Public Class Fm_data
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i + 20).Value = Ar_lz4(i)
         Next
 
-        ' The longest gap only includes gaps that ended in a hit. A run still open at the last
-        ' draw is not counted.
+        ' The longest gap includes the gaps that ended in a hit and the run still open at the
+        ' last draw.
         Dgw_v.Rows.Add("最大遗漏")
+        For i = 0 To 9 : Ar_max(i) = Math.Max(Ar_max(i), Ar_max0(i)) : Next
         For i = 3 To 12 : Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Value = Ar_max(i - 3) : Next
         For i = 0 To 2
+            If Ar_max1(i) > Ar_max2(i) Then Ar_max2(i) = Ar_max1(i)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i + 13).Value = Ar_max2(i)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i + 13).Style.ForeColor = Color.Red
         Next
         For i = 0 To 1
+            If Ar_z1(i) > Ar_z2(i) Then Ar_z2(i) = Ar_z1(i)
+            If Ar_z3(i) > Ar_z4(i) Then Ar_z4(i) = Ar_z3(i)
+            If Ar_lz0(i) > Ar_lz(i) Then Ar_lz(i) = Ar_lz0(i)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i + 16).Value = Ar_z2(i)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i + 18).Value = Ar_z4(i)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i + 18).Style.ForeColor = Color.Red
@@ -465,6 +470,7 @@ Partial Public Class Fm_data
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.ForeColor = Color.Black
         Next
         For i = 0 To A_lots0.Length - 1
+            If A_lots(i) > A_lots0(i) Then A_lots0(i) = A_lots(i)
             ' A longest gap above 358 is shown as 0.
             If A_lots0(i) > 358 Then A_lots0(i) = 0
         Next

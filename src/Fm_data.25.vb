@@ -94,8 +94,8 @@ Partial Public Class Fm_data
                 scq = Dgw_d.Rows(I).Cells(0).Value
                 skj = Dgw_d.Rows(I).Cells(1).Value.ToString
                 bj_arr = KFun.F_bianju(skj)
-                ' The longest gap is taken just before the counter is reset, so it only counts
-                ' gaps closed by a hit. The gap still open at the last draw is never included.
+                ' The longest gap is taken just before the counter is reset, for gaps closed by
+                ' a hit. The gap still open at the last draw is taken in before the row is shown.
                 If KW_Arr(bj_arr) >= YL_Arr(bj_arr) Then
                     YL_Arr(bj_arr) = KW_Arr(bj_arr)
                 End If
@@ -175,6 +175,7 @@ Partial Public Class Fm_data
 
         ' Longest gaps above 358 are shown as 0; exactly 358 is kept.
         For I = 0 To YL_Arr.Length - 1
+            If KW_Arr(I) > YL_Arr(I) Then YL_Arr(I) = KW_Arr(I)
             If YL_Arr(I) > 358 Then YL_Arr(I) = 0
         Next
 
@@ -352,6 +353,7 @@ Partial Public Class Fm_data
         Next
 
         For I = 0 To YL_Arr.Length - 1
+            If KW_Arr(I) > YL_Arr(I) Then YL_Arr(I) = KW_Arr(I)
             If YL_Arr(I) > 358 Then YL_Arr(I) = 0
         Next
 
@@ -523,6 +525,7 @@ Partial Public Class Fm_data
         Next
 
         For I = 0 To YL_Arr.Length - 1
+            If KW_Arr(I) > YL_Arr(I) Then YL_Arr(I) = KW_Arr(I)
             If YL_Arr(I) > 358 Then YL_Arr(I) = 0
         Next
 

@@ -236,6 +236,8 @@ Partial Public Class Fm_data
         Dgw_v.Rows.Add("最大遗漏")
 
         For i = 2 To 11
+            If Zsz_k_md(i - 2) > Zsz_k_js_md(i - 2) Then Zsz_k_js_md(i - 2) = Zsz_k_md(i - 2)
+            If Zsz_md(i - 2) > Zsz_js_md(i - 2) Then Zsz_js_md(i - 2) = Zsz_md(i - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Value = Zsz_k_js_md(i - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.BackColor = Color.Khaki
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.ForeColor = Color.Black
@@ -428,6 +430,7 @@ Partial Public Class Fm_data
         Dgw_v.Rows.Add("最大遗漏")
 
         For i = 2 To 11
+            If Zsz_md(i - 2) > Zsz_js_md(i - 2) Then Zsz_js_md(i - 2) = Zsz_md(i - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Value = Zsz_js_md(i - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.BackColor = Color.Khaki
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.ForeColor = Color.Black

@@ -210,7 +210,7 @@ Partial Public Class Fm_data
 
                 ' A hit first folds the closed gap into the maximum, then marks the counter with
                 ' KW. The loop below turns that mark into 0. The running gap since the last hit is
-                ' never folded in, so the longest-gap row shows only closed gaps.
+                ' folded in before the longest-gap row is shown.
                 For J = 0 To STS00.Length - 1
                     If C_Jyzs = STS00(J) Then
                         If MQW(J) >= mMqw(J) Then mMqw(J) = MQW(J) '遗漏次数最大
@@ -373,11 +373,15 @@ Partial Public Class Fm_data
         Dgw_v.Rows.Add("最大遗漏")
 
         For j = 2 To 10
+            If MQW(j - 2) > mMqw(j - 2) Then mMqw(j - 2) = MQW(j - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j).Value = mMqw(j - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j).Style.BackColor = Color.Khaki
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j).Style.ForeColor = Color.Black
         Next
         For j = 0 To 3
+            If MQ00(j) > mMq00(j) Then mMq00(j) = MQ00(j)
+            If MQ01(j) > mMq01(j) Then mMq01(j) = MQ01(j)
+            If MQ02(j) > mMq02(j) Then mMq02(j) = MQ02(j)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j + 11).Value = mMq00(j)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j + 11).Style.ForeColor = Color.Black
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j + 11).Style.BackColor = Color.Khaki
@@ -544,6 +548,7 @@ Partial Public Class Fm_data
 
         Dgw_v.Rows.Add("最大遗漏")
         For J = 2 To Dgw_v.ColumnCount - 1
+            If MQW(J - 2) > mMqw(J - 2) Then mMqw(J - 2) = MQW(J - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(J).Value = mMqw(J - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(J).Style.BackColor = Color.Khaki
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(J).Style.ForeColor = Color.Black

@@ -109,8 +109,8 @@ Partial Public Class Fm_data
                 renreto = Val(Mid(Skj, 1, 1)) + Val(Mid(Skj, 2, 1))
 
                 ' The longest miss is taken before the counter is overwritten, so the run just
-                ' ended by this hit is recorded. A run that is still open at the end is never
-                ' recorded.
+                ' ended by this hit is recorded. A run that is still open at the end is taken in
+                ' before the 最大遗漏 row is shown.
                 If nIk(renreto) >= pIk(renreto) Then pIk(renreto) = nIk(renreto)
                 nIk(renreto) = KW
                 ' Counters run over every draw, not only the shown ones, so the first shown row
@@ -165,6 +165,7 @@ Partial Public Class Fm_data
         Next
         Dgw_v.Rows.Add("最大遗漏")
         For N = 2 To (Dgw_v.ColumnCount - 1) Step 1
+            If nIk(N - 2) > pIk(N - 2) Then pIk(N - 2) = nIk(N - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(N).Value = pIk(N - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(N).Style.BackColor = Color.Khaki
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(N).Style.ForeColor = Color.Black
@@ -477,13 +478,18 @@ Partial Public Class Fm_data
 
         Dgw_v.Rows.Add("最大遗漏")
         For N = 3 To 12 Step 1
-            ' Longest misses cover all draws, but only runs that were ended by a hit.
+            ' Longest misses cover all draws, the run still open at the end included.
+            If nIk(N - 3) > pIk(N - 3) Then pIk(N - 3) = nIk(N - 3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(N).Value = pIk(N - 3)
         Next
         For N = 0 To 2 Step 1
+            If nIk3(N) > pIk3(N) Then pIk3(N) = nIk3(N)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(N + 13).Value = pIk3(N)
         Next
         For N = 0 To 1 Step 1
+            If pIk2(N) > pIk22a(N) Then pIk22a(N) = pIk2(N)
+            If pIk2a(N) > pIk22(N) Then pIk22(N) = pIk2a(N)
+            If nIk2(N) > pIk33(N) Then pIk33(N) = nIk2(N)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(N + 16).Value = pIk22a(N)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(N + 18).Value = pIk22(N)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(N + 20).Value = pIk33(N)

@@ -248,6 +248,9 @@ Partial Public Class Fm_data
 
         Dgw_v.Rows.Add("最大遗漏")
         For i3 = 2 To 2 + 9
+            If lot_0(i3 - 2) > lot_a(i3 - 2) Then lot_a(i3 - 2) = lot_0(i3 - 2)
+            If lot_1(i3 - 2) > lot_b(i3 - 2) Then lot_b(i3 - 2) = lot_1(i3 - 2)
+            If lot_2(i3 - 2) > lot_c(i3 - 2) Then lot_c(i3 - 2) = lot_2(i3 - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i3).Value = lot_a(i3 - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i3 + 10).Value = lot_b(i3 - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i3 + 20).Value = lot_c(i3 - 2)
@@ -467,6 +470,7 @@ Partial Public Class Fm_data
 
         Dgw_v.Rows.Add("最大遗漏")
         For i3 = 4 To Dgw_v.ColumnCount - 1
+            If lot_aa(i3 - 4) > lot_bb(i3 - 4) Then lot_bb(i3 - 4) = lot_aa(i3 - 4)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i3).Value = lot_bb(i3 - 4)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i3).Style.BackColor = Color.Khaki
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i3).Style.ForeColor = Color.Black

@@ -134,8 +134,8 @@ Partial Public Class Fm_data
                 k_ysum(3) = F_TSame(T_bai, issue_d)
                 ' The longest absence is taken before the gap is overwritten, so it holds the run
                 ' the current hit just ended. Example: a count hit at draws 1 and 5 has gaps 1, 2,
-                ' 3 in draws 2-4, and draw 5 records 3. A gap still open after the last draw never
-                ' reaches these maxima.
+                ' 3 in draws 2-4, and draw 5 records 3. A gap still open after the last draw is
+                ' taken into these maxima before they are shown.
                 If l_c(k_ysum(0)) >= lw_c(k_ysum(0)) Then lw_c(k_ysum(0)) = l_c(k_ysum(0))
                 If l_i(k_ysum(1)) >= lw_i(k_ysum(1)) Then lw_i(k_ysum(1)) = l_i(k_ysum(1))
                 If l_z(k_ysum(2)) >= lw_z(k_ysum(2)) Then lw_z(k_ysum(2)) = l_z(k_ysum(2))
@@ -246,6 +246,12 @@ Partial Public Class Fm_data
 
         Dgw_v.Rows.Add(New Object() {"最大遗漏"})
         For j = 0 To 3
+            If l_c(j) > lw_c(j) Then lw_c(j) = l_c(j)
+            If l_i(j) > lw_i(j) Then lw_i(j) = l_i(j)
+            If l_z(j) > lw_z(j) Then lw_z(j) = l_z(j)
+            If l_h(j) > lw_h(j) Then lw_h(j) = l_h(j)
+            If l_y(j) > lw_y(j) Then lw_y(j) = l_y(j)
+            If l_s(j) > lw_s(j) Then lw_s(j) = l_s(j)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j + 2).Value = lw_c(j)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j + 6).Value = lw_i(j)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j + 10).Value = lw_z(j)
@@ -385,6 +391,7 @@ Partial Public Class Fm_data
 
         Dgw_v.Rows.Add(New Object() {"最大遗漏"})
         For i = 3 To Dgw_v.ColumnCount - 1
+            If ln(i - 3) > lw(i - 3) Then lw(i - 3) = ln(i - 3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Value = lw(i - 3)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.ForeColor = Color.Black
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.BackColor = Color.Khaki

@@ -315,19 +315,28 @@ Public Class DataWindowTests
     End Sub
 
     <Fact>
-    Public Sub MarginTrendsLongestGapTakesInTheGapStillOpen()
+    Public Sub TrendsLongestGapTakesInTheGapStillOpen()
         Harness.Ui(Sub()
                        Try
                            Dim d = Open()
-                           Choose(d, "边距")
-                           Dim margin = Function(s As String) 9 - s.Max(Function(ch) Val(ch)) + s.Min(Function(ch) Val(ch))
-                           Dim r = d.Dgw_v.RowCount - 1
-                           Assert.Equal("最大遗漏", Cell(d, r, 1))
-                           For v As Integer = 0 To 9
-                               Dim w = v
-                               ' The longest run of draws without v, the one still open after draw 39 included.
-                               Assert.Equal(Enumerable.Range(0, 40).Max(Function(n) Gap(n, Function(s) margin(s) = w)).ToString(), Cell(d, r, 3 + v))
-                           Next
+                           ' A view's node, the columns of its row label and of value 0, its number of values, and
+                           ' whether a draw's digits have value v.
+                           Dim check = Sub(node As String, label As Integer, first As Integer, count As Integer, hit As Func(Of Integer(), Integer, Boolean))
+                                           Choose(d, node)
+                                           Dim r = d.Dgw_v.RowCount - 1
+                                           Assert.Equal("最大遗漏", Cell(d, r, label))
+                                           For v As Integer = 0 To count - 1
+                                               Dim w = v
+                                               ' The longest run of draws without v, the one still open after draw 39 included.
+                                               Dim longest = Enumerable.Range(0, 40).Max(Function(n) Gap(n, Function(s) hit(s.Select(Function(ch) CInt(Val(ch))).ToArray(), w)))
+                                               Assert.Equal(node & " " & v & ": " & longest, node & " " & v & ": " & Cell(d, r, first + v))
+                                           Next
+                                       End Sub
+                           check("边距", 1, 3, 10, Function(x, v) 9 - x.Max() + x.Min() = v)
+                           check("二星和", 0, 2, 19, Function(x, v) x(1) + x(2) = v)
+                           check("三星和值", 0, 3, 28, Function(x, v) x.Sum() = v)
+                           check("余数", 0, 3, 27, Function(x, v) (x(0) Mod 3) * 9 + (x(1) Mod 3) * 3 + x(2) Mod 3 = v)
+                           check("三星跨度", 0, 3, 10, Function(x, v) x.Max() - x.Min() = v) 'its digit columns
                        Finally
                            Remove()
                        End Try
