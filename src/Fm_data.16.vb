@@ -20,8 +20,8 @@ Partial Public Class Fm_data
         wz_js = 1
 
         Dim BZZi(2), SZZi(2), ZZZi(2), BZZi_max(2), SZZi_max(2), ZZZi_max(2) As Integer
-        Dim FGZbiS As String
-        Dim NoDDju As String
+        Dim kj_data1 As String
+        Dim kj_data2 As String
         Dim eLJGzhi(2), eLJGhou(2), eLJGqian(2) As Integer
 #End Region
         ' For these kinds the three digits are read from character 3. Example: "12345" gives "345"
@@ -131,11 +131,11 @@ Partial Public Class Fm_data
         ' the value stops at 2, so it never exceeds the maximum.
         Bar.Maximum = Int(Me.Dgw_d.RowCount / 100) + 1
         Dim Q_l_sum, Q_count, ZJ_QQK, BK_count As Integer
-        Dim eQiuHM, eQHM As String
+        Dim kq_no, kq_code As String
         For n = 0 To Me.Dgw_d.RowCount - 1
             Q_l_sum = Q_l_sum + 1
-            eQiuHM = ""
-            eQHM = ""
+            kq_no = ""
+            kq_code = ""
             ZJ_QQK = 0
             ' These arrays are dimensioned inside the loop, so each draw starts from zero and
             ' older marks never carry over.
@@ -146,27 +146,27 @@ Partial Public Class Fm_data
             If n > 2 Then
                 If Me.Dgw_d.Rows(n).Cells(1).Value.ToString <> Nothing Then
                     Q_count = Q_count + 1
-                    eQiuHM = Me.Dgw_d.Rows(n).Cells(0).Value
-                    eQHM = Mid(Me.Dgw_d.Rows(n).Cells(1).Value.ToString, wz_js, 3)
-                    NoDDju = Mid(Me.Dgw_d.Rows(n - 2).Cells(1).Value.ToString, wz_js, 3)
-                    FGZbiS = Mid(Me.Dgw_d.Rows(n - 1).Cells(1).Value.ToString, wz_js, 3)
-                    If NoDDju <> Nothing Then
+                    kq_no = Me.Dgw_d.Rows(n).Cells(0).Value
+                    kq_code = Mid(Me.Dgw_d.Rows(n).Cells(1).Value.ToString, wz_js, 3)
+                    kj_data2 = Mid(Me.Dgw_d.Rows(n - 2).Cells(1).Value.ToString, wz_js, 3)
+                    kj_data1 = Mid(Me.Dgw_d.Rows(n - 1).Cells(1).Value.ToString, wz_js, 3)
+                    If kj_data2 <> Nothing Then
                         ' Marks from the draw two back go in first, and marks from the previous
                         ' draw overwrite them, so a digit found in both draws counts as 1.
                         ' Example: previous 123, the draw before it 345, current 356 gives classes
                         ' 0, 1, 2.
-                        For i = 1 To NoDDju.Length
-                            FGZeS_ci(Val(Mid(NoDDju, i, 1))) = 2
+                        For i = 1 To kj_data2.Length
+                            FGZeS_ci(Val(Mid(kj_data2, i, 1))) = 2
                         Next
                     End If
-                    If FGZbiS <> Nothing Then
-                        For i = 1 To FGZbiS.Length
-                            FGZeS_ci(Val(Mid(FGZbiS, i, 1))) = 1
+                    If kj_data1 <> Nothing Then
+                        For i = 1 To kj_data1.Length
+                            FGZeS_ci(Val(Mid(kj_data1, i, 1))) = 1
                         Next
                     End If
-                    For i = 1 To eQHM.Length
+                    For i = 1 To kq_code.Length
                         Dim FGZeS_dr As Integer
-                        FGZeS_dr = Val(Mid(eQHM, i, 1))
+                        FGZeS_dr = Val(Mid(kq_code, i, 1))
                         If FGZeS_ci(FGZeS_dr) = 1 Then
                             FGZbi_huan(i - 1) = 0
                         Else
@@ -223,8 +223,8 @@ Partial Public Class Fm_data
                     If Q_count > Qishu_L - Qiu_beisu Then
                         QQK = QQK + 1
                         ' F_TxtFGZ must return 0 to 26, the bounds of GX.
-                        ZJ_QQK = F_TxtFGZ(eQiuHM, eQHM)
-                        Me.Dgw_v.Rows.Add(eQiuHM, eQHM, GX(ZJ_QQK))
+                        ZJ_QQK = F_TxtFGZ(kq_no, kq_code)
+                        Me.Dgw_v.Rows.Add(kq_no, kq_code, GX(ZJ_QQK))
 #Region "   ← ↓ 遗漏值"
                         ' Each shown draw hits exactly one class per digit position, so each group
                         ' of three hit counts sums to QQK when every result has three digits.
@@ -417,19 +417,19 @@ Partial Public Class Fm_data
         Bar.Visible = True
         Bar.Maximum = Int(Me.Dgw_d.RowCount / 100) + 1
         Dim Q_l_sum, Q_count, ZJ_QQK, BK_count As Integer
-        Dim eQiuHM, eQHM As String
+        Dim kq_no, kq_code As String
         For n = 0 To Me.Dgw_d.RowCount - 1
             Q_l_sum = Q_l_sum + 1
-            eQiuHM = ""
-            eQHM = ""
+            kq_no = ""
+            kq_code = ""
             ZJ_QQK = 0
             If Me.Dgw_d.Rows(n).Cells(1).Value.ToString <> Nothing Then
                 Q_count = Q_count + 1
-                eQiuHM = Me.Dgw_d.Rows(n).Cells(0).Value
-                eQHM = Mid(Me.Dgw_d.Rows(n).Cells(1).Value, wz_js, 3)
+                kq_no = Me.Dgw_d.Rows(n).Cells(0).Value
+                kq_code = Mid(Me.Dgw_d.Rows(n).Cells(1).Value, wz_js, 3)
                 ' Val turns a non-digit character into 0, and Mid gives at most three characters,
                 ' so the sum stays within 0 to 27.
-                ZJ_QQK = Val(Mid(eQHM, 1, 1)) + Val(Mid(eQHM, 2, 1)) + Val(Mid(eQHM, 3, 1))
+                ZJ_QQK = Val(Mid(kq_code, 1, 1)) + Val(Mid(kq_code, 2, 1)) + Val(Mid(kq_code, 3, 1))
 
                 ' As above, the longest gap comes from the gap that is ending, before it is reset
                 ' to 0.
@@ -448,7 +448,7 @@ Partial Public Class Fm_data
                 If Q_count > Qishu_L - Qiu_beisu Then
                     QQK = QQK + 1
                     ' PadLeft(2) right-aligns one-digit sums, for example " 7".
-                    Me.Dgw_v.Rows.Add(eQiuHM, eQHM, ZJ_QQK.ToString.PadLeft(2))
+                    Me.Dgw_v.Rows.Add(kq_no, kq_code, ZJ_QQK.ToString.PadLeft(2))
                     ' Every shown draw hits exactly one sum, so the hit counts over all 28 columns
                     ' add up to QQK.
                     For i = 0 To LmNum_ok_s_ci.Length - 1
