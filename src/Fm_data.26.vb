@@ -207,14 +207,13 @@ Partial Public Class Fm_data
         Dim qus_st As String = ""
         Dim qus_bl As String = ""
         For i = 1 To qus.Length - 1
-            ' Each line gives the rows with i distinct digits and their share of k. The division
-            ' is floating point, so with no rows k is 0 and the shares show as not a number
-            ' instead of throwing.
-            qus_st &= "【" & i.ToString & "】:" & qus(i).ToString.PadLeft(4) & " " & Format(qus(i) / k * 100, "0").PadLeft(3) & "%" & vbNewLine
+            ' Each line gives the rows with i distinct digits and their share of k. With no rows
+            ' k is 0 and the shares show as 0%.
+            qus_st &= "【" & i.ToString & "】:" & qus(i).ToString.PadLeft(4) & " " & Format(qus(i) / Math.Max(k, 1) * 100, "0").PadLeft(3) & "%" & vbNewLine
         Next
         ' This is the share of rows that matched at least once earlier: 12 of 50 rows gives "
         ' 24%".
-        qus_bl = Format(m / k * 100, "0").PadLeft(4) & "%"
+        qus_bl = Format(m / Math.Max(k, 1) * 100, "0").PadLeft(4) & "%"
         '添加特别说明
         Dgw_v.Rows.Add("开奖期")
         Dgw_v.Rows.Add("数据:", "", "", "长度/次数/比率", "重出比率", "          功能说明")
@@ -243,6 +242,7 @@ Partial Public Class Fm_data
         '-------------------------------------------------
         Dim i As Int32, j As Int32
         Dim s_num As Int32
+        Dim s_numj As Int32
         Dim qw As String
 
         Dim p As Int32
@@ -369,7 +369,7 @@ Partial Public Class Fm_data
                         k(i) += 1
 
                     ElseIf re(i) = 0 Then
-                        ' z likewise only takes streaks that were closed by a miss.
+                        ' z takes streaks closed by a miss here; a streak still running is added after the loop.
                         If k(i) >= z(i) Then
                             z(i) = k(i)
                         End If
@@ -386,6 +386,7 @@ Partial Public Class Fm_data
             op(i) = ""
         Next
         ' This keeps the divisions below from dividing by zero when the file has no draws.
+        s_numj = s_num
         If s_num = 0 Then
             s_num = 1
         End If
@@ -397,7 +398,7 @@ Partial Public Class Fm_data
             ' For s = 0 each draw adds star digits, so the base is s_num*star. For example, 100
             ' draws at 3 stars give 300 digits, and 36 sevens give 12.000% against the even
             ' 10.000%.
-            op(1) = Format(a(i) / (s_num * star) * 100, "0.000")                 '目前概率
+            op(1) = Format(a(i) / (s_num * If(s = 0, star, 1)) * 100, "0.000")                 '目前概率
             op(2) = "10.000"                                                '理论概率
             If s = 0 Then
                 ' The deviation is in percentage points from 10%, so the 36-of-300 case gives
@@ -405,6 +406,12 @@ Partial Public Class Fm_data
                 op(3) = Format(((a(i) / (s_num * star)) - 0.1) * 100, "0.000")    '偏差指数
             Else
                 op(3) = Format(((a(i) / s_num) - 0.1) * 100, "0.000")    '偏差指数
+            End If
+            If b(i) > c(i) Then
+                c(i) = b(i)
+            End If
+            If k(i) > z(i) Then
+                z(i) = k(i)
             End If
             op(4) = c(i).ToString                                                '最大遗漏
             op(5) = b(i).ToString                                                '当前遗漏
@@ -438,7 +445,7 @@ Partial Public Class Fm_data
         Next
         '特别说明
         Dgw_v.Rows.Add()
-        Dgw_v.Rows.Add("统计期数", "最近:" & s_num & "期", "", "", "-为次数偏少")
+        Dgw_v.Rows.Add("统计期数", "最近:" & s_numj & "期", "", "", "-为次数偏少")
 
 
     End Sub

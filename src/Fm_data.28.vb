@@ -99,9 +99,9 @@ Partial Public Class Fm_data
                 tmpvl(tmpknum) = 1
 
                 ' One-hot step over all ten values per draw. A hit closes the running gap and
-                ' extends the streak; a miss closes the streak and extends the gap. The maximum
-                ' gap is folded in only on a hit, so a gap still open at the end shows only in
-                ' 当前遗漏.
+                ' extends the streak; a miss closes the streak and extends the gap. A gap or
+                ' streak still open at the end is folded into its maximum before the rows are
+                ' shown.
                 For ii = 0 To tmpvl.Length - 1
                     If tmpvl(ii) = 1 Then
                         If YC(ii) >= ZDYL(ii) Then
@@ -131,6 +131,7 @@ Partial Public Class Fm_data
 
 
         ' Guards the division. With no draws every count is 0, so the observed rate shows 0.000.
+        hjsqj = hjsqi
         If hjsqi = 0 Then hjsqi = 1
 
         For i = 0 To 9
@@ -168,6 +169,8 @@ Partial Public Class Fm_data
             Else
                 rowvl(3) = Format(((Count(i) / hjsqi) - jvl1(i)) * 100, "0.000")
             End If
+            If YC(i) > ZDYL(i) Then ZDYL(i) = YC(i)
+            If LC(i) > ZDLC(i) Then ZDLC(i) = LC(i)
             rowvl(4) = ZDYL(i).ToString
             rowvl(5) = YC(i).ToString
             ' A streak is shown as repeats after the first hit: hits in 3 consecutive draws show
@@ -189,7 +192,7 @@ Partial Public Class Fm_data
         Next
 
         Dgw_v.Rows.Add()
-        Dgw_v.Rows.Add("统计期数", "最近:" & hjsqi & "期", "", "", "-为次数偏少")
+        Dgw_v.Rows.Add("统计期数", "最近:" & hjsqj & "期", "", "", "-为次数偏少")
     End Sub
 
     Private Sub S_TJ_xt(ByVal s As Integer, ByVal star As Integer) '号码形态统计，奇偶，大小，质合，012路
@@ -374,6 +377,7 @@ Partial Public Class Fm_data
         jvl2 = {0.064, 0.048, 0.048, 0.048, 0.036, 0.036, 0.048, 0.036, 0.036, 0.048, 0.036, 0.036, 0.036, 0.027, 0.027, 0.036, 0.027, 0.027, 0.048, 0.036, 0.036, 0.036, 0.027, 0.027, 0.036, 0.027, 0.027}
 
 
+        hjsqj = hjsqi
         If hjsqi = 0 Then hjsqi = 1
 
         For i = 0 To tjsz
@@ -437,6 +441,8 @@ Partial Public Class Fm_data
                     rowvl(3) = Format(((Count(i) / hjsqi) - jvl2(i)) * 100, "0.000")
                 End If
             End If
+            If YC(i) > ZDYL(i) Then ZDYL(i) = YC(i)
+            If LC(i) > ZDLC(i) Then ZDLC(i) = LC(i)
             rowvl(4) = ZDYL(i).ToString
             rowvl(5) = YC(i).ToString
             If ZDLC(i) > 0 Then ZDLC(i) -= 1
@@ -453,7 +459,7 @@ Partial Public Class Fm_data
         Next
 
         Dgw_v.Rows.Add()
-        Dgw_v.Rows.Add("统计期数", "最近:" & hjsqi & "期", "", "", "-为次数偏少")
+        Dgw_v.Rows.Add("统计期数", "最近:" & hjsqj & "期", "", "", "-为次数偏少")
     End Sub
 
     ''' <summary>
@@ -466,7 +472,7 @@ Partial Public Class Fm_data
 
         Dim i, ii, iii, iiii, iiiii As Integer
         Dim i2, i3, i4 As Integer
-        Dim hjsqi, hjsqi2 As Integer
+        Dim hjsqi, hjsqi2, hjsqj As Integer
 
         hjsqi = 0
         hjsqi2 = 0
@@ -683,6 +689,7 @@ Partial Public Class Fm_data
             Dim arrvl() As String
             arrvl = {"", "", "", "", "", "", "", ""}
 
+            hjsqj = hjsqi
             If hjsqi = 0 Then hjsqi = 1
             arrvl(0) = hjsqi2.ToString
             arrvl(1) = Format(hjsqi2 / hjsqi * 100, "0.000") & "%"
@@ -692,6 +699,8 @@ Partial Public Class Fm_data
             ' This deviation is a plain fraction, not percentage points: 0.20 observed against
             ' 0.16 theory shows 0.040.
             arrvl(3) = Format((hjsqi2 / hjsqi) - (s * s) / 100, "0.000")
+            If tmpnum1 > tmpnum2 Then tmpnum2 = tmpnum1
+            If tmpnum3 > tmpnum4 Then tmpnum4 = tmpnum3
             arrvl(4) = tmpnum2.ToString
             arrvl(5) = tmpnum1.ToString
             ' Same convention as above: a streak shows repeats after the first hit.
@@ -719,8 +728,8 @@ Partial Public Class Fm_data
         Next
 
         Dgw_v.Rows.Add()
-        ' hjsqi comes from the last set's pass. Every pass counts the same draws.
-        Dgw_v.Rows.Add("", "统计期数", "最近:" & hjsqi & "期", "", "", "-为次数偏少")
+        ' hjsqj comes from the last set's pass. Every pass counts the same draws.
+        Dgw_v.Rows.Add("", "统计期数", "最近:" & hjsqj & "期", "", "", "-为次数偏少")
 
     End Sub
 End Class

@@ -9,7 +9,7 @@ Partial Public Class Fm_data
     ''' </summary>
     Private Sub S_TJ_quduang()
         S_addcolu_tj(8)
-        Dim Khao_col, Zt_hao, Jsq, B, C, n As Integer
+        Dim Khao_col, Zt_hao, Jsq, B, C, n, Jsqj As Integer
         Jsq = 0
         B = F_tjcs(3)(0)
         C = F_tjcs(3)(1)
@@ -49,8 +49,8 @@ Partial Public Class Fm_data
                 J_tmp(Zt_hao) = 1
                 For n = 0 To J_tmp.Length - 1
                     If J_tmp(n) = 1 Then
-                        ' The longest miss is only updated when the zone comes up again. A gap
-                        ' still open at the last draw shows only in the current miss column.
+                        ' The longest miss is updated here when the zone comes up again. A gap
+                        ' still open at the last draw is taken in before the rows are shown.
                         If Z_yl(n) >= M_llc(n) Then
                             M_llc(n) = Z_yl(n)
                         Else : End If
@@ -69,6 +69,7 @@ Partial Public Class Fm_data
         Dim J_jg(7) As String
         J_jg(0) = "" : J_jg(1) = "" : J_jg(2) = "" : J_jg(3) = "" : J_jg(4) = "" : J_jg(5) = "" : J_jg(6) = "" : J_jg(7) = ""
         ' This guards the division, and with no draws every rate is 0.
+        Jsqj = Jsq
         If Jsq = 0 Then Jsq = 1
         For Khao_col = 0 To 4
             J_jg(0) = J_ys(Khao_col).ToString
@@ -78,6 +79,8 @@ Partial Public Class Fm_data
             ' This is the deviation in percentage points against 20% per zone. For example, 25
             ' hits in 100 draws gives 5.000, and a leading "-" marks a shortfall.
             J_jg(3) = Format(((J_ys(Khao_col) / Jsq) - 0.2) * 100, "0.000")
+            If Z_yl(Khao_col) > M_llc(Khao_col) Then M_llc(Khao_col) = Z_yl(Khao_col)
+            If T_llc(Khao_col) > Ce_llc(Khao_col) Then Ce_llc(Khao_col) = T_llc(Khao_col)
             J_jg(4) = M_llc(Khao_col).ToString
             J_jg(5) = Z_yl(Khao_col).ToString
             ' A run of k consecutive hits is shown as k-1, so a single hit shows 0. The current
@@ -98,7 +101,7 @@ Partial Public Class Fm_data
         Next
         ' The blank row separates the footer from the statistics.
         Dgw_v.Rows.Add()
-        Dgw_v.Rows.Add("统计期数", "最近:" & Jsq & "期", "", "", "-为次数偏少")
+        Dgw_v.Rows.Add("统计期数", "最近:" & Jsqj & "期", "", "", "-为次数偏少")
     End Sub
 
     ''' <summary>
@@ -113,6 +116,7 @@ Partial Public Class Fm_data
         Dim B As Integer
         Dim C As Integer
         Dim Jsq As Integer
+        Dim Jsqj As Integer
         Jsq = 0
         B = F_tjcs(5)(0)
         C = F_tjcs(5)(1)
@@ -190,6 +194,7 @@ Partial Public Class Fm_data
         Dim J_jg(7) As String
         J_jg(0) = "" : J_jg(1) = "" : J_jg(2) = "" : J_jg(3) = "" : J_jg(4) = "" : J_jg(5) = "" : J_jg(6) = "" : J_jg(7) = ""
         Dim LL_jg(9) As Double
+        Jsqj = Jsq
         If Jsq = 0 Then Jsq = 1
 
         ' Index 0 is left at 0, and the nine values sum to 1.
@@ -207,6 +212,8 @@ Partial Public Class Fm_data
             J_jg(1) = Format((J_ys(Khao_col) / Jsq) * 100, "0.0000")
             J_jg(2) = Format(LL_jg(Khao_col) * 100, "0.0000")
             J_jg(3) = Format(((J_ys(Khao_col) / Jsq) - LL_jg(Khao_col)) * 100, "0.0000")
+            If Z_yl(Khao_col) > M_llc(Khao_col) Then M_llc(Khao_col) = Z_yl(Khao_col)
+            If T_llc(Khao_col) > Ce_llc(Khao_col) Then Ce_llc(Khao_col) = T_llc(Khao_col)
             J_jg(4) = M_llc(Khao_col).ToString
             J_jg(5) = Z_yl(Khao_col).ToString
             ' As in the zone tally, a run of k hits is shown as k-1.
@@ -224,7 +231,7 @@ Partial Public Class Fm_data
             End If
         Next
         Dgw_v.Rows.Add()
-        Dgw_v.Rows.Add("统计期数", "最近:" & Jsq & "期", "", "", "-为次数偏低")
+        Dgw_v.Rows.Add("统计期数", "最近:" & Jsqj & "期", "", "", "-为次数偏低")
     End Sub
 
     Public Function F_5xKill(ByVal str As String)

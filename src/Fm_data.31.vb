@@ -247,8 +247,10 @@ Partial Public Class Fm_data
                 If KJHSDAKW = 1 Then
                     Dgw_v.Rows.Add(RTitle, RResul)
                     ' n = 1,3,…,11 maps to ns 0…5. x_1 and y_1 are the current wrong and right
-                    ' runs; x_x and y_y are the longest. A run is folded into its maximum only
-                    ' when the opposite mark arrives.
+                    ' runs; x_x and y_y are the longest. A run is folded into its maximum when
+                    ' the opposite mark arrives, and once more after the last row. The pending
+                    ' row has no check, so it moves no run.
+                    If Dgw_d.Rows(M_X).Cells(1).Value.ToString <> Nothing Then
                     For n = 1 To a_result.Length - 1 Step 2    '遗漏统计
                         ns = (n + 1) / 2 - 1
                         If a_result(n) = "×" Then
@@ -265,6 +267,7 @@ Partial Public Class Fm_data
                             y_1(ns) = y_1(ns) + 1
                         End If
                     Next
+                    End If
                     ' Only drawn rows count toward m1. The pending row shows its predictions with
                     ' "?" in place of a check.
                     If Dgw_d.Rows(M_X).Cells(1).Value.ToString <> Nothing Then
@@ -318,20 +321,26 @@ Partial Public Class Fm_data
                 Bar.Value = m2
             End If
         Next
+        For ns = 0 To 5
+            If x_1(ns) > x_x(ns) Then x_x(ns) = x_1(ns)
+            If y_1(ns) > y_y(ns) Then y_y(ns) = y_1(ns)
+        Next
         Bar.Value = 0
         Bar.Visible = False
-        For n = 0 To Dgw_v.ColumnCount - 1        '设置列色
-            ' The last added row is the pending or unregistered row, and it is highlighted.
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(n).Style.BackColor = Color.PaleGreen
-        Next
-        ' The last row is excluded, so its "?" is never counted as correct. Any check that is not
-        ' "×" counts as correct.
+        If Dgw_v.RowCount > 0 Then
+            For n = 0 To Dgw_v.ColumnCount - 1        '设置列色
+                ' The last added row is the pending or unregistered row, and it is highlighted.
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(n).Style.BackColor = Color.PaleGreen
+            Next
+        End If
+        ' The last row is excluded, so its "?" is never counted as correct. Only a "√" check counts
+        ' as correct.
         For i = 0 To Dgw_v.RowCount - 2
             For n = 3 To Dgw_v.ColumnCount - 1 Step 2
                 If Dgw_v.Rows(i).Cells(n).Value = "×" Then
                     Dgw_v.Rows(i).Cells(n).Style.ForeColor = Color.Black
                     Dgw_v.Rows(i).Cells(n).Style.BackColor = Color.LightGray
-                Else
+                ElseIf Dgw_v.Rows(i).Cells(n).Value = "√" Then
                     c_ref((n - 1) / 2 - 1) = c_ref((n - 1) / 2 - 1) + 1
                 End If
             Next

@@ -167,13 +167,15 @@ Partial Public Class Fm_data
 
                 If KJHSDAKW = 1 Then
                     Dgw_v.Rows.Add(New Object() {str, strb})
+                    If Dgw_d.Rows(k).Cells(1).Value.ToString <> Nothing Then
                     For k1 = 1 To jgs.Length - 1 Step 2
                         nt = (k1 + 1) / 2 - 1
                         If jgs(k1) = "×" Then
                             ' nt is 0 for the first verify column and 1 for the second. zhs0 is
                             ' the current miss run and zlx0 the longest miss run. zdx0 is the
                             ' current hit run and zhs the longest hit run. A run is compared with
-                            ' its maximum only when the opposite outcome ends it.
+                            ' its maximum when the opposite outcome ends it, and once more after
+                            ' the last row. A row without a result moves no run.
                             If zdx0(nt) < zhs(nt) Then
                             Else
                                 zhs(nt) = zdx0(nt)
@@ -189,6 +191,7 @@ Partial Public Class Fm_data
                             zdx0(nt) = zdx0(nt) + 1
                         End If
                     Next
+                    End If
                     ' A row without a result gets "?" in both verify columns and is not counted in
                     ' zqs.
                     If Dgw_d.Rows(k).Cells(1).Value.ToString <> Nothing Then
@@ -247,21 +250,27 @@ Partial Public Class Fm_data
                 strnm = strnm + 1 : Bar.Value = strnm
             End If '显示进度条 
         Next
+        For nt = 0 To 1
+            If zhs0(nt) > zlx0(nt) Then zlx0(nt) = zhs0(nt)
+            If zdx0(nt) > zhs(nt) Then zhs(nt) = zdx0(nt)
+        Next
         Bar.Value = 0 : Bar.Visible = False '影藏 
         '----------------------------
 
-        For k = 0 To Dgw_v.ColumnCount - 1 '最后一行的颜色 
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(k).Style.BackColor = Color.PaleGreen
-        Next
+        If Dgw_v.RowCount > 0 Then
+            For k = 0 To Dgw_v.ColumnCount - 1 '最后一行的颜色 
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(k).Style.BackColor = Color.PaleGreen
+            Next
+        End If
 
-        ' The loop stops before the last row, so the prediction row is not counted. Any verify
-        ' cell other than "×" counts as correct. (k1-1)/2-1 maps column 3 to 0 and column 5 to 1.
+        ' The loop stops before the last row, so the prediction row is not counted. Only a "√"
+        ' verify cell counts as correct. (k1-1)/2-1 maps column 3 to 0 and column 5 to 1.
         For k = 0 To Dgw_v.RowCount - 2 '统计正确 
             For k1 = 3 To Dgw_v.ColumnCount - 1 Step 2
                 If Dgw_v.Rows(k).Cells(k1).Value = "×" Then
                     Dgw_v.Rows(k).Cells(k1).Style.ForeColor = Color.Black
                     Dgw_v.Rows(k).Cells(k1).Style.BackColor = Color.LightGray
-                Else
+                ElseIf Dgw_v.Rows(k).Cells(k1).Value = "√" Then
                     zcs((k1 - 1) / 2 - 1) = zcs((k1 - 1) / 2 - 1) + 1
                 End If
             Next
@@ -376,7 +385,7 @@ Partial Public Class Fm_data
         ElseIf ge = 3 Then
             nzhs(0) = nzhs(0) Mod 4
             For k = 1 To 2
-                nzhs(k) = nzhs(k) Mod 2
+                nzhs(k) = nzhs(k) Mod 3
             Next
             For k = 0 To 2
                 str = str + Mid(cdsz(k), nzhs(k) + 1, 1)
@@ -542,7 +551,7 @@ Partial Public Class Fm_data
         ElseIf ge = 3 Then
             nzhs(0) = nzhs(0) Mod 4
             For k = 1 To 2
-                nzhs(k) = nzhs(k) Mod 2
+                nzhs(k) = nzhs(k) Mod 3
             Next
             For k = 0 To 2
                 str_k = str_k + Mid(cdsz(k), nzhs(k) + 1, 1)

@@ -265,7 +265,10 @@ Partial Public Class Fm_data
                 End If
 
 
-                If T > 0 Then
+                If Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(1).Value.ToString = vbNullString Then
+                    ' A row without a result shows "?" and is neither a hit nor a miss.
+                    Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(3).Value = "?"
+                ElseIf T > 0 Then
                     k += 1
                     If Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(1).Value.ToString <> vbNullString Then
                         Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(3).Value = "×"
@@ -322,10 +325,12 @@ Partial Public Class Fm_data
         Next
 
         ' Highlights the last scored row, which is the newest or pending draw.
-        For j = 0 To Dgw_v.ColumnCount - 1
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j).Style.BackColor = Color.PaleGreen
+        If Dgw_v.RowCount > 0 Then
+            For j = 0 To Dgw_v.ColumnCount - 1
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(j).Style.BackColor = Color.PaleGreen
 
-        Next
+            Next
+        End If
         ' Prevents division by zero in the average and the win rate when no row was scored.
         If r = 0 Then
             r = 1

@@ -177,7 +177,6 @@ Partial Public Class Fm_data
                             Dgw_v.Rows(hyi - 1).Cells(k4).Value = "●"
                             Dgw_v.Rows(hyi - 1).Cells(k4).Style.ForeColor = Color.Red
                         Else
-                            Zsz_k_md(k4 - 2) = Zsz_k_md(k4 - 2) + 1
                             Dgw_v.Rows(hyi - 1).Cells(k4).Value = Zsz_k_md(k4 - 2)
                         End If
 
@@ -187,7 +186,6 @@ Partial Public Class Fm_data
                             Dgw_v.Rows(hyi - 1).Cells(k4 + 10).Value = "●"
                             Dgw_v.Rows(hyi - 1).Cells(k4 + 10).Style.ForeColor = Color.Blue
                         Else
-                            Zsz_md(k4 - 2) = Zsz_md(k4 - 2) + 1
                             Dgw_v.Rows(hyi - 1).Cells(k4 + 10).Value = Zsz_md(k4 - 2)
                         End If
                     Next
@@ -238,6 +236,8 @@ Partial Public Class Fm_data
         Dgw_v.Rows.Add("最大遗漏")
 
         For i = 2 To 11
+            If Zsz_k_md(i - 2) > Zsz_k_js_md(i - 2) Then Zsz_k_js_md(i - 2) = Zsz_k_md(i - 2)
+            If Zsz_md(i - 2) > Zsz_js_md(i - 2) Then Zsz_js_md(i - 2) = Zsz_md(i - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Value = Zsz_k_js_md(i - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.BackColor = Color.Khaki
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.ForeColor = Color.Black
@@ -357,12 +357,12 @@ Partial Public Class Fm_data
                 For k1 = 1 To KM.Length
                     k2 = Val(Mid(KM, k1, 1))
                     kma(k2) = 1
-                Next
 
-                If Zsz_md(k2) < Zsz_js_md(k2) Then
-                Else
-                    Zsz_js_md(k2) = Zsz_md(k2)
-                End If
+                    If Zsz_md(k2) < Zsz_js_md(k2) Then
+                    Else
+                        Zsz_js_md(k2) = Zsz_md(k2)
+                    End If
+                Next
 
                 For k3 = 0 To kma.Length - 1
 
@@ -430,6 +430,7 @@ Partial Public Class Fm_data
         Dgw_v.Rows.Add("最大遗漏")
 
         For i = 2 To 11
+            If Zsz_md(i - 2) > Zsz_js_md(i - 2) Then Zsz_js_md(i - 2) = Zsz_md(i - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Value = Zsz_js_md(i - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.BackColor = Color.Khaki
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Style.ForeColor = Color.Black

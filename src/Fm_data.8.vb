@@ -248,6 +248,9 @@ Partial Public Class Fm_data
 
         Dgw_v.Rows.Add("最大遗漏")
         For i3 = 2 To 2 + 9
+            If lot_0(i3 - 2) > lot_a(i3 - 2) Then lot_a(i3 - 2) = lot_0(i3 - 2)
+            If lot_1(i3 - 2) > lot_b(i3 - 2) Then lot_b(i3 - 2) = lot_1(i3 - 2)
+            If lot_2(i3 - 2) > lot_c(i3 - 2) Then lot_c(i3 - 2) = lot_2(i3 - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i3).Value = lot_a(i3 - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i3 + 10).Value = lot_b(i3 - 2)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i3 + 20).Value = lot_c(i3 - 2)
@@ -440,10 +443,10 @@ Partial Public Class Fm_data
         For i = 1 To K_v_null.Length - 1
             If i <> K_v_null.Length - 1 Then
                 K_v_0 = K_v_0 & "【" & i.ToString & "】" & K_v_null(i).ToString.PadLeft(3) & _
-                        Space(2) & Format(K_v_null(i) / i0 * 100, "00") & "%" & vbCrLf
+                        Space(2) & Format(K_v_null(i) / Math.Max(i0, 1) * 100, "00") & "%" & vbCrLf
             Else
                 K_v_0 = K_v_0 & "【" & i.ToString & "】" & K_v_null(i).ToString.PadLeft(3) & _
-                        Space(2) & Format(K_v_null(i) / i0 * 100, "00") & "%"
+                        Space(2) & Format(K_v_null(i) / Math.Max(i0, 1) * 100, "00") & "%"
             End If
         Next
 
@@ -467,6 +470,7 @@ Partial Public Class Fm_data
 
         Dgw_v.Rows.Add("最大遗漏")
         For i3 = 4 To Dgw_v.ColumnCount - 1
+            If lot_aa(i3 - 4) > lot_bb(i3 - 4) Then lot_bb(i3 - 4) = lot_aa(i3 - 4)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i3).Value = lot_bb(i3 - 4)
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i3).Style.BackColor = Color.Khaki
             Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i3).Style.ForeColor = Color.Black

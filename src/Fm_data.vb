@@ -39,6 +39,7 @@ Partial Public Class Fm_data
                 Exit For
             End If
         Next
+        If Dgw_v.RowCount < 4 Then Exit Sub
         If sta51 > 0 Then
             ' The first PaleGreen cell in the last row marks where markable columns start. If none
             ' is found, the scan starts at column 0.
@@ -50,7 +51,6 @@ Partial Public Class Fm_data
             Next
         End If
 
-        If Dgw_v.RowCount < 2 Then Exit Sub
         If sta51 > 0 Then
             For i = sta52 To Dgw_v.ColumnCount - 1
                 If Dgw_v.Rows(Dgw_v.RowCount - 4).Cells(i).Selected = True Then

@@ -133,7 +133,7 @@ Partial Public Class Fm_main
             Dim stmp5 As String = ""
             For ii = 1 To str.Length
                 ' A digit run becomes a bet only when a non-digit follows it and it has exactly
-                ' the wanted length; a run of any other length stays in the buffer.
+                ' the wanted length; a run of any other length is dropped.
                 If IsNumeric(Mid(str, ii, 1)) And Mid(str, ii, 1) <> "." Then
                     stmp5 = stmp5 & Mid(str, ii, 1)
                 Else
@@ -145,6 +145,7 @@ Partial Public Class Fm_main
                         bar1.Value = Math.Min(jj, bar1.Maximum)
                         bar1.PerformStep()
                     End If
+                    stmp5 = ""
                 End If
             Next
             If dgw.RowCount = 0 Then
@@ -169,6 +170,7 @@ Partial Public Class Fm_main
                         dgw.Rows.Add(dgw.RowCount + 1, stmp2x)
                         stmp2x = ""
                     End If
+                    stmp2x = ""
                 End If
             Next
 
@@ -188,6 +190,7 @@ Partial Public Class Fm_main
                         dgw.Rows.Add(dgw.RowCount + 1, stmp3x)
                         stmp3x = ""
                     End If
+                    stmp3x = ""
                 End If
 
             Next
@@ -309,6 +312,7 @@ Partial Public Class Fm_main
                         bar1.Value = Math.Min(jj5x, bar1.Maximum)
                         bar1.PerformStep()
                     End If
+                    str2 = ""
                 End If
             Next
 
@@ -336,6 +340,7 @@ Partial Public Class Fm_main
                         D2xzi.Rows.Add(str2, 0)
                         str2 = ""
                     End If
+                    str2 = ""
                 End If
             Next
 
@@ -358,6 +363,7 @@ Partial Public Class Fm_main
                         D3xzi.Rows.Add(str2, 0)
                         str2 = ""
                     End If
+                    str2 = ""
                 End If
 
             Next

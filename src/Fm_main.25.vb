@@ -365,10 +365,10 @@ Partial Public Class Fm_main
         ' to 2.
         If s = 1 Then kstart = 0 : kend = 9
         If s = 2 Then
-            If k = "投注和" Then kstart = 0 : kend = 2
+            If k = "投注和" Then kstart = 0 : kend = 27
             If k = "大码和" Then kstart = 0 : kend = 27
             If k = "小码和" Then kstart = 0 : kend = 12
-            If k = "奇码和" Then kstart = 0 : kend = 2
+            If k = "奇码和" Then kstart = 0 : kend = 27
             If k = "偶码和" Then kstart = 0 : kend = 24
             If k = "质码和" Then kstart = 0 : kend = 21
             If k = "合码和" Then kstart = 0 : kend = 27

@@ -424,6 +424,7 @@ Partial Public Class Fm_data
 
                 '添加和显示值
                 Dgw_v.Rows.Add(c1, c2)
+                If Dgw_d.Rows(i).Cells(1).Value.ToString <> Nothing Then
                 For nn = 0 To zj.Length - 1
                     If szj(nn) = "×" Then
                         gs = gs + 1
@@ -434,6 +435,7 @@ Partial Public Class Fm_data
                         b4(nn) = 0 : b2(nn) = b2(nn) + 1
                     End If
                 Next
+                End If
 
                 ' The trailing row with no result shows "?" and gets no total. rq and b1 count
                 ' only real draws.
@@ -457,6 +459,10 @@ Partial Public Class Fm_data
                 hw = hw + 1 : Bar.Value = hw
             End If
         Next
+        For nn = 0 To 12
+            If b2(nn) > b3(nn) Then b3(nn) = b2(nn)
+            If b4(nn) > b5(nn) Then b5(nn) = b4(nn)
+        Next
         '调节进度条
         Bar.Value = 0 : Bar.Visible = False
 
@@ -467,9 +473,11 @@ Partial Public Class Fm_data
             End If
         Next
         ' This highlights the last evaluated row, which is the trailing row without a result.
-        For nn = 0 To Dgw_v.ColumnCount - 1
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(nn).Style.BackColor = Color.PaleGreen
-        Next
+        If Dgw_v.RowCount > 0 Then
+            For nn = 0 To Dgw_v.ColumnCount - 1
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(nn).Style.BackColor = Color.PaleGreen
+            Next
+        End If
 
         ' Stopping at RowCount - 2 leaves that trailing row out of the √ counts in bj.
         For i = 0 To Dgw_v.RowCount - 2
@@ -727,6 +735,7 @@ Partial Public Class Fm_data
 
                 '添加和显示值
                 Dgw_v.Rows.Add(c1, c2)
+                If Dgw_d.Rows(i).Cells(1).Value.ToString <> Nothing Then
                 For nn = 0 To zj.Length - 1
                     If szj(nn) = "×" Then
                         gs = gs + 1
@@ -737,6 +746,7 @@ Partial Public Class Fm_data
                         b4(nn) = 0 : b2(nn) = b2(nn) + 1
                     End If
                 Next
+                End If
 
                 If Dgw_d.Rows(i).Cells(1).Value.ToString <> Nothing Then
                     rq = rq + 1
@@ -756,6 +766,10 @@ Partial Public Class Fm_data
                 hw = hw + 1 : Bar.Value = hw
             End If
         Next
+        For nn = 0 To 11
+            If b2(nn) > b3(nn) Then b3(nn) = b2(nn)
+            If b4(nn) > b5(nn) Then b5(nn) = b4(nn)
+        Next
         Bar.Value = 0 : Bar.Visible = False
 
         '填色
@@ -764,9 +778,11 @@ Partial Public Class Fm_data
                 Dgw_v.Rows(i).Cells(Dgw_v.ColumnCount - 1).Style.ForeColor = Color.Red
             End If
         Next
-        For nn = 0 To Dgw_v.ColumnCount - 1
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(nn).Style.BackColor = Color.PaleGreen
-        Next
+        If Dgw_v.RowCount > 0 Then
+            For nn = 0 To Dgw_v.ColumnCount - 1
+                Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(nn).Style.BackColor = Color.PaleGreen
+            Next
+        End If
         For i = 0 To Dgw_v.RowCount - 2
             For nn = 2 To Dgw_v.ColumnCount - 2
                 If Dgw_v.Rows(i).Cells(nn).Value = "×" Then

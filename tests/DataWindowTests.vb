@@ -174,6 +174,9 @@ Public Class DataWindowTests
                            Assert.Equal("●", Cell(d, r, 5))
                            click()
                            Assert.Equal("", Cell(d, r, 5))
+                           ' Another lottery empties the grid and leaves the label; a click on its header then does nothing.
+                           d.Dgw_v.RowCount = 0
+                           GetType(Fm_data).GetMethod("Dgw_v_CellCliCLK", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d, {d.Dgw_v, New DataGridViewCellEventArgs(0, -1)})
                        Finally
                            Remove()
                        End Try
@@ -241,6 +244,208 @@ Public Class DataWindowTests
                                Assert.Equal(10, counts.Length)
                                Assert.Equal("10", Cell(d, s, 1))
                                Assert.Equal("平均注数:" & Int(counts.Sum() / 10), Cell(d, s, 2))
+                           Next
+                       Finally
+                           Harness.Forms.Fm_data.Cmb_d_q.Text = "-----"
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClassTrendsCountTheChosenPeriods()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           d.Cmb_d_q.Text = "10"
+                           Dim shown As New List(Of String)
+                           For Each node In {"冷温热", "传邻孤", "复隔中", "定位冷温热", "定位传邻孤", "定位复隔中"}
+                               Choose(d, node)
+                               shown.Add(Cell(d, Enumerable.Range(0, d.Dgw_v.RowCount).First(Function(r) Cell(d, r, 0) = "统计期"), 1))
+                           Next
+                           Assert.Equal(Enumerable.Repeat("10", 6), shown)
+                       Finally
+                           Harness.Forms.Fm_data.Cmb_d_q.Text = "-----"
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HundredsStatisticsShowEachDigitsShareAndTheGapStillOpen()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           Choose(d, "三星百位")
+                           For digit As Integer = 0 To 9
+                               Dim g = digit.ToString()
+                               Assert.Equal(Format(Draws.Count(Function(s) s.Substring(0, 1) = g) / 40 * 100, "0.000") & "%", Cell(d, digit, 2))
+                           Next
+                           ' Without the last three draws, digit 1's longest gap is the one still open: 12 draws after draw 24.
+                           For k As Integer = 37 To 39
+                               Dim p = Period(k)
+                               d.Dgw_d.Rows.Cast(Of DataGridViewRow)().Single(Function(r) r.Cells(0).Value.ToString() = p).Cells(1).Value = ""
+                           Next
+                           Choose(d, "三星百位")
+                           Assert.Equal(Gap(36, Function(s) s.Substring(0, 1) = "1").ToString(), Cell(d, 1, 5))
+                       Finally
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TwoStarPositionOmissionViewShowsEachDigitsGap()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           d.Cmb_d_q.Text = "-----"
+                           Choose(d, "二星位遗")
+                           Assert.Equal(Period(39), Cell(d, 39, 0))
+                           For pos As Integer = 0 To 1
+                               For digit As Integer = 0 To 9
+                                   Dim p = pos + 1, g = digit.ToString() '十/个位
+                                   Assert.Equal(Shown(Gap(39, Function(s) s.Substring(p, 1) = g)), Cell(d, 39, 2 + pos * 10 + digit))
+                               Next
+                           Next
+                       Finally
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TrendsLongestGapTakesInTheGapStillOpen()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           ' A view's node, the columns of its row label and of value 0, its number of values, and
+                           ' whether a draw's digits have value v.
+                           Dim check = Sub(node As String, label As Integer, first As Integer, count As Integer, hit As Func(Of Integer(), Integer, Boolean))
+                                           Choose(d, node)
+                                           Dim r = d.Dgw_v.RowCount - 1
+                                           Assert.Equal("最大遗漏", Cell(d, r, label))
+                                           For v As Integer = 0 To count - 1
+                                               Dim w = v
+                                               ' The longest run of draws without v, the one still open after draw 39 included.
+                                               Dim longest = Enumerable.Range(0, 40).Max(Function(n) Gap(n, Function(s) hit(s.Select(Function(ch) CInt(Val(ch))).ToArray(), w)))
+                                               Assert.Equal(node & " " & v & ": " & longest, node & " " & v & ": " & Cell(d, r, first + v))
+                                           Next
+                                       End Sub
+                           check("边距", 1, 3, 10, Function(x, v) 9 - x.Max() + x.Min() = v)
+                           check("二星和", 0, 2, 19, Function(x, v) x(1) + x(2) = v)
+                           check("三星和值", 0, 3, 28, Function(x, v) x.Sum() = v)
+                           check("余数", 0, 3, 27, Function(x, v) (x(0) Mod 3) * 9 + (x(1) Mod 3) * 3 + x(2) Mod 3 = v)
+                           check("三星跨度", 0, 3, 10, Function(x, v) x.Max() - x.Min() = v) 'its digit columns
+                       Finally
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    ''' <summary>The first row of Dgw_v whose cell c reads text.</summary>
+    Private Shared Function RowOf(ByVal d As Fm_data, ByVal c As Integer, ByVal text As String) As Integer
+        Return Enumerable.Range(0, d.Dgw_v.RowCount).First(Function(r) Cell(d, r, c) = text)
+    End Function
+
+    ''' <summary>The rows of a back-test view above its summary, each naming a period.</summary>
+    Private Shared Function DataRows(ByVal d As Fm_data) As Integer()
+        Return Enumerable.Range(0, d.Dgw_v.RowCount).TakeWhile(Function(r) Cell(d, r, 0) <> "").ToArray()
+    End Function
+
+    ''' <summary>The check columns of a back-test view: those where its summary row r shows a number.</summary>
+    Private Shared Function Checks(ByVal d As Fm_data, ByVal r As Integer) As Integer()
+        Return Enumerable.Range(2, d.Dgw_v.ColumnCount - 2).Where(Function(c) IsNumeric(Cell(d, r, c))).ToArray()
+    End Function
+
+    ''' <summary>The longest run of mark in column c of the data rows; cells without a check neither end nor extend it.</summary>
+    Private Shared Function Run(ByVal d As Fm_data, ByVal c As Integer, ByVal mark As String) As Integer
+        Dim n = 0, most = 0
+        For Each r In DataRows(d)
+            Dim v = Cell(d, r, c)
+            If v = mark Then n += 1 Else If v = "√" Or v = "×" Then n = 0
+            most = Math.Max(most, n)
+        Next
+        Return most
+    End Function
+
+    <Fact>
+    Public Sub BackTestsCountOnlyCheckedHitsAsCorrect()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           For Each q In {"-----", "3"}
+                               d.Cmb_d_q.Text = q
+                               For Each node In {"3星第123489项", "3星第5-7项", "2星第4-10项"}
+                                   Choose(d, node)
+                                   ' The last two drawn periods show "[未注册]" and have no checks to count.
+                                   Dim ok = RowOf(d, 1, "正确期数"), all = RowOf(d, 0, "统计期数")
+                                   For Each c In Checks(d, ok)
+                                       Dim k = c
+                                       Assert.Equal(DataRows(d).Count(Function(r) Cell(d, r, k) = "√"), CInt(Cell(d, ok, c)))
+                                       Assert.InRange(CInt(Cell(d, ok, c)), 0, CInt(Cell(d, all, c)))
+                                   Next
+                               Next
+                           Next
+                       Finally
+                           Harness.Forms.Fm_data.Cmb_d_q.Text = "-----"
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BackTestsLongestRunsIncludeTheLastRun()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           For Each q In {"-----", "1", "3"}
+                               d.Cmb_d_q.Text = q
+                               For Each node In {"3星第123489项", "3星第5-7项", "3星第10-13项", "3星预测总容错", "2星第1-3项", "2星第4-10项", "2星预测总容错"}
+                                   Choose(d, node)
+                                   Dim miss = RowOf(d, 1, "最大连错"), hit = RowOf(d, 1, "最大连对")
+                                   For Each c In Checks(d, miss)
+                                       Assert.Equal(Run(d, c, "×"), CInt(Cell(d, miss, c)))
+                                       Assert.Equal(Run(d, c, "√"), CInt(Cell(d, hit, c)))
+                                   Next
+                               Next
+                           Next
+                       Finally
+                           Harness.Forms.Fm_data.Cmb_d_q.Text = "-----"
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BackTestsOpenWithoutRowsForAPeriodCountThatIsNoNumber()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           Choose(d, "3星第123489项")
+                           d.Cmb_d_q.Text = "x" 'reads as 0 periods
+                           For Each node In {"3星第123489项", "3星第5-7项", "3星第10-13项", "3星预测总容错", "3星一键中奖", "2星第1-3项", "2星第4-10项", "2星预测总容错", "2星一键中奖"}
+                               Choose(d, node)
+                               Assert.Empty(DataRows(d))
+                           Next
+                       Finally
+                           Harness.Forms.Fm_data.Cmb_d_q.Text = "-----"
+                           Remove()
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OneKeyBackTestsLeaveThePeriodToComeOutOfTheirCounts()
+        Harness.Ui(Sub()
+                       Try
+                           Dim d = Open()
+                           d.Cmb_d_q.Text = "3"
+                           For Each node In {"3星一键中奖", "2星一键中奖"}
+                               Choose(d, node)
+                               Assert.Equal("?", Cell(d, DataRows(d).Last(), 3)) 'the period to come, no miss
+                               Assert.Equal(Run(d, 3, "×"), CInt(Cell(d, RowOf(d, 1, "最大连错:"), 3)))
+                               Assert.Equal(DataRows(d).Count(Function(r) Cell(d, r, 3) = "√"), CInt(Cell(d, RowOf(d, 1, "正确期数:"), 3)))
                            Next
                        Finally
                            Harness.Forms.Fm_data.Cmb_d_q.Text = "-----"
