@@ -371,7 +371,7 @@ Partial Public Class Fm_data
         Dgw_v.Rows.Add("", "当前胜率")
         For n = 3 To Dgw_v.ColumnCount - 1 Step 2
             ' Hit rate is correct rows over m1, e.g. 37/50 shows " 74%".
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(n).Value = Format((c_ref((n - 1) / 2 - 1) / m1) * 100, "0").PadLeft(2) + "%"
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(n).Value = Format((c_ref((n - 1) / 2 - 1) / Math.Max(m1, 1)) * 100, "0").PadLeft(2) + "%"
         Next
 
         Dgw_v.Rows.Add()

@@ -307,7 +307,7 @@ Partial Public Class Fm_data
         Dgw_v.Rows.Add(New Object() {"", "当前胜率"})
         For k = 3 To Dgw_v.ColumnCount - 1 Step 2
             ' 38 correct out of zqs = 50 gives "76%". 2 out of 50 gives " 4%".
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(k).Value = Format(zcs((k - 1) / 2 - 1) / zqs * 100, "0").PadLeft(2) + "%"
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(k).Value = Format(zcs((k - 1) / 2 - 1) / Math.Max(zqs, 1) * 100, "0").PadLeft(2) + "%"
         Next
         Dgw_v.Rows.Add() '空行 
         Dgw_v.Rows.Add(New Object() {"", "最大连错"})

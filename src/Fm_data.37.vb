@@ -400,7 +400,7 @@ Partial Public Class Fm_data
         For n1 As Integer = 3 To Dgw_v.ColumnCount - 1 Step 2
             ' Rate = hits / T × 100, rounded to a whole number. For example, 38 hits over 50
             ' periods gives "76%".
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(n1).Value = Format(My1((n1 - 1) / 2 - 1) / T * 100, "0").PadLeft(2) & "%"
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(n1).Value = Format(My1((n1 - 1) / 2 - 1) / Math.Max(T, 1) * 100, "0").PadLeft(2) & "%"
         Next
         Dgw_v.Rows.Add()
         Dgw_v.Rows.Add("", "最大连错")

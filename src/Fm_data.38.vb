@@ -410,7 +410,7 @@ Partial Public Class Fm_data
         Dgw_v.Rows.Add("", "当前胜率")
         For sta_row1 = 3 To Dgw_v.ColumnCount - 1 Step 2
             ' The rate is right marks over R1, the drawn periods counted. 30 of 50 shows " 60%".
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(sta_row1).Value = Format(arr_red((sta_row1 - 1) / 2 - 1) / R1 * 100, "0").PadLeft(2) & "%"
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(sta_row1).Value = Format(arr_red((sta_row1 - 1) / 2 - 1) / Math.Max(R1, 1) * 100, "0").PadLeft(2) & "%"
         Next
         Dgw_v.Rows.Add()
         Dgw_v.Rows.Add("", "最大连错")

@@ -432,7 +432,7 @@ Partial Public Class Fm_data
         For i = 3 To Dgw_v.ColumnCount - 1 Step 2                                   '下方长度参数显示
             ' Success percentage rounded to a whole number, for example 37 of 50 shows " 74%"
             ' after padding.
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Value() = Format(i_cishu((i - 1) / 2 - 1) / k_jqi * 100, "0").PadLeft(2) & "%"
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(i).Value() = Format(i_cishu((i - 1) / 2 - 1) / Math.Max(k_jqi, 1) * 100, "0").PadLeft(2) & "%"
         Next
         Dgw_v.Rows.Add()
         Dgw_v.Rows.Add("", "最大连错")

@@ -243,7 +243,7 @@ Partial Public Class Fm_data
         Next
         Dgw_v.Rows.Add("", "当前胜率")
         For p = 3 To Dgw_v.ColumnCount - 1 Step 2
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(p).Value = Format(i_right((p - 1) / 2 - 1) / i_check * 100, "0").PadLeft(2) & "%"
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(p).Value = Format(i_right((p - 1) / 2 - 1) / Math.Max(i_check, 1) * 100, "0").PadLeft(2) & "%"
         Next
         Dgw_v.Rows.Add()
         Dgw_v.Rows.Add("", "最大连错")

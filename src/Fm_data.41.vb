@@ -659,9 +659,9 @@ Partial Public Class Fm_data
             .Rows.Add("", "当前胜率")
             For ft_h1 = 3 To .ColumnCount - 1 Step 2
 
-                ' Hit rate with no decimals. For example, 37 of 50 shows " 74%". With kcs_d at 0,
-                ' Double division does not throw but gives NaN or infinity.
-                .Rows(.RowCount - 1).Cells(ft_h1).Value = Format(o_zh((ft_h1 - 1) / 2 - 1) / kcs_d * 100, "0").PadLeft(2) & "%" '--改成显示百分比
+                ' Hit rate with no decimals. For example, 37 of 50 shows " 74%". With kcs_d at 0 it
+                ' shows " 0%".
+                .Rows(.RowCount - 1).Cells(ft_h1).Value = Format(o_zh((ft_h1 - 1) / 2 - 1) / Math.Max(kcs_d, 1) * 100, "0").PadLeft(2) & "%" '--改成显示百分比
 
             Next
 

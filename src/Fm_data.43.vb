@@ -492,7 +492,7 @@ Partial Public Class Fm_data
         Dgw_v.Rows.Add("", "当前胜率")
         For x = 2 To Dgw_v.ColumnCount - 2
             ' For example, 37 correct out of 50 gives "74%".
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(x).Value = Format(all_succ1(x - 2) / count_no * 100, "0").PadLeft(2) + "%"
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(x).Value = Format(all_succ1(x - 2) / Math.Max(count_no, 1) * 100, "0").PadLeft(2) + "%"
         Next
         Dgw_v.Rows.Add()
         Dgw_v.Rows.Add("", "最大连错")
@@ -513,7 +513,7 @@ Partial Public Class Fm_data
             all_succ += 1
             Dgw_v.Rows(x).Cells(Dgw_v.ColumnCount - 1).Value = "【" + CStr(all_succ - 1) + "】" _
                 + all_opt(all_succ - 1).ToString.PadLeft(4) + Space(2) _
-                + Format(all_opt(all_succ - 1) / count_no * 100, "0").PadLeft(2) + "%"
+                + Format(all_opt(all_succ - 1) / Math.Max(count_no, 1) * 100, "0").PadLeft(2) + "%"
         Next
         ' This covers eight rows from 预测参数 down, and the method-name header row above keeps
         ' Gainsboro.

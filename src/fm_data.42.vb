@@ -524,7 +524,7 @@ Partial Public Class Fm_data
         Dgw_v.Rows.Add("", "当前胜率")
         For kk = 2 To Dgw_v.ColumnCount - 2
             ' For example, 37 hits over 50 draws shows " 74%".
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(kk).Value = Format((bj(kk - 2) / rq * 100), "0").PadLeft(2) & "%"
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(kk).Value = Format((bj(kk - 2) / Math.Max(rq, 1) * 100), "0").PadLeft(2) & "%"
         Next
 
         Dgw_v.Rows.Add()
@@ -544,7 +544,7 @@ Partial Public Class Fm_data
         ' e.g. "【0】  12  24%". The 错项/次数/比率 label sits just above them.
         For i = Dgw_v.RowCount - 6 To Dgw_v.RowCount - 1
             kk = kk + 1
-            Dgw_v.Rows(i).Cells(Dgw_v.ColumnCount - 1).Value = "【" & kk - 1 & "】" & b1(kk - 1).ToString.PadLeft(4) & Space(2) & Format((b1(kk - 1) / rq * 100), "0").PadLeft(2) & "%"
+            Dgw_v.Rows(i).Cells(Dgw_v.ColumnCount - 1).Value = "【" & kk - 1 & "】" & b1(kk - 1).ToString.PadLeft(4) & Space(2) & Format((b1(kk - 1) / Math.Max(rq, 1) * 100), "0").PadLeft(2) & "%"
         Next
         ' This colours the eight rows from 预测参数 down. The rule-name row keeps Gainsboro.
         For i = Dgw_v.RowCount - 1 To Dgw_v.RowCount - 8 Step -1
@@ -814,7 +814,7 @@ Partial Public Class Fm_data
         Next
         Dgw_v.Rows.Add("", "当前胜率")
         For kk = 2 To Dgw_v.ColumnCount - 2
-            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(kk).Value = Format((bj(kk - 2) / rq * 100), "0").PadLeft(2) & "%"
+            Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(kk).Value = Format((bj(kk - 2) / Math.Max(rq, 1) * 100), "0").PadLeft(2) & "%"
         Next
         Dgw_v.Rows.Add()
         Dgw_v.Rows.Add("", "最大连错")
@@ -830,7 +830,7 @@ Partial Public Class Fm_data
         kk = 0
         For i = Dgw_v.RowCount - 6 To Dgw_v.RowCount - 1
             kk = kk + 1
-            Dgw_v.Rows(i).Cells(Dgw_v.ColumnCount - 1).Value = "【" & kk - 1 & "】" & b1(kk - 1).ToString.PadLeft(4) & Space(2) & Format((b1(kk - 1) / rq * 100), "0").PadLeft(2) & "%"
+            Dgw_v.Rows(i).Cells(Dgw_v.ColumnCount - 1).Value = "【" & kk - 1 & "】" & b1(kk - 1).ToString.PadLeft(4) & Space(2) & Format((b1(kk - 1) / Math.Max(rq, 1) * 100), "0").PadLeft(2) & "%"
         Next
         For i = Dgw_v.RowCount - 1 To Dgw_v.RowCount - 6 Step -1
             For nn = 0 To Dgw_v.ColumnCount - 1

@@ -427,6 +427,7 @@ Public Class DataWindowTests
                            For Each node In {"3星第123489项", "3星第5-7项", "3星第10-13项", "3星预测总容错", "3星一键中奖", "2星第1-3项", "2星第4-10项", "2星预测总容错", "2星一键中奖"}
                                Choose(d, node)
                                Assert.Empty(DataRows(d))
+                               Assert.DoesNotContain("NaN", String.Concat(d.Dgw_v.Rows.Cast(Of DataGridViewRow)().SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) Convert.ToString(c.Value)))))
                            Next
                        Finally
                            Harness.Forms.Fm_data.Cmb_d_q.Text = "-----"
