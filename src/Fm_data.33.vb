@@ -253,7 +253,6 @@ Partial Public Class Fm_data
                 tm_str = tm_str & Mid(dd(j), tp(j) + 1, 1)
             Next 'dd 是2位一组的数
             For a = 4 To dd.Length - 1
-                tp(a) = tp(a) Mod 2
                 tm_str = tm_str & dd(a)
             Next 'dd 是1位一组的数
         End If

@@ -176,7 +176,6 @@ Partial Public Class Fm_data
                 str3 = str3 & Mid(Ba4(i), new_num4(i) + 1, 1)
             Next
             For i = 4 To 5
-                new_num4(i) = new_num4(i) Mod 2
                 ' Ba4(4) and Ba4(5) are single digits and are always added, as hh(4) and hh(5)
                 ' in F_JH_Fushi, so 4 and 5 are among the six units candidates.
                 str3 = str3 & Ba4(i)
@@ -198,7 +197,6 @@ Partial Public Class Fm_data
                 str2 = str2 & Mid(Ba4(i), new_num3(i) + 1, 1)
             Next
             For i = 4 To 5
-                new_num3(i) = new_num3(i) Mod 2
                 str2 = str2 & Ba4(i)
             Next
             '*** 个 ***
@@ -208,7 +206,6 @@ Partial Public Class Fm_data
             Next
 
             For i = 3 To 6
-                new_num4(i) = new_num4(i) Mod 2
                 str3 = str3 & Ba5(i)
             Next
             '***  三位位码判断  ***

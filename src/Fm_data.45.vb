@@ -270,12 +270,8 @@ Partial Public Class Fm_data
                     Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(3).Value = "?"
                 ElseIf T > 0 Then
                     k += 1
-                    If Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(1).Value.ToString <> vbNullString Then
-                        Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(3).Value = "×"
-                    Else
-                        Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(3).Value = "?"
-                    End If
-                    ' A hit ends the current miss run. The hit streak is only compared with its
+                    Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(3).Value = "×"
+                    ' A miss ends the current hit run. The hit streak is only compared with its
                     ' maximum when a miss breaks it, so the final runs are checked again after the
                     ' loop.
                     If v < w Then
@@ -295,11 +291,7 @@ Partial Public Class Fm_data
                     aa = 0
 
                     v = v + 1
-                    If Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(1).Value.ToString <> vbNullString Then
-                        Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(3).Value = "√"
-                    Else
-                        Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(3).Value = "?"
-                    End If
+                    Dgw_v.Rows(Dgw_v.RowCount - 1).Cells(3).Value = "√"
                 End If
 
             End If
