@@ -523,7 +523,7 @@ Partial Public Class Fm_main
         End If
         If autoT Mod 20 = 0 Then           '20秒读取一次
             If Not Me.BackgroundWorker1.IsBusy Then
-                BackgroundWorker1.RunWorkerAsync()
+                BackgroundWorker1.RunWorkerAsync(dataCode)
             End If
             ' The tick does not return until the worker finishes. DoEvents keeps the window
             ' responsive in the meantime.
@@ -536,16 +536,18 @@ Partial Public Class Fm_main
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         S_UpTime()
+        e.Result = e.Argument
     End Sub
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         ' Timer2 is restarted only after a successful run. S_UpTime stops it, so a failed run
-        ' leaves polling stopped.
+        ' leaves polling stopped. A result fetched for the lottery shown before a switch is not
+        ' saved, and while Timer1's full fetch runs, that fetch starts Timer2 itself.
         If e.Error Is Nothing Then
             If BackgroundWorker1.WorkerSupportsCancellation Then
                 BackgroundWorker1.CancelAsync()
             End If
-            S_saveUpTimeData()
-            Timer2.Start()
+            If e.Result = dataCode Then S_saveUpTimeData()
+            If Not Timer1.Enabled Then Timer2.Start()
         End If
     End Sub
 #End Region

@@ -152,12 +152,42 @@ Public Class HistoryTests
                            Assert.Equal("123", Row(Today & "11")(1))
                            Assert.Equal("456", Row(Today & "12")(1))
                            Assert.Contains(m.Dgw_d.Rows.Cast(Of DataGridViewRow)(), Function(r) r.Cells(0).Value = Today & "12" AndAlso r.Cells(1).Value = "456")
+                           ' A poll still running when the lottery is switched: its result is not shown for the new
+                           ' lottery, and polling waits for the new lottery's full fetch.
+                           IO.File.AppendAllLines(draws, {Today & "13 789"})
+                           Dim gate As New Threading.ManualResetEvent(False)
+                           Dim hold As ComponentModel.DoWorkEventHandler = Sub() gate.WaitOne(10000)
+                           AddHandler m.BackgroundWorker1.DoWork, hold
+                           m.Timer2.Interval = 10
+                           ' The switch comes from a timer, as a user's click does, inside the poll's own wait.
+                           Dim switcher As New System.Windows.Forms.Timer With {.Interval = 10, .Enabled = True}
+                           AddHandler switcher.Tick, Sub()
+                                                         If Not m.BackgroundWorker1.IsBusy Then Exit Sub
+                                                         switcher.Stop()
+                                                         m.Cmb_lot.SelectedIndex = -1
+                                                         gate.Set()
+                                                     End Sub
+                           Do While switcher.Enabled OrElse m.BackgroundWorker1.IsBusy
+                               Application.DoEvents()
+                           Loop
+                           For i = 1 To 10
+                               Application.DoEvents()
+                               Threading.Thread.Sleep(10)
+                           Next
+                           RemoveHandler m.BackgroundWorker1.DoWork, hold
+                           Assert.DoesNotContain("最新开奖", m.lb_m_wning.Text)
+                           Assert.True(m.Timer1.Enabled)
+                           Assert.False(m.Timer2.Enabled)
                        End Sub)
         Finally
             Ui(Sub()
                            m.Timer1.Stop()
                            m.Timer2.Stop()
                            m.Timer1.Interval = interval
+                           m.Timer2.Interval = 1000
+                           m.Cmb_lot.SelectedIndex = 0
+                           m.Timer1.Stop()
+                           Harness.Forms.Fm_start.KnumsDataSet.k3d.RejectChanges()
                        End Sub)
             WebRequest.DefaultWebProxy = proxy
             stub.Stop()
